@@ -1,0 +1,63 @@
+Partial Class frmMainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents _trackNumberingTrimTitleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _secondMenuSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _sortTracksByTrackNumberMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _copyTracksToMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _copyTracksToSingleFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _copyTracksToStructuredFoldersMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _selectAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _syncChangesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _firstMenuSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _getTagInfoFromInternetMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _addFilesOpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents _addMusicToIPodButton As System.Windows.Forms.Button
+    Friend WithEvents _groupListByMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _groupListByNoGroupingMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _groupListByArtistAlbumMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _groupListByArtistMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _groupListByGenreMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _copyFilteredMenuButton As System.Windows.Forms.Button
+    Friend WithEvents _playListsPanel As System.Windows.Forms.Panel
+    Friend WithEvents _iPodPlayListEditorListView As DragReorderListView
+    Friend WithEvents _playListTrackDbIdColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _playListTrackIdColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _playListTagArtistColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _playListTagAlbumColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _playListTagTitleColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _playListDurationColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _playListTagGenreColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _playListTagYearColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _trackListControl As TagListView
+    Friend WithEvents _relPathGroupColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _itemTypeColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _fullFileNameColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _statusColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _fileNameColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _tagArtistColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _tagAlbumColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _tagTrackNumColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _tagTitleColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _durationColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _tagYearColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _tagGenreColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _artworkIndColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _trackIdColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _trackDbIdColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _mainImageList As System.Windows.Forms.ImageList
+    Friend WithEvents _playlistsContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents _playlistsRenameMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _playlistsRemoveMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _playlistsCopyToComputerMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _addToPlaylistMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _playlistsSaveChangesButton As System.Windows.Forms.Button
+    Friend WithEvents _viewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _viewPlaylistsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _viewOptionMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _playlistEditorContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents _playlistEditorPlayFileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _playlistEditorMoveUpMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _playlistEditorMoveToBottomMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+End Class
