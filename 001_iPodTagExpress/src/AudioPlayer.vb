@@ -23,9 +23,9 @@ Public Class AudioPlayer
     End Property
     Private Sub FrmAudioPlayer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Form load
-        Me.Text = "Audio Player - " & SharedState.SharedInstance.GetFileName(Me.m_strFileName)
+        Me.Text = "Audio Player - " & SharedState.SharedInstance.GetTextAfterLastBackslash(Me.m_strFileName)
         ' Playback volume
-        Me.tbVolume.Value = AppConfig.ViewOptions.ampVolume
+        Me.tbVolume.Value = AppConfig.ViewOptions.Volume
         ' Play the track
         btnPlayTrack_Click(sender, e)
         ' Track time countdown
@@ -75,7 +75,7 @@ Public Class AudioPlayer
         ' overwritten every tick. MouseUp clears it.
         Me.m_bIsSliding = True
         ' Update the time on the play file
-        Me.lblTimePosition.Text = SharedState.SharedInstance.GetTimeString(Me.tbPlayFileSlider.Value, String.Empty)
+        Me.lblTimePosition.Text = SharedState.SharedInstance.FormatSecondsAsTime(Me.tbPlayFileSlider.Value, String.Empty)
     End Sub
     Private Sub tbPlayFileSlider_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tbPlayFileSlider.MouseUp
         ' Make sure the track is playing
@@ -132,7 +132,7 @@ Public Class AudioPlayer
             Else
                 CurrentTime = Me.m_iSliderTimeCurrent
             End If
-            Me.lblTimePosition.Text = SharedState.SharedInstance.GetTimeString(CurrentTime, String.Empty)
+            Me.lblTimePosition.Text = SharedState.SharedInstance.FormatSecondsAsTime(CurrentTime, String.Empty)
         End If
         ' Both sides are whole seconds rounded by CInt, so a 185.6 s track counts as 186 and stops
         ' once the position rounds to 186. A track that rounds to 0 s stops on the first tick.
@@ -253,8 +253,8 @@ Public Class AudioPlayer
         End Try
         Dim iFlags As Integer = 0
         ' Create the stream for the file type
-        If (LCase(SharedState.SharedInstance.GetFileExtension(strFileName)) = StringResolver.ResolveString(-1449051100)) Then
-        ElseIf (LCase(SharedState.SharedInstance.GetFileExtension(strFileName)) = StringResolver.ResolveString(-1449065360)) Then
+        If (LCase(SharedState.SharedInstance.GetTrailingSegment(strFileName)) = StringResolver.ResolveString(-1449051100)) Then
+        ElseIf (LCase(SharedState.SharedInstance.GetTrailingSegment(strFileName)) = StringResolver.ResolveString(-1449065360)) Then
             Me.BassAudioStream = BassAac.BASS_AAC_StreamCreateFile(strFileName, 0, 0, BASSStream.BASS_AAC_STEREO)
         Else
             Me.BassAudioStream = Bass.BASS_StreamCreateFile(strFileName, 0, 0, BASSStream.BASS_DEFAULT)
@@ -280,7 +280,7 @@ Public Class AudioPlayer
             End If
         Catch ex As Exception
         End Try
-        Me.lblPlayFileTrackTime.Text = SharedState.SharedInstance.GetTimeString(CInt(Bass.BASS_ChannelBytes2Seconds(Me.BassAudioStream, lngLength)), String.Empty)
+        Me.lblPlayFileTrackTime.Text = SharedState.SharedInstance.FormatSecondsAsTime(CInt(Bass.BASS_ChannelBytes2Seconds(Me.BassAudioStream, lngLength)), String.Empty)
         setPlaybackVolume(Me.tbVolume.Value)
         ' Start playback
         If (iStartPosition > 0) Then
@@ -296,8 +296,8 @@ Public Class AudioPlayer
     End Function
     Private Sub setPlaybackVolume(ByVal iVolume As Integer)
         ' Store and apply the volume level
-        AppConfig.ViewOptions.ampVolume = iVolume
-        Bass.BASS_ChannelSetAttributes(Me.BassAudioStream, -1, AppConfig.ViewOptions.ampVolume, -101)
+        AppConfig.ViewOptions.Volume = iVolume
+        Bass.BASS_ChannelSetAttributes(Me.BassAudioStream, -1, AppConfig.ViewOptions.Volume, -101)
     End Sub
     Public Sub BassStreamStop(ByVal strmAudioStream As Integer)
         Dim iResult As Integer = CInt(Bass.BASS_ChannelStop(strmAudioStream))

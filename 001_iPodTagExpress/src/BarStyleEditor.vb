@@ -23,7 +23,7 @@ Friend NotInheritable Class BarStyleEditor
         If context.Instance.GetType Is GetType(BarModel) Then
             bar = CType(context.Instance, BarModel)
         Else
-            bar = CType(context.Instance, BarHost).Bar
+            bar = CType(context.Instance, BarHost).Settings
         End If
 
         Dim dlg As New GradientEditorDialog

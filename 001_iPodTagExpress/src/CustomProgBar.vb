@@ -53,8 +53,8 @@ Friend NotInheritable Class CornersPropertyConverter
             TypeOf value Is ProgBar.CornersProperty Then
             Dim c As ProgBar.CornersProperty = CType(value, ProgBar.CornersProperty)
             ' Return the string to display in the PropertyGrid.
-            Return String.Format("{0},{1},{2},{3}", c.TopLeft, _
-                c.TopRight, c.BottomLeft, c.BottomRight)
+            Return String.Format("{0},{1},{2},{3}", c.UpperLeft, _
+                c.UpperRight, c.LowerLeft, c.LowerRight)
         End If
         Return MyBase.ConvertTo(context, culture, value, destType)
     End Function

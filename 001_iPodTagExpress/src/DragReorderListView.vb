@@ -20,6 +20,7 @@ Friend NotInheritable Class DragReorderListView
 	Private m_bSuspended As Boolean
 	Private m_FileDropHandler As FileDropHandler
 	Private m_ReorderedHandler As ReorderedHandler
+	Private m_bItemCheckLocked As Boolean
 
 	Public Sub New()
 		DragEnabled = True                                          'Enable drag and drop by default
@@ -95,6 +96,30 @@ Friend NotInheritable Class DragReorderListView
 	Public Sub SetSuspended(ByVal value As Boolean)
 		m_bSuspended = value
 	End Sub
+
+	''' <summary>
+	''' False stops the list from painting while many rows change, and True paints it again. Each
+	''' False must be followed by one True, because every False call adds one BeginUpdate.
+	''' </summary>
+	Public Sub SetRedraw(ByVal value As Boolean)
+		If value Then
+			EndUpdate()
+		Else
+			BeginUpdate()
+		End If
+	End Sub
+
+	''' <summary>
+	''' True locks the check boxes against the user: the host's ItemCheck handler reads the value
+	''' back through AllowItemCheck and keeps each box as it is. False lets them be changed again.
+	''' </summary>
+	Public Sub ApplySource(ByVal value As Boolean)
+		m_bItemCheckLocked = value
+	End Sub
+
+	Public Function AllowItemCheck() As Boolean
+		Return m_bItemCheckLocked
+	End Function
 
 #End Region
 

@@ -177,13 +177,13 @@ Friend NotInheritable Class ErrorDialog
         System.Windows.Forms.Clipboard.SetDataObject(txtMore.Text)
         Dim Msg As String = "The error log has been copied to the clipboard.  I would will not email the contents of the error log to our support account.  " & _
         "If you do not wish to create an email yourself, please click yes to paste the log into an new email."
-        AppState._titleText = MsgBox(Msg, MsgBoxStyle.YesNo, AppState.AppTitle & " - Email Exception Log to Support")
+        AppState._titleText = MsgBox(Msg, MsgBoxStyle.YesNo, AppState._albumFilter & " - Email Exception Log to Support")
         If AppState._titleText = vbNo Then
             My.Computer.Clipboard.SetText(txtMore.Text)
             AppState._isLoaded = False
         Else
             Dim ProcessInfo As New System.Diagnostics.ProcessStartInfo()
-            Dim strSupportEmailBody As String = "mailto:" & AppInfo.AppInfo.strSupportEmailAddress & "?SUBJECT=" & AppState.AppTitle & " bug submission&BODY=Paste Exception Log here."
+            Dim strSupportEmailBody As String = "mailto:" & AppInfo.AppInfo.PRODUCT_SUPPORT_EMAIL_ADDRESS & "?SUBJECT=" & AppState._albumFilter & " bug submission&BODY=Paste Exception Log here."
             ProcessInfo.FileName = strSupportEmailBody
             ProcessInfo.UseShellExecute = True
             Try

@@ -550,4 +550,13 @@ Friend NotInheritable Class GradientProgressBar
 
 #End Region
 
+	''' <summary>
+	''' Continuous steps the value by itself on a timer (SetSpeed); Smooth makes SetProgress glide to
+	''' the new value.
+	''' </summary>
+	Public Enum ProgressMode
+		Continuous
+		Smooth
+	End Enum
+
 End Class

@@ -1,3 +1,4 @@
+Namespace My.Resources
 <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "2.0.0.0"),  _
  Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
  Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
@@ -30,4 +31,52 @@ Friend Module LocalizedStrings
     Friend Sub SetCulture(ByVal value As Global.System.Globalization.CultureInfo)
         resourceCulture = value
     End Sub
+    Friend ReadOnly Property XMLMissformedMessage() As String
+        Get
+            Return GetResourceManager().GetString("XMLMissformedMessage", resourceCulture)
+        End Get
+    End Property
+
+    Friend ReadOnly Property XMLMissformedTitle() As String
+        Get
+            Return GetResourceManager().GetString("XMLMissformedTitle", resourceCulture)
+        End Get
+    End Property
+
+    Friend ReadOnly Property LibraryName() As String
+        Get
+            Return GetResourceManager().GetString("LibraryName", resourceCulture)
+        End Get
+    End Property
+
+    Friend ReadOnly Property LibraryPlaylistDescription() As String
+        Get
+            Return GetResourceManager().GetString("LibraryPlaylistDescription", resourceCulture)
+        End Get
+    End Property
+
+    Friend ReadOnly Property MakeUnknownItem() As String
+        Get
+            Return GetResourceManager().GetString("MakeUnknownItem", resourceCulture)
+        End Get
+    End Property
+
+    Friend ReadOnly Property ModelUnknownItem() As String
+        Get
+            Return GetResourceManager().GetString("ModelUnknownItem", resourceCulture)
+        End Get
+    End Property
+
+    Friend ReadOnly Property CoverArtFileName() As String
+        Get
+            Return GetResourceManager().GetString("CoverArtFileName", resourceCulture)
+        End Get
+    End Property
+
+    Friend ReadOnly Property FirmwareUnknownItem() As String
+        Get
+            Return GetResourceManager().GetString("FirmwareUnknownItem", resourceCulture)
+        End Get
+    End Property
 End Module
+End Namespace

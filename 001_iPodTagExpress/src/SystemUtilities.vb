@@ -854,4 +854,22 @@ NotInheritable Friend Class SystemUtilities
     End Function
 
 
+    ''' <summary>
+    ''' A numeric ID3v1 genre such as "17" or "(17)" becomes its name; any other text is returned as it is.
+    ''' </summary>
+    Public Function ResolveGenre(genre As String) As String
+        Dim genreNumber As Byte
+        If Byte.TryParse(genre.Trim("("c, ")"c), genreNumber) Then Return TagLib.Genres.IndexToAudio(genreNumber)
+        Return genre
+    End Function
+
+    ''' <summary>
+    ''' Repaints every open window so that status texts changed elsewhere show at once.
+    ''' </summary>
+    Public Sub RefreshStatus()
+        For Each openForm As Form In Application.OpenForms
+            openForm.Refresh()
+        Next
+    End Sub
+
 End Class

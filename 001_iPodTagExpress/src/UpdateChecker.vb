@@ -222,6 +222,26 @@ Module UpdateChecker
         Return False
     End Function
 
+    ''' <summary>
+    ''' Downloads the setup file named by the version file into the application data folder on its
+    ''' own thread; OnStateChange starts it when the download completes.
+    ''' </summary>
+    Private Sub StartUpdateDownload()
+        Dim sourceFolder As String = AppInfo.AppInfo.StableUpdateUrl
+        Dim localName As String = AppInfo.AppInfo.StableVersionFile
+        If _selectedChannel = 1 Then
+            sourceFolder = AppInfo.AppInfo.BetaUpdateUrl
+            localName = AppInfo.AppInfo.Version2
+        End If
+        Downloadedfile = AppState._appDataFolder & "\" & localName & StringResolver.ResolveString(-1449003401)
+        UpdateWorker = New FileDownloader(sourceFolder & webServerShortFilename, Downloadedfile)
+        UpdateWorker.AddProgressHandler(AddressOf UpdateProgress)
+        ProgressFormHolder.SetProgressForm(New _frmProgress)
+        ProgressFormHolder.GetProgressForm().Show()
+        DownloadThread = New System.Threading.Thread(AddressOf UpdateWorker.Start)
+        DownloadThread.Start()
+    End Sub
+
     Private Sub UpdateProgress(ByRef Worker As FileDownloader)
         ProgressFormHolder.GetProgressForm().Text = AppState._albumFilter & StringResolver.ResolveString(-1449006816) & Format(Worker.GetProgress(), StringResolver.ResolveString(-1449006829))
         ProgressFormHolder.GetProgressForm().ProgressIndicator.Value = CInt(Worker.GetProgress() * 100)

@@ -40,7 +40,7 @@ Public Class frmAbout
 
         '//set the version and build date
         Me.lblProductVersion.Text = StringResolver.ResolveString(-1449052039) + AppInfo.AppInfo.PRODUCT_FULL_VERSION
-        Me.lblBuildDate.Text = StringResolver.ResolveString(-1449052056) + AppInfo.AppInfo.PRODUCT_BUILD_DATE
+        Me.lblBuildDate.Text = StringResolver.ResolveString(-1449052056) + AppInfo.AppInfo.ReleaseDate
 
         '//set the licensed to details 
         If AppState._deviceName <> AppState._deviceModel Then
@@ -68,7 +68,7 @@ Public Class frmAbout
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        System.Diagnostics.Process.Start(AppInfo.AppInfo.PRODUCT_HOMEPAGE)
+        System.Diagnostics.Process.Start(AppInfo.AppInfo.WebsiteUrl)
     End Sub
 
     ''' <summary>
@@ -86,7 +86,7 @@ Public Class frmAbout
     Private Sub LinkLabelVisitCompanyPage_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelVisitCompanyPage.LinkClicked
         ' Opens PRODUCT_HOMEPAGE, not the URL in the label's Tag, so editing the Tag changes
         ' nothing.
-        System.Diagnostics.Process.Start(AppInfo.AppInfo.PRODUCT_HOMEPAGE)
+        System.Diagnostics.Process.Start(AppInfo.AppInfo.WebsiteUrl)
     End Sub
 
     Private Sub grdPnlAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelpAboutClose.Click
@@ -95,7 +95,7 @@ Public Class frmAbout
 
     Private Sub LinkLabelVisitHomePage_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelVisitHomePage.LinkClicked
         ' Also opens PRODUCT_HOMEPAGE and ignores this label's Tag.
-        System.Diagnostics.Process.Start(AppInfo.AppInfo.PRODUCT_HOMEPAGE)
+        System.Diagnostics.Process.Start(AppInfo.AppInfo.WebsiteUrl)
     End Sub
 
 End Class

@@ -29,7 +29,7 @@ Public Class frmAppRegister
         InitializeComponent()
     End Sub
     Private Sub frmDataCollection_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "Register " & AppGlobals.AppTitle
+        Me.Text = "Register " & AppGlobals._albumFilter
         Me.ActiveControl = txtFirstName
     End Sub
     ''' <summary>
@@ -65,7 +65,7 @@ Public Class frmAppRegister
     Private Sub Button_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
         With CType(sender, Control)
             .ForeColor = Color.Black
-            .BackColor = AppGlobals.HighlightColor
+            .BackColor = AppGlobals._foregroundColor
         End With
     End Sub
     Private Sub Button_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
@@ -88,12 +88,12 @@ Public Class frmAppRegister
         Me.Text() = "Connecting..."
         Application.DoEvents()
 
-        Dim myCredential As New NetworkCredential(CStr(AppGlobals.Options(4)), CStr(AppGlobals.Options(5)))
+        Dim myCredential As New NetworkCredential(CStr(AppGlobals._selectedItems(4)), CStr(AppGlobals._selectedItems(5)))
         Dim sGetKeys As String = String.Empty
         Try
             ' Clears any file left by an earlier attempt, so a failed download cannot fall through
             ' to stale licence data.
-            Kill(AppGlobals.TempPath & "Encryption.dat")
+            Kill(AppGlobals._tempFolder & "\Encryption.dat")
         Catch ex As Exception
         End Try
 
@@ -105,7 +105,7 @@ Public Class frmAppRegister
         Dim sRetryURL As String
         '***Is this a resend Activation key request
         If Len(Trim(txtKeyNumber.Text)) > 0 Then
-            sGatekeeperURL = Chr(104) & Chr(116) & Chr(116) & Chr(112) & Chr(115) & Chr(58) & Chr(47) & Chr(47) & AppGlobals.Options(2) & Chr(47) & AppGlobals.Options(3) & Trim(txtKeyNumber.Text)
+            sGatekeeperURL = Chr(104) & Chr(116) & Chr(116) & Chr(112) & Chr(115) & Chr(58) & Chr(47) & Chr(47) & AppGlobals._selectedItems(2) & Chr(47) & AppGlobals._selectedItems(3) & Trim(txtKeyNumber.Text)
             Try
                 Me.Cursor = Cursors.WaitCursor
                 Dim iConnection As WebRequest = WebRequest.Create(sGatekeeperURL)
@@ -126,7 +126,7 @@ Public Class frmAppRegister
                         iTries = iTries + 1
                         Application.DoEvents()
                         Try
-                            sRetryURL = Chr(104) & Chr(116) & Chr(116) & Chr(112) & Chr(115) & Chr(58) & Chr(47) & Chr(47) & AppGlobals.Options(2) & Chr(47)
+                            sRetryURL = Chr(104) & Chr(116) & Chr(116) & Chr(112) & Chr(115) & Chr(58) & Chr(47) & Chr(47) & AppGlobals._selectedItems(2) & Chr(47)
                             Dim iConnection2 As WebRequest = WebRequest.Create(sRetryURL)
                             iConnection2.Timeout = 10000
                             webResp = iConnection2.GetResponse()
@@ -138,11 +138,11 @@ Public Class frmAppRegister
                 End Try
                 iConnection.Abort()
                 If bValidEmail = False Then
-                    MsgBox("Connection failure to " & AppGlobals.AppTitle & ". We'll remind you the next time you attempt to use the software.")
+                    MsgBox("Connection failure to " & AppGlobals._albumFilter & ". We'll remind you the next time you attempt to use the software.")
                     ' The failure is only flagged. Nothing is written and the form stays open.
                     booLoginNotCommited = True
                     Me.Cursor = Cursors.Arrow
-                    Me.Text() = "Register " & AppGlobals.AppTitle
+                    Me.Text() = "Register " & AppGlobals._albumFilter
                     Application.DoEvents()
                     Exit Sub
                 End If
@@ -154,12 +154,12 @@ Public Class frmAppRegister
                 While iKeyError < 10
                     Try
                         iClient.Credentials = myCredential
-                        iClient.DownloadFile(sGatekeeperURL, AppGlobals.TempPath & "Encryption.dat")
+                        iClient.DownloadFile(sGatekeeperURL, AppGlobals._tempFolder & "\Encryption.dat")
                         ' The second response is saved to a temporary file and deleted at once. A
                         ' failed delete is ignored.
-                        iClient.DownloadFile(sGatekeeperURL & "&x=" & Chr(120), AppGlobals.TempPath & "*" & Chr(101) & Chr(103) & Chr(114) & Chr(101) & Chr(64) & Chr(120))
+                        iClient.DownloadFile(sGatekeeperURL & "&x=" & Chr(120), AppGlobals._tempFolder & "\*" & Chr(101) & Chr(103) & Chr(114) & Chr(101) & Chr(64) & Chr(120))
                         Try
-                            Kill(AppGlobals.TempPath & "*" & Chr(101) & Chr(103) & Chr(114) & Chr(101) & Chr(64) & Chr(120))
+                            Kill(AppGlobals._tempFolder & "\*" & Chr(101) & Chr(103) & Chr(114) & Chr(101) & Chr(64) & Chr(120))
                         Catch
                         End Try
                         Exit While
@@ -167,9 +167,9 @@ Public Class frmAppRegister
                         If ex.Message.ToString = "The remote server returned an error: (404) Not Found." Then
                             Me.Cursor = Cursors.Arrow
                             MsgBox("Email address could not be found.")
-                            MsgBox("Connection failure to " & AppGlobals.AppTitle & ". Hit the " & Chr(92) & "Help" & Chr(92) & "Contact Support Tab to send us a support request that includes a copy of the error log. We'll take a look at it and provide instructions to help you resolve your issue as quickly as possible. " & AppConfig.AppInfo.sAppTitles)
+                            MsgBox("Connection failure to " & AppGlobals._albumFilter & ". Hit the " & Chr(92) & "Help" & Chr(92) & "Contact Support Tab to send us a support request that includes a copy of the error log. We'll take a look at it and provide instructions to help you resolve your issue as quickly as possible. " & AppGlobals._albumFilter)
                             Me.Cursor = Cursors.Arrow
-                            Me.Text() = "Register " & AppGlobals.AppTitle
+                            Me.Text() = "Register " & AppGlobals._albumFilter
                             Application.DoEvents()
                             Exit Sub
                         End If
@@ -178,7 +178,7 @@ Public Class frmAppRegister
                 End While
                 If iKeyError > 10 Then
                     Me.Cursor = Cursors.Arrow
-                    Me.Text() = "Register " & AppGlobals.AppTitle
+                    Me.Text() = "Register " & AppGlobals._albumFilter
                     MsgBox("Unable to connect to server for unknown reason.")
                     Exit Sub
                 End If
@@ -190,13 +190,13 @@ Public Class frmAppRegister
                 Else
                     If ex.Message.ToString = "The remote server returned an error: (407) Proxy Authentication Required." Then
                         Me.Cursor = Cursors.Arrow
-                        Me.Text() = "Register " & AppGlobals.AppTitle
-                        MsgBox("Connection failure to " & AppGlobals.AppTitle & ". We'll remind you again the next time you start your software.")
+                        Me.Text() = "Register " & AppGlobals._albumFilter
+                        MsgBox("Connection failure to " & AppGlobals._albumFilter & ". We'll remind you again the next time you start your software.")
                         booLoginNotCommited = True
                         Exit Sub
                     Else
                         Me.Cursor = Cursors.Arrow
-                        Me.Text() = "Register " & AppGlobals.AppTitle
+                        Me.Text() = "Register " & AppGlobals._albumFilter
                         MsgBox(ex.Message.ToString)
                     End If
                 End If
@@ -207,26 +207,26 @@ Public Class frmAppRegister
         Dim IntFile As Integer = 1
         ' Input reads only up to the first comma or line break, so the whole ciphertext must be a
         ' single field. File number 1 must not already be open elsewhere.
-        FileOpen(IntFile, AppGlobals.TempPath & "Encryption.dat", OpenMode.Input)
+        FileOpen(IntFile, AppGlobals._tempFolder & "\Encryption.dat", OpenMode.Input)
         Input(IntFile, sEmail)
         FileClose(IntFile)
         Dim sReturn As String
         ' The key is SecretKey, plus ProgramPath up to its first Chr(44), plus Chr(33). The
         ' registry value below uses the same key. The data file uses SecretKey alone.
-        sReturn = Crypto.Decrypt(sEmail, AppGlobals.SecretKey & Strings.Left(AppGlobals.ProgramPath, AppGlobals.ProgramPath.IndexOf(Chr(44))) & Chr(33))
+        sReturn = Crypto.Decrypt(sEmail, AppGlobals._artistFilter & Strings.Left(AppGlobals._titleFilter, AppGlobals._titleFilter.IndexOf(Chr(44))) & Chr(33))
         ' An empty result is treated as a failed decryption. End stops the whole program at once,
         ' without raising the form's closing events.
         If Len(sReturn) = 0 Then
-            MsgBox("Unable to login." & AppGlobals.AppTitle & Chr(44))
+            MsgBox("Unable to login." & AppGlobals._albumFilter & Chr(44))
             Try
-                Kill(AppGlobals.TempPath & "Encryption.dat")
+                Kill(AppGlobals._tempFolder & "\Encryption.dat")
             Catch ex As Exception
             End Try
             End
 
         End If
         Try
-            Kill(AppGlobals.TempPath & "Encryption.dat")
+            Kill(AppGlobals._tempFolder & "\Encryption.dat")
         Catch ex As Exception
         End Try
         ' The decrypted text needs at least five |-separated fields: first name, last name, email,
@@ -235,15 +235,15 @@ Public Class frmAppRegister
         Dim split As String() = sReturn.Split("|"c)
         ' Both split(3) and ProgramPath must contain Chr(44); without it, Left gets a negative
         ' length and throws.
-        If Not Strings.Left(split(3), split(3).IndexOf(Chr(44))) = Strings.Left(AppGlobals.ProgramPath, AppGlobals.ProgramPath.IndexOf(Chr(44))) Then
+        If Not Strings.Left(split(3), split(3).IndexOf(Chr(44))) = Strings.Left(AppGlobals._titleFilter, AppGlobals._titleFilter.IndexOf(Chr(44))) Then
             Me.Cursor = Cursors.Arrow
             Try
-                Kill(AppGlobals.TempPath & "GetKeys.dat")
+                Kill(AppGlobals._tempFolder & "\GetKeys.dat")
             Catch ex As Exception
             End Try
             Me.Cursor = Cursors.Arrow
-            Me.Text() = "Register " & AppGlobals.AppTitle
-            MsgBox("Unable to complete registration. Check your key number. " & AppGlobals.AppTitle & " prompts to resend it when you start the program if you delete the keynumber text in the next screen, " & AppGlobals.AppTitle & " will ask you to try again (you can always repeat the process). We're sorry about this, but it helps us keep unwanted visitors from using the software.")
+            Me.Text() = "Register " & AppGlobals._albumFilter
+            MsgBox("Unable to complete registration. Check your key number. " & AppGlobals._albumFilter & " prompts to resend it when you start the program if you delete the keynumber text in the next screen, " & AppGlobals._albumFilter & " will ask you to try again (you can always repeat the process). We're sorry about this, but it helps us keep unwanted visitors from using the software.")
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
@@ -257,10 +257,10 @@ Public Class frmAppRegister
         Else
             Me.Cursor = Cursors.Arrow
             Try
-                Kill(AppGlobals.TempPath & "GetKeys.dat")
+                Kill(AppGlobals._tempFolder & "\GetKeys.dat")
             Catch ex As Exception
             End Try
-            Me.Text() = "Register " & AppGlobals.AppTitle
+            Me.Text() = "Register " & AppGlobals._albumFilter
             MsgBox("Your registration information could not be verified. Careful not to transpose firstname, lastname and email address. We're sorry, but it helps us keep out unwanted users of the software.")
             allGood = False
         End If
@@ -270,17 +270,17 @@ Public Class frmAppRegister
             ' The data file stores the names as the user typed them, while the registry value
             ' stores the server's copies.
             Dim iWrite As String = txtFirstName.Text & "|" & txtLastName.Text & "|" & txtEmailAddress.Text & "|" & split(4) & "|" & Environment.MachineName
-            Dim idEncrypt As String = Crypto.Encrypt(iWrite, AppGlobals.SecretKey)
+            Dim idEncrypt As String = Crypto.Encrypt(iWrite, AppGlobals._artistFilter)
             Dim iFileOut As Integer
             iFileOut = 1
             ' OpenMode.Output creates the file or overwrites an existing one.
-            FileOpen(iFileOut, AppGlobals.DataFolder & Chr(100) & Chr(97) & Chr(116) & Chr(46) & Chr(100), OpenMode.Output)
+            FileOpen(iFileOut, AppGlobals._appDataFolder & "\" & Chr(100) & Chr(97) & Chr(116) & Chr(46) & Chr(100), OpenMode.Output)
             Print(iFileOut, idEncrypt)
             FileClose(iFileOut)
 
             'Write info to registry
             iWrite = split(0) & "|" & split(1) & "|" & split(2) & "|" & split(3) & "|" & Environment.MachineName
-            idEncrypt = Crypto.Encrypt(iWrite, AppGlobals.SecretKey & Strings.Left(AppGlobals.ProgramPath, AppGlobals.ProgramPath.IndexOf(Chr(44))) & Chr(33))
+            idEncrypt = Crypto.Encrypt(iWrite, AppGlobals._artistFilter & Strings.Left(AppGlobals._titleFilter, AppGlobals._titleFilter.IndexOf(Chr(44))) & Chr(33))
             Dim myReg As RegistryKey
             ' OpenSubKey returns Nothing when the key is missing, so the parent key must already
             ' exist before CreateSubKey is called.
@@ -291,21 +291,21 @@ Public Class frmAppRegister
             Me.Cursor = Cursors.Arrow
 
             ' Both flags are set before Close so that they are in place once the dialog is gone.
-            AppGlobals.IsTrial = False
+            AppGlobals._showTips = False
             Application.DoEvents()
-            AppGlobals.Registered = True
-            Me.Text() = "Register " & AppGlobals.AppTitle
+            AppGlobals._isSyncing = True
+            Me.Text() = "Register " & AppGlobals._albumFilter
 
             Me.Cursor = Cursors.Arrow
             Me.Close()
             Application.DoEvents()
         Else
             Me.Cursor = Cursors.Arrow
-            Me.Text() = "Register " & AppGlobals.AppTitle
+            Me.Text() = "Register " & AppGlobals._albumFilter
             Exit Sub
         End If
 
-        Me.Text() = "Register " & AppGlobals.AppTitle
+        Me.Text() = "Register " & AppGlobals._albumFilter
         Me.Cursor = Cursors.Arrow
     End Sub
     ''' <summary>

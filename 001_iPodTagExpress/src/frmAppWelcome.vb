@@ -245,7 +245,7 @@ Searching!")
     '... Jumps to ipodTag Express homepage
     Private Sub btnRegistrationLearnMore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegistrationLearnMore.Click
         ' Process.Start opens the address with the system's default handler.
-        System.Diagnostics.Process.Start(Global.AppInfo.AppInfo.IpodTagExpressHomePage & "/products")
+        System.Diagnostics.Process.Start(Global.AppInfo.AppInfo.WebsiteUrl & "/products")
     End Sub
 
 

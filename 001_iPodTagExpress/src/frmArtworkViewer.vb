@@ -17,11 +17,18 @@ Public Class frmArtworkViewer
     ''' state.
     ''' </summary>
     Private Sub frmArtworkViewer_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        frmMain.ShowMediumArtwork.Checked = False 'Untoggle the menu item (Picture Viewer)
-        frmMain.ysArtwork = False 'Set the  flag
+        frmMain.GetShowArtworkButton().Checked = False 'Untoggle the menu item (Picture Viewer)
+        frmMain.IsAutoSync = False 'Set the  flag
         Me.Hide()
         e.Cancel = True
     End Sub
+
+    ''' <summary>
+    ''' The picture box that shows the artwork, for the main form to fill or clear.
+    ''' </summary>
+    Friend Function GetArtworkPictureBox() As PictureBox
+        Return PictureBox1
+    End Function
 
     Private Sub PictureBox1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         If Me.booArtworkIsMagnified = True Then ' if photobox control is magnified
@@ -60,7 +67,7 @@ Public Class frmArtworkViewer
         Dim l_img As System.Drawing.Imaging.ImageFormat = Nothing
 
         'Decide on the format for saving the image (if no extension is given use jpg, default).
-        Dim l_as_fileExtension As String = SharedState.SharedInstance.df_getFileExtension(Me.SaveFileDialog1.FileName)
+        Dim l_as_fileExtension As String = SharedState.SharedInstance.GetTrailingSegment(Me.SaveFileDialog1.FileName)
         ' Any unmatched extension falls back to JPEG, but the chosen file name is kept unchanged.
         If l_as_fileExtension = "jpg" Then
             l_img = System.Drawing.Imaging.ImageFormat.Jpeg

@@ -13,7 +13,7 @@ Public Class frmChangeLog
             Me.Text = AppState._albumFilter & " - Revision History"
             btnContinue.Text = "Close"
         Else
-            Me.Text = AppState._albumFilter & " - What's New in " & AppInfo.AppInfo.gs_Version
+            Me.Text = AppState._albumFilter & " - What's New in " & AppInfo.AppInfo.PRODUCT_VERSION
             btnContinue.Text = "Close && Update Log"
         End If
         ControlHelpers.HookHoverEffects(Me, AppState._autoSave)

@@ -101,8 +101,8 @@ Public Class frmCustomStringReplace
 #End Region
 #Region "Saved window settings"
     Private Sub REMEMBER_CUSTOM_FORM_SIZE_AND_POSITION()
-        Dim intTop As Integer = tsDB.CustomStringReplaceTop.Read(Nothing)
-        Dim intLeft As Integer = tsDB.CustomStringReplaceLeft.Read(Nothing)
+        Dim intTop As Integer = My.Forms.frmMainForm.FilterSlotButton68.GetValue(Nothing)
+        Dim intLeft As Integer = My.Forms.frmMainForm.FilterSlotButton69.GetValue(Nothing)
 
         ' A saved 0,0 counts as never saved, so a window really left at the top-left corner is
         ' centred on the next use.
@@ -116,18 +116,18 @@ Public Class frmCustomStringReplace
 
         ' On first use only artist is ticked. The file name box is never saved, so it starts
         ' unticked each time.
-        chkReplaceInArtist.Checked = tsDB.CustomStringReplaceInArtist.Read(True)
-        chkReplaceInAlbum.Checked = tsDB.CustomStringReplaceInAlbum.Read(False)
-        chkReplaceInTitle.Checked = tsDB.CustomStringReplaceInTitle.Read(False)
+        chkReplaceInArtist.Checked = My.Forms.frmMainForm.FilterSlotButton70.GetValue(True)
+        chkReplaceInAlbum.Checked = My.Forms.frmMainForm.FilterSlotButton71.GetValue(False)
+        chkReplaceInTitle.Checked = My.Forms.frmMainForm.FilterSlotButton72.GetValue(False)
     End Sub
 
     Private Sub REMEMBER_CUSTOM_FORM_SIZE_AND_POSITION_default()
-        tsDB.CustomStringReplaceTop.Write(Me.Top, True)
-        tsDB.CustomStringReplaceLeft.Write(Me.Left, True)
+        My.Forms.frmMainForm.FilterSlotButton68.SetValue(Me.Top, True)
+        My.Forms.frmMainForm.FilterSlotButton69.SetValue(Me.Left, True)
 
-        tsDB.CustomStringReplaceInArtist.Write(chkReplaceInArtist.Checked, True)
-        tsDB.CustomStringReplaceInAlbum.Write(chkReplaceInAlbum.Checked, True)
-        tsDB.CustomStringReplaceInTitle.Write(chkReplaceInTitle.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton70.SetValue(chkReplaceInArtist.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton71.SetValue(chkReplaceInAlbum.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton72.SetValue(chkReplaceInTitle.Checked, True)
     End Sub
 #End Region
     Private Sub btnPasteReplacementValue_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReplaceWithPaste.Click

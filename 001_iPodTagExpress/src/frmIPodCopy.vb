@@ -64,7 +64,7 @@ Public Class frmIPodCopy
     Public Function ConfirmCancel(ByVal strConfirmCancelText As String) As Boolean
 
         'prompt to make sure that the user intends to cancel the operation
-        Dim dlgConfirmation As DialogResult = CType(MsgBox(strConfirmCancelText, MsgBoxStyle.YesNo, frmBrandName), DialogResult)
+        Dim dlgConfirmation As DialogResult = CType(MsgBox(strConfirmCancelText, MsgBoxStyle.YesNo, AppState._albumFilter), DialogResult)
 
         If dlgConfirmation = DialogResult.Yes Then
             Return True

@@ -299,7 +299,7 @@ Partial Public Class frmMainForm
         values(Me.GetColumn15().Index) = String.Empty & track.Album
         values(Me.GetColumn16().Index) = track.TrackNumber
         values(Me.GetColumn17().Index) = String.Empty & track.Title
-        values(Me.GetColumn18().Index) = String.Empty & SharedState.ColumnHelper.Time(CInt(track.Length.Seconds), StringResolver.ResolveString(-1449020137))
+        values(Me.GetColumn18().Index) = String.Empty & SharedState.SharedInstance.FormatSecondsAsTime(CInt(track.Length.Seconds), StringResolver.ResolveString(-1449020137))
         values(Me.GetColumn19().Index) = track.Year
         values(Me.GetColumn20().Index) = String.Empty & track.Genre
         Try : values(Me.GetColumn22().Index) = String.Empty : Catch ex As Exception : MsgBox(StringResolver.ResolveString(-1449019718) & ex.Message) : End Try
@@ -349,7 +349,7 @@ Partial Public Class frmMainForm
 
         values(Me.GetColumn21().Index) = String.Empty
         If track.Artwork.Count > 0 Then values(Me.GetColumn21().Index) = StringResolver.ResolveString(-1449035610)
-        SharedState.ColumnHelper.AddMediaToListView(False, Me.GetSecondaryView(), values, Color.Black, -1, Nothing)
+        SharedState.SharedInstance.AddListViewRow(False, Me.GetSecondaryView(), values, Color.Black, -1, Nothing)
 
         ' Parity counts every row in the view, headers included, so the banding shifts after an
         ' odd number of rows.
@@ -390,7 +390,7 @@ Partial Public Class frmMainForm
                 ' AddTrackRow puts in Column10 for tracks and not for headers. The state column
                 ' must hold the value tested here. A successful write changes it, so the row is
                 ' not written again on the next call unless it is set back.
-                If s.SubItems(SharedState.ColumnHelper.WhatColumn(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043166))).Text = StringResolver.ResolveString(-1449045042) AndAlso s.SubItems(SharedState.ColumnHelper.WhatColumn(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043718))).Text = StringResolver.ResolveString(-1449022119) Then
+                If s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043166))).Text = StringResolver.ResolveString(-1449045042) AndAlso s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043718))).Text = StringResolver.ResolveString(-1449022119) Then
 
                     Try
 
@@ -398,21 +398,21 @@ Partial Public Class frmMainForm
 
                         ' Each field is compared trimmed and assigned only when it differs, so
                         ' untouched fields are not rewritten.
-                        If Not Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043763))).Text) = Trim(t.Artist) Then t.Artist = Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043763))).Text)
+                        If Not Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043763))).Text) = Trim(t.Artist) Then t.Artist = Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043763))).Text)
                         ' Album and year are written only when the list cell isn't blank, so
                         ' clearing them leaves the player's value. Artist, title and genre are
                         ' written even when blank. A blank or non-numeric track number or year
                         ' makes the conversion throw, and the row is logged instead.
-                        If Not s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043784))).Text = String.Empty Then If Not Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043784))).Text) = Trim(t.Album) Then t.Album = Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043784))).Text)
-                        If Not Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043901))).Text) = String.Empty Then If Not Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043901))).Text) = Trim(CStr(t.Year)) Then t.Year = CInt(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043901))).Text)
-                        If Not Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043818))).Text) = Trim(CStr(t.TrackNumber)) Then t.TrackNumber = CUInt(Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043818))).Text))
-                        If Not Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043831))).Text) = Trim(t.Title) Then t.Title = Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043831))).Text)
+                        If Not s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043784))).Text = String.Empty Then If Not Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043784))).Text) = Trim(t.Album) Then t.Album = Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043784))).Text)
+                        If Not Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043901))).Text) = String.Empty Then If Not Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043901))).Text) = Trim(CStr(t.Year)) Then t.Year = CInt(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043901))).Text)
+                        If Not Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043818))).Text) = Trim(CStr(t.TrackNumber)) Then t.TrackNumber = CUInt(Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043818))).Text))
+                        If Not Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043831))).Text) = Trim(t.Title) Then t.Title = Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043831))).Text)
 
-                        If Not Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043920))).Text) = Trim(t.Genre) Then t.Genre = Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043920))).Text)
+                        If Not Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043920))).Text) = Trim(t.Genre) Then t.Genre = Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043920))).Text)
 
                         If Not s.Tag Is Nothing Then t.RewriteTagsOnSave(s.Tag)
 
-                        s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043718))).Text = StringResolver.ResolveString(-1449020821)
+                        s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043718))).Text = StringResolver.ResolveString(-1449020821)
 
                         _lastSortColumn += 1
 
@@ -422,8 +422,8 @@ Partial Public Class frmMainForm
 
                     Catch ex As Exception
 
-                        Dim Artist As String = Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043763))).Text)
-                        Dim Title As String = Trim(s.SubItems(SharedState.ColumnHelper.WhatColumn(lviItems, StringResolver.ResolveString(-1449043831))).Text)
+                        Dim Artist As String = Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043763))).Text)
+                        Dim Title As String = Trim(s.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(lviItems, StringResolver.ResolveString(-1449043831))).Text)
                         Print(Filei, StringResolver.ResolveString(-1449020313) & Artist & StringResolver.ResolveString(-1449020262) & Title & StringResolver.ResolveString(-1449019732) & ex.Message.ToString & StringResolver.ResolveString(-1449063339))
 
 
@@ -444,7 +444,7 @@ Partial Public Class frmMainForm
 
                 Dim result As DialogResult = MsgBox(StringResolver.ResolveString(-1449020833), MsgBoxStyle.YesNo, StringResolver.ResolveString(-1449019539))
 
-                If result = Windows.Forms.DialogResult.Yes Then SharedState.ColumnHelper.OpenFile(Global.AppState._logFolder & StringResolver.ResolveString(-1449020766))
+                If result = Windows.Forms.DialogResult.Yes Then SharedState.SharedInstance.OpenInExplorer(Global.AppState._logFolder & StringResolver.ResolveString(-1449020766), False)
 
             End If
 

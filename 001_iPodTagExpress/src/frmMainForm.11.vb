@@ -95,7 +95,7 @@ Partial Public Class frmMainForm
         Dim i As Integer = 0
         Dim booIsSpecial As Boolean = False
 
-        If strPlayListName <> String.Empty Then GetPanelView03().MakeCtrlTabBtnMatch(strPlayListName)
+        If strPlayListName <> String.Empty Then GetPanelView03().SetText(strPlayListName)
         For x As Integer = 1 To DeviceState.GetIPod().Playlists.Count - 1
             If DeviceState.GetIPod().Playlists(x).Name = strPlayListName Then
                 i = x
@@ -123,7 +123,7 @@ Partial Public Class frmMainForm
             itmTitleItem.SubItems.Add(DeviceState.GetIPod().Playlists(i)(intCounter).Id)
             itmTitleItem.SubItems.Add(DeviceState.GetIPod().Playlists(i)(intCounter).Artist)
             itmTitleItem.SubItems.Add(DeviceState.GetIPod().Playlists(i)(intCounter).Title)
-            Dim strLength As String = String.Empty & SharedState.ColumnHelper.FormatTime(CInt(DeviceState.GetIPod().Playlists(i)(intCounter).Length.Seconds), StringResolver.ResolveString(-1449020137))
+            Dim strLength As String = String.Empty & SharedState.SharedInstance.FormatSecondsAsTime(CInt(DeviceState.GetIPod().Playlists(i)(intCounter).Length.Seconds), StringResolver.ResolveString(-1449020137))
             itmTitleItem.SubItems.Add(strLength)
             itmTitleItem.SubItems.Add(DeviceState.GetIPod().Playlists(i)(intCounter).TrackNumber.ToString)
             itmTitleItem.SubItems.Add(DeviceState.GetIPod().Playlists(i)(intCounter).Album)
@@ -140,7 +140,7 @@ Partial Public Class frmMainForm
             GetButton07().Visible = True
             GetCheckBox01().Visible = True
             GetButton06().Visible = True
-            GetButton04().Visible = False
+            ToolStripPlaylistButton.Visible = False
             GetButtonTwo().Visible = False
             GetMenuItem232().Visible = False
             GetMenuItem222().Visible = False
@@ -156,13 +156,13 @@ Partial Public Class frmMainForm
                 GetButton07().Visible = True
                 GetCheckBox01().Visible = True
                 GetButton06().Visible = True
-                GetButton04().Visible = True
+                ToolStripPlaylistButton.Visible = True
                 GetButtonTwo().Visible = True
             Else
                 GetButton07().Visible = False
                 GetCheckBox01().Visible = False
                 GetButton06().Visible = False
-                GetButton04().Visible = False
+                ToolStripPlaylistButton.Visible = False
                 GetButtonTwo().Visible = False
             End If
 
@@ -220,7 +220,7 @@ Partial Public Class frmMainForm
         For Each lstItem As ListViewItem In GetSecondaryView().SelectedItems
             ' The DBId column is found by header text, so the columns can be reordered, but the
             ' cell must hold a number or CLng throws.
-            Dim lngDBId As Long = CLng(lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetSecondaryView(), StringResolver.ResolveString(-1449043964))).Text)
+            Dim lngDBId As Long = CLng(lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043964))).Text)
             Dim tTrack As SharePodLib.Parsers.iTunesDB.Track
             tTrack = Nothing
             tTrack = DeviceState.GetIPod().Tracks.FindByDBId(lngDBId)
@@ -269,7 +269,7 @@ Partial Public Class frmMainForm
         End If
 
         For Each lstItem As ListViewItem In GetPrimaryView().SelectedItems
-            Dim lngDBId As Long = CLng(lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetPrimaryView(), StringResolver.ResolveString(-1449035779))).Text)
+            Dim lngDBId As Long = CLng(lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetPrimaryView(), StringResolver.ResolveString(-1449035779))).Text)
             Dim tTrack As SharePodLib.Parsers.iTunesDB.Track
             tTrack = Nothing
             tTrack = DeviceState.GetIPod().Tracks.FindByDBId(lngDBId)
@@ -296,16 +296,16 @@ Partial Public Class frmMainForm
 
         For Each lstItem As ListViewItem In GetSecondaryView().Items
             Dim itmNewItem As New ListViewItem
-            itmNewItem.Text = String.Empty & lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetSecondaryView(), StringResolver.ResolveString(-1449043964))).Text
-            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetSecondaryView(), StringResolver.ResolveString(-1449043922))).Text)
-            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetSecondaryView(), StringResolver.ResolveString(-1449043763))).Text)
-            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text)
-            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetSecondaryView(), StringResolver.ResolveString(-1449043883))).Text)
-            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text)
-            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text)
+            itmNewItem.Text = String.Empty & lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043964))).Text
+            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043922))).Text)
+            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043763))).Text)
+            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text)
+            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043883))).Text)
+            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text)
+            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text)
             ' Year is prefixed with 0, so an empty cell becomes "0" and "2001" becomes "02001".
-            itmNewItem.SubItems.Add(0 & lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetSecondaryView(), StringResolver.ResolveString(-1449043901))).Text)
-            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetSecondaryView(), StringResolver.ResolveString(-1449043920))).Text)
+            itmNewItem.SubItems.Add(0 & lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043901))).Text)
+            itmNewItem.SubItems.Add(String.Empty & lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043920))).Text)
 
             GetPrimaryView().Items.Add(itmNewItem)
             intCounter += 1
@@ -321,7 +321,7 @@ Partial Public Class frmMainForm
         GetButton07().Visible = True
         GetCheckBox01().Visible = True
         GetButton06().Visible = True
-        GetButton04().Visible = True
+        ToolStripPlaylistButton.Visible = True
         GetButtonTwo().Visible = True
         ShowPlaylistSize()
     End Sub
@@ -352,7 +352,7 @@ Partial Public Class frmMainForm
             GetButton07().Visible = False
             GetCheckBox01().Visible = False
             GetButton06().Visible = False
-            GetButton04().Visible = False
+            ToolStripPlaylistButton.Visible = False
         End If
         ShowPlaylistSize()
     End Sub
@@ -396,7 +396,7 @@ Partial Public Class frmMainForm
 
         'Add all the tracks to the play list
         For Each lstItem As ListViewItem In GetPrimaryView().Items
-            Dim lngDBId As Long = CLng(lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetPrimaryView(), StringResolver.ResolveString(-1449035779))).Text)
+            Dim lngDBId As Long = CLng(lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetPrimaryView(), StringResolver.ResolveString(-1449035779))).Text)
             Dim tTrack As SharePodLib.Parsers.iTunesDB.Track = Nothing
             tTrack = DeviceState.GetIPod().Tracks.FindByDBId(lngDBId)
             If Not tTrack Is Nothing Then
@@ -483,18 +483,18 @@ Partial Public Class frmMainForm
             ' stored back into the cache.
             If Len(LastFolderPathCache) = 2 Then LastFolderPathCache = LastFolderPathCache & StringResolver.ResolveString(-1449065364)
             If Not System.IO.Directory.Exists(LastFolderPathCache) Then
-                dlgFolderBrowser.SelectFolder(StringResolver.ResolveString(-1449021557))
+                dlgFolderBrowser.InitialFolder(StringResolver.ResolveString(-1449021557))
             Else
-                dlgFolderBrowser.SelectFolder(LastFolderPathCache)
+                dlgFolderBrowser.InitialFolder(LastFolderPathCache)
             End If
         Else
-            dlgFolderBrowser.SelectFolder(StringResolver.ResolveString(-1449021557))
+            dlgFolderBrowser.InitialFolder(StringResolver.ResolveString(-1449021557))
         End If
-        dlgFolderBrowser.SetCaption(StringResolver.ResolveString(-1449020658))
-        Dim DR As DialogResult = dlgFolderBrowser.ShowDialog()
+        dlgFolderBrowser.SetDescription(StringResolver.ResolveString(-1449020658))
+        Dim DR As DialogResult = dlgFolderBrowser.ShowFolderDialog()
         ' Cancelling leaves the cache unchanged and exports nothing.
         If DR = DialogResult.OK Then
-            LastFolderPathCache = dlgFolderBrowser.GetSelectedFolder
+            LastFolderPathCache = dlgFolderBrowser.SelectedFolder
         Else
             Exit Sub
         End If
@@ -502,13 +502,13 @@ Partial Public Class frmMainForm
         If booCurrentPlaylist = True Then
 
             For Each lstItem As ListViewItem In GetPrimaryView().Items
-                Dim lngDBId As Long = CLng(lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetPrimaryView(), StringResolver.ResolveString(-1449035779))).Text)
+                Dim lngDBId As Long = CLng(lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetPrimaryView(), StringResolver.ResolveString(-1449035779))).Text)
                 tracksForExportCollection.Add(lngDBId)
             Next
         Else
 
             For Each lstItem As ListViewItem In GetPrimaryView().SelectedItems
-                Dim lngDBId As Long = CLng(lstItem.SubItems(SharedState.ColumnHelper.GetColumnNumberByText(GetPrimaryView(), StringResolver.ResolveString(-1449035779))).Text)
+                Dim lngDBId As Long = CLng(lstItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetPrimaryView(), StringResolver.ResolveString(-1449035779))).Text)
                 tracksForExportCollection.Add(lngDBId)
             Next
         End If

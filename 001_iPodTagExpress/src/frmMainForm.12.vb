@@ -25,13 +25,13 @@ Partial Public Class frmMainForm
 
         If GetFileDialog01.FileNames.Length > 0 Then
             ' The cached import folder is the directory of FileName, the first file selected.
-            LastImportPathCache = SharedState.SharedInstance.GetDirectoryName(GetFileDialog01.FileName)
+            LastImportPathCache = SharedState.SharedInstance.GetPathBeforeLastSeparator(GetFileDialog01.FileName)
 
 
             For x As Integer = 1 To GetFileDialog01.FileNames.Length
                 Dim strFileName As String = GetFileDialog01.FileNames(x - 1)
 
-                Dim strExt As String = LCase(SharedState.SharedInstance.GetExtension(strFileName))
+                Dim strExt As String = LCase(SharedState.SharedInstance.GetTrailingSegment(strFileName))
 
                 colNewFilesAdded.Add(strFileName)
 
@@ -103,7 +103,7 @@ Partial Public Class frmMainForm
 
         For x = 0 To fi.GetFoundFiles().Count - 1
             strCurrentFile = CStr(fi.GetFoundFiles()(x))
-            strCurrentFolder = SharedState.SharedInstance.GetDirectoryName(strCurrentFile)
+            strCurrentFolder = SharedState.SharedInstance.GetPathBeforeLastSeparator(strCurrentFile)
 
             If strCurrentFolder <> strLastFolderWithFiles Then
                 strLastFolderWithFiles = strCurrentFolder
@@ -144,7 +144,7 @@ Partial Public Class frmMainForm
         'Go through the file copy list and add track numbers to all the filenames
 
         'Grab the starting folder
-        Dim strLastFolderScanned As String = SharedState.SharedInstance.GetFileDir(SharedState.SharedInstance.GetDirectoryName(CStr(fileCopyList(1))))
+        Dim strLastFolderScanned As String = SharedState.SharedInstance.GetTextAfterLastBackslash(SharedState.SharedInstance.GetPathBeforeLastSeparator(CStr(fileCopyList(1))))
 
         ' Colors cycle 1 to 4 per album folder, so the first folder gets 1 and five folders get 1,
         ' 2, 3, 4, 1.
@@ -156,8 +156,8 @@ Partial Public Class frmMainForm
         For x = 1 To fileCopyList.Count
             Dim strFile As String = CStr(fileCopyList.Item(x))
             'if the current album folder is different from the last folder scanned
-            If SharedState.SharedInstance.GetFileDir(SharedState.SharedInstance.GetDirectoryName(strFile)) <> strLastFolderScanned Then
-                strLastFolderScanned = SharedState.SharedInstance.GetFileDir(SharedState.SharedInstance.GetDirectoryName(strFile))
+            If SharedState.SharedInstance.GetTextAfterLastBackslash(SharedState.SharedInstance.GetPathBeforeLastSeparator(strFile)) <> strLastFolderScanned Then
+                strLastFolderScanned = SharedState.SharedInstance.GetTextAfterLastBackslash(SharedState.SharedInstance.GetPathBeforeLastSeparator(strFile))
                 intColor += 1
                 If intColor > 4 Then intColor = 1
                 Application.DoEvents()
@@ -174,7 +174,7 @@ Partial Public Class frmMainForm
             ' strArray(0) is always overwritten.
             Dim intFolderFoundCount As Integer = 0
             'While the current file folder is the same as the album folder add the filename to the string array
-            Do While x + intFolderFoundCount <= fileCopyList.Count AndAlso strLastFolderScanned = SharedState.SharedInstance.GetFileDir(SharedState.SharedInstance.GetDirectoryName(CStr(fileCopyList.Item(x + intFolderFoundCount))))
+            Do While x + intFolderFoundCount <= fileCopyList.Count AndAlso strLastFolderScanned = SharedState.SharedInstance.GetTextAfterLastBackslash(SharedState.SharedInstance.GetPathBeforeLastSeparator(CStr(fileCopyList.Item(x + intFolderFoundCount))))
                 strFile = CStr(fileCopyList.Item(x + intFolderFoundCount))
                 Dim strTrack As String = String.Empty
                 'get the track number from the tag
@@ -193,7 +193,7 @@ Partial Public Class frmMainForm
                 ' Two-digit padding makes the text sort follow numeric order up to 99, e.g. "03"
                 ' before "10". A zero track, including one left by an unreadable tag, gives an
                 ' empty prefix.
-                If intTrack > 0 Then strTrack = SharedState.SharedInstance.FormatNumberAddZero(intTrack.ToString, 2) Else strTrack = String.Empty
+                If intTrack > 0 Then strTrack = SharedState.SharedInstance.LeftPad(intTrack.ToString, 2) Else strTrack = String.Empty
                 ReDim Preserve strArray(intFolderFoundCount)
                 strArray(intFolderFoundCount) = strTrack & StringResolver.ResolveString(-1449049938) & strFile
                 intFolderFoundCount += 1
@@ -312,12 +312,12 @@ Partial Public Class frmMainForm
                 ' Track IDs come from the column whose header matches the resolved name, and CLng
                 ' throws if a cell there is not numeric. With booWholeList every row is taken,
                 ' selected or not.
-                Dim IDLoop As Long = CLng(lvi.SubItems(SharedState.SharedInstance.GetColIndex(GetSecondaryView, StringResolver.ResolveString(-1449043964))).Text)
+                Dim IDLoop As Long = CLng(lvi.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView, StringResolver.ResolveString(-1449043964))).Text)
                 trackList.Add(IDLoop)
             Next
         Else
             For Each lvi As ListViewItem In GetSecondaryView.SelectedItems
-                Dim IDLoop As Long = CLng(lvi.SubItems(SharedState.SharedInstance.GetColIndex(GetSecondaryView, StringResolver.ResolveString(-1449043964))).Text)
+                Dim IDLoop As Long = CLng(lvi.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView, StringResolver.ResolveString(-1449043964))).Text)
                 trackList.Add(IDLoop)
             Next
         End If
@@ -354,12 +354,12 @@ Partial Public Class frmMainForm
         Dim trackList As New Collection
         If booWholeList Then
             For Each lvi As ListViewItem In GetSecondaryView.Items
-                Dim IDLoop As Long = CLng(lvi.SubItems(SharedState.SharedInstance.GetColIndex(GetSecondaryView, StringResolver.ResolveString(-1449043964))).Text)
+                Dim IDLoop As Long = CLng(lvi.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView, StringResolver.ResolveString(-1449043964))).Text)
                 trackList.Add(IDLoop)
             Next
         Else
             For Each lvi As ListViewItem In GetSecondaryView.SelectedItems
-                Dim IDLoop As Long = CLng(lvi.SubItems(SharedState.SharedInstance.GetColIndex(GetSecondaryView, StringResolver.ResolveString(-1449043964))).Text)
+                Dim IDLoop As Long = CLng(lvi.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView, StringResolver.ResolveString(-1449043964))).Text)
                 trackList.Add(IDLoop)
             Next
         End If
@@ -565,7 +565,7 @@ Partial Public Class frmMainForm
             GetInfoView01.Width = GetPictureBox01.Left - 8 - GetInfoView01.Left
         End If
 
-        GetInfoView01.SetPercentUsed(CSng(intPercentUsed))
+        GetInfoView01.SetProgress(CSng(intPercentUsed))
 
     End Sub
 
@@ -599,9 +599,9 @@ Partial Public Class frmMainForm
 
             Dim lngTotalPlayTime As Long = 0
             For Each lvi As ListViewItem In GetPrimaryView.Items
-                lngTotalPlayTime += SharedState.SharedInstance.ConvertTimeToSeconds(lvi.SubItems(ColTrackLength.Index).Text)
+                lngTotalPlayTime += SharedState.SharedInstance.ParseTimeToSeconds(lvi.SubItems(ColTrackLength.Index).Text)
             Next
-            GetLabelOne.Text = StringResolver.ResolveString(-1449017734) & SharedState.SharedInstance.ConvertSecondsToDurationString(CInt(lngTotalPlayTime), StringResolver.ResolveString(-1449020137))
+            GetLabelOne.Text = StringResolver.ResolveString(-1449017734) & SharedState.SharedInstance.FormatSecondsAsTime(CInt(lngTotalPlayTime), StringResolver.ResolveString(-1449020137))
             GetLabelOne.Visible = True
         Catch ex As Exception
 
@@ -678,7 +678,7 @@ Partial Public Class frmMainForm
         ClearCurrentPlayList()
         ' The total is recomputed after clearing, from whatever rows remain in the primary view.
         ShowPlaylistSize()
-        GetPanelView03.SetControlText(String.Empty)
+        GetPanelView03.SetText(String.Empty)
 
         GetButton07.Visible = False
         GetCheckBox01.Visible = False
@@ -700,7 +700,7 @@ Partial Public Class frmMainForm
         frmOverride.strTagType = StringResolver.ResolveString(-1449058162)
         ' The old value is read from the first selected row only, while the new value is applied
         ' to every selected row.
-        frmOverride.strOldTagValue = GetSecondaryView.SelectedItems.Item(0).SubItems(SharedState.SharedInstance.GetColIndex(GetSecondaryView, StringResolver.ResolveString(-1449043763))).Text
+        frmOverride.strOldTagValue = GetSecondaryView.SelectedItems.Item(0).SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView, StringResolver.ResolveString(-1449043763))).Text
         frmOverride.ShowDialog()
 
         If frmOverride.booActionSave Then

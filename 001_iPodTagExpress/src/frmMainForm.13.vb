@@ -30,7 +30,7 @@ Partial Public Class frmMainForm
         ofrmOverRideTags.strTagType = StringResolver.ResolveString(-1449058189)
         ' Only the first selected item's value prefills the dialog, even when the other selected
         ' items hold different values.
-        ofrmOverRideTags.strOldTagValue = Me.GetSecondaryView().SelectedItems.Item(0).SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text
+        ofrmOverRideTags.strOldTagValue = Me.GetSecondaryView().SelectedItems.Item(0).SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text
 
         ' show the form
         ofrmOverRideTags.ShowDialog()
@@ -63,7 +63,7 @@ Partial Public Class frmMainForm
         Dim ofrmOverRideTrackNumber As New frmOverRideTrackNumber
 
         ' pass the track number of the first selected item into the form
-        ofrmOverRideTrackNumber.strNewTrackNumverValue = Me.GetSecondaryView().SelectedItems.Item(0).SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text
+        ofrmOverRideTrackNumber.strNewTrackNumverValue = Me.GetSecondaryView().SelectedItems.Item(0).SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text
 
         ' show the form
         ofrmOverRideTrackNumber.ShowDialog()
@@ -95,7 +95,7 @@ Partial Public Class frmMainForm
         Dim ofrmOverRideYear As New frmOverRideYear
 
         ' pass the year of the first selected item into the form
-        ofrmOverRideYear.strOldYearValue = Me.GetSecondaryView().SelectedItems.Item(0).SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043901))).Text
+        ofrmOverRideYear.strOldYearValue = Me.GetSecondaryView().SelectedItems.Item(0).SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043901))).Text
 
         ' show the form
         ofrmOverRideYear.ShowDialog()
@@ -128,7 +128,7 @@ Partial Public Class frmMainForm
 
         ' pass the tag type and the value of the first selected item into the form
         ofrmOverRideTags.strTagType = StringResolver.ResolveString(-1449062998)
-        ofrmOverRideTags.strOldTagValue = Me.GetSecondaryView().SelectedItems.Item(0).SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text
+        ofrmOverRideTags.strOldTagValue = Me.GetSecondaryView().SelectedItems.Item(0).SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text
 
         ' show the form
         ofrmOverRideTags.ShowDialog()
@@ -160,7 +160,7 @@ Partial Public Class frmMainForm
         Dim ofrmOverRideGenre As New frmOverRideGenre
 
         ' pass the genre of the first selected item into the form
-        ofrmOverRideGenre.strOldTagValue = Me.GetSecondaryView().SelectedItems.Item(0).SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043920))).Text
+        ofrmOverRideGenre.strOldTagValue = Me.GetSecondaryView().SelectedItems.Item(0).SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043920))).Text
 
         ' show the form
         ofrmOverRideGenre.ShowDialog()
@@ -192,7 +192,7 @@ Partial Public Class frmMainForm
         For Each itemSelectedItem As ListViewItem In ListView.SelectedItems
 
             ' only update the track if its status is updated
-            If itemSelectedItem.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043166))).Text = StringResolver.ResolveString(-1449045042) Then
+            If itemSelectedItem.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043166))).Text = StringResolver.ResolveString(-1449045042) Then
                 ' An empty array skips the item completely: nothing is pushed for undo, nothing is
                 ' counted and the date stays unchanged. Only element 0 is ever read.
                 If NewTagValues.Length > 0 Then
@@ -210,20 +210,20 @@ Partial Public Class frmMainForm
                             ' key must match the column that caller used to prefill the dialog. If
                             ' TagName matches no Case, the item is still pushed for undo, counted
                             ' and re-dated, but no tag column changes.
-                            itemSelectedItem.SubItems.Item(SharedState.SharedInstance.lc(ListView, StringResolver.ResolveString(-1449043763))).Text = Trim$(NewTagValues(0))
+                            itemSelectedItem.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(ListView, StringResolver.ResolveString(-1449043763))).Text = Trim$(NewTagValues(0))
                         Case StringResolver.ResolveString(-1449058189)
-                            itemSelectedItem.SubItems.Item(SharedState.SharedInstance.lc(ListView, StringResolver.ResolveString(-1449043784))).Text = Trim$(NewTagValues(0))
+                            itemSelectedItem.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(ListView, StringResolver.ResolveString(-1449043784))).Text = Trim$(NewTagValues(0))
                         Case StringResolver.ResolveString(-1449017825)
-                            itemSelectedItem.SubItems.Item(SharedState.SharedInstance.lc(ListView, StringResolver.ResolveString(-1449043818))).Text = Trim$(NewTagValues(0))
+                            itemSelectedItem.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(ListView, StringResolver.ResolveString(-1449043818))).Text = Trim$(NewTagValues(0))
                         Case StringResolver.ResolveString(-1449058201)
-                            itemSelectedItem.SubItems.Item(SharedState.SharedInstance.lc(ListView, StringResolver.ResolveString(-1449043901))).Text = Trim$(NewTagValues(0))
+                            itemSelectedItem.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(ListView, StringResolver.ResolveString(-1449043901))).Text = Trim$(NewTagValues(0))
                         Case StringResolver.ResolveString(-1449062998)
-                            itemSelectedItem.SubItems.Item(SharedState.SharedInstance.lc(ListView, StringResolver.ResolveString(-1449043831))).Text = Trim$(NewTagValues(0))
+                            itemSelectedItem.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(ListView, StringResolver.ResolveString(-1449043831))).Text = Trim$(NewTagValues(0))
                         Case StringResolver.ResolveString(-1449063158)
-                            itemSelectedItem.SubItems.Item(SharedState.SharedInstance.lc(ListView, StringResolver.ResolveString(-1449043920))).Text = Trim$(NewTagValues(0))
+                            itemSelectedItem.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(ListView, StringResolver.ResolveString(-1449043920))).Text = Trim$(NewTagValues(0))
                     End Select
                     ' update the date modified to show that we've changed something
-                    itemSelectedItem.SubItems.Item(SharedState.SharedInstance.lc(ListView, StringResolver.ResolveString(-1449043718))).Text = DateModified
+                    itemSelectedItem.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(ListView, StringResolver.ResolveString(-1449043718))).Text = DateModified
                     ' indicate that changes were made and need to be saved
                     _hasChanges = True
                 End If
@@ -276,7 +276,7 @@ Partial Public Class frmMainForm
         For Each itmSelectedTrack In Me.GetSecondaryView().SelectedItems
 
             ' if the status of the track is updated
-            If itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043166))).Text = StringResolver.ResolveString(-1449045042) Then
+            If itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043166))).Text = StringResolver.ResolveString(-1449045042) Then
                 ' Keep track of how many items have been updated
                 intNumOfItemUpdated = intNumOfItemUpdated + 1
 
@@ -289,8 +289,8 @@ Partial Public Class frmMainForm
                 ' and Str$(12) gives " 12". The result is never shorter than two characters, and
                 ' PadRight(2) leaves it unchanged.
                 strNumberInString = Str$(intTrackCounter).PadRight(2)
-                itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text = strNumberInString
-                itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043718))).Text = StringResolver.ResolveString(-1449022119)
+                itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text = strNumberInString
+                itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043718))).Text = StringResolver.ResolveString(-1449022119)
 
                 ' Indicate that changes were made and need to be saved
                 _hasChanges = True
@@ -358,7 +358,7 @@ Partial Public Class frmMainForm
         For Each itmSelectedTrack In Me.GetSecondaryView().SelectedItems
 
             ' if the track's status is updated
-            If itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043166))).Text = StringResolver.ResolveString(-1449045042) Then
+            If itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043166))).Text = StringResolver.ResolveString(-1449045042) Then
 
                 ' This counts matched tracks, whether or not they already had a track number.
                 intTotalNotTrimmed = intTotalNotTrimmed + 1
@@ -367,11 +367,11 @@ Partial Public Class frmMainForm
                 ControlHelpers.PushItemCopy(stackUndo, itmSelectedTrack)
 
                 ' if the track has a track number use it, otherwise use the running counter
-                If Not itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text = String.Empty Then
+                If Not itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text = String.Empty Then
 
                     ' Val reads only the leading numeric part, so "3/12" gives 3 and text with no
                     ' leading digits gives 0.
-                    strMessageToUSer = String.Format(strTrackCounterFormat, Val(itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text)) & StringResolver.ResolveString(-1449065502)
+                    strMessageToUSer = String.Format(strTrackCounterFormat, Val(itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text)) & StringResolver.ResolveString(-1449065502)
                 Else
                     ' This counter advances only for tracks without a track number, so those
                     ' tracks get 1, 2, 3… regardless of the numbers already present. For example,
@@ -383,10 +383,10 @@ Partial Public Class frmMainForm
                 End If
                 ' The title is trimmed and then prefixed. Running this again prepends a second
                 ' number to the already numbered title.
-                itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text = strMessageToUSer & Trim$(itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text)
+                itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text = strMessageToUSer & Trim$(itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text)
 
 
-                itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043718))).Text = StringResolver.ResolveString(-1449022119)
+                itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043718))).Text = StringResolver.ResolveString(-1449022119)
 
                 ' indicate that changes were made and need to be saved
                 _hasChanges = True
@@ -454,12 +454,12 @@ Partial Public Class frmMainForm
         For Each itmSelectedTrack In Me.GetSecondaryView().SelectedItems
 
             ' if the track's status is updated
-            If itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043166))).Text = StringResolver.ResolveString(-1449045042) Then
+            If itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043166))).Text = StringResolver.ResolveString(-1449045042) Then
                 ' if a new album starts, work out the number format from the number of its tracks
-                If strAlbumName <> itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043763))).Text AndAlso strAlbumName <> itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text Then
+                If strAlbumName <> itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043763))).Text AndAlso strAlbumName <> itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text Then
 
-                    strAlbumName = itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043763))).Text
-                    strArtistName = itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text
+                    strAlbumName = itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043763))).Text
+                    strArtistName = itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text
                     intStartPoint = itmSelectedTrack.Index
 
                     ' loop through the following tracks while they have the same album and artist
@@ -468,7 +468,7 @@ Partial Public Class frmMainForm
                     ' not only the selected ones. On the first pass that row matches its own album
                     ' and artist, so the body runs at least once and a format is always set when a
                     ' group starts.
-                    Do While intStartPoint + z < Me.GetSecondaryView().Items.Count AndAlso strAlbumName = Me.GetSecondaryView().Items.Item(intStartPoint + z).SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043763))).Text AndAlso strArtistName = Me.GetSecondaryView().Items.Item(intStartPoint + z).SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text
+                    Do While intStartPoint + z < Me.GetSecondaryView().Items.Count AndAlso strAlbumName = Me.GetSecondaryView().Items.Item(intStartPoint + z).SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043763))).Text AndAlso strArtistName = Me.GetSecondaryView().Items.Item(intStartPoint + z).SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text
 
                         ' The format is chosen from z before it is incremented. After the loop it
                         ' reflects the last zero-based offset checked in the consecutive run.
@@ -490,9 +490,9 @@ Partial Public Class frmMainForm
                 ControlHelpers.PushItemCopy(stackUndo, itmSelectedTrack)
 
                 ' if the track has a track number use it, otherwise use the running counter
-                If Not itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text = String.Empty Then
+                If Not itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text = String.Empty Then
 
-                    strMessageToUSer = StringResolver.ResolveString(-1449065502) & String.Format(strColumnToCheck, Val(itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text))
+                    strMessageToUSer = StringResolver.ResolveString(-1449065502) & String.Format(strColumnToCheck, Val(itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043818))).Text))
 
 
                 Else
@@ -504,9 +504,9 @@ Partial Public Class frmMainForm
 
                 ' The number is appended first and the whole title trimmed afterwards, so any
                 ' trailing spaces produced by the suffix are removed.
-                itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text = Trim$(itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text & strMessageToUSer)
+                itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text = Trim$(itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text & strMessageToUSer)
 
-                itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.lc(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043718))).Text = StringResolver.ResolveString(-1449022119)
+                itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043718))).Text = StringResolver.ResolveString(-1449022119)
 
                 ' indicate that changes were made and need to be saved
                 _hasChanges = True

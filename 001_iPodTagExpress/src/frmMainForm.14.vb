@@ -98,16 +98,16 @@ Partial Public Class frmMainForm
 
                 With objItem
                     ' Only MP3 rows are edited. Other rows are skipped and get no undo copy.
-                    If .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "FileTypeHeader")).Text = ID3.My.Resources.ID3.Filetype_MP3 Then
+                    If .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "FileTypeHeader")).Text = ID3.My.Resources.ID3.Filetype_MP3 Then
                         intItemCount += 1
                         ' The copy is pushed before any edit so that undo restores the old values.
                         ' intItemCount counts these pushes and is passed to RebuildStacks.
                         ControlHelpers.PushItemCopy(stackUndo, objItem)
-                        strTempNewTitle = Trim$(.SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "TitleHeader")).Text)
-                        strTempNewArtist = Trim$(.SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "ArtistHeader")).Text)
-                        strTempNewAlbum = Trim$(.SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "AlbumHeader")).Text)
-                        strTempNewComment = .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "CommentHeader")).Text
-                        strTempNewGenre = .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "GenreHeader")).Text
+                        strTempNewTitle = Trim$(.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "TitleHeader")).Text)
+                        strTempNewArtist = Trim$(.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "ArtistHeader")).Text)
+                        strTempNewAlbum = Trim$(.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "AlbumHeader")).Text)
+                        strTempNewComment = .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "CommentHeader")).Text
+                        strTempNewGenre = .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "GenreHeader")).Text
 
                         Dim tempTitle As String = strTempNewTitle
                         Dim tempArtist As String = strTempNewArtist
@@ -122,33 +122,33 @@ Partial Public Class frmMainForm
                             ' match for a later rule.
                             For i = 0 To intMaxReplace
                                 If frmOptions.arrReplaceTypesEnabled(i) Then
-                                    strSearchValue = SharedState.SharedInstance.GetSearchString(frmOptions.arrReplaceTypes(i), frmOptions.arrReplaceQty(i))
+                                    strSearchValue = SharedState.SharedInstance.RepeatString(frmOptions.arrReplaceTypes(i), frmOptions.arrReplaceQty(i))
                                     tempTitle = tempTitle.Replace(strSearchValue, frmOptions.arrReplaceValues(i))
                                 End If
                             Next i
-                            .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "TitleHeader")).Text = Trim$(tempTitle)
+                            .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "TitleHeader")).Text = Trim$(tempTitle)
                         End If
                         If frmOptions.arrReplaceInEnabled(1) Then
                             For i = 0 To intMaxReplace
                                 If frmOptions.arrReplaceTypesEnabled(i) Then
-                                    strSearchValue = SharedState.SharedInstance.GetSearchString(frmOptions.arrReplaceTypes(i), frmOptions.arrReplaceQty(i))
+                                    strSearchValue = SharedState.SharedInstance.RepeatString(frmOptions.arrReplaceTypes(i), frmOptions.arrReplaceQty(i))
                                     tempArtist = tempArtist.Replace(strSearchValue, frmOptions.arrReplaceValues(i))
                                 End If
                             Next i
-                            .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "ArtistHeader")).Text = Trim$(tempArtist)
+                            .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "ArtistHeader")).Text = Trim$(tempArtist)
                         End If
                         If frmOptions.arrReplaceInEnabled(2) Then
                             For i = 0 To intMaxReplace
                                 If frmOptions.arrReplaceTypesEnabled(i) Then
-                                    strSearchValue = SharedState.SharedInstance.GetSearchString(frmOptions.arrReplaceTypes(i), frmOptions.arrReplaceQty(i))
+                                    strSearchValue = SharedState.SharedInstance.RepeatString(frmOptions.arrReplaceTypes(i), frmOptions.arrReplaceQty(i))
                                     tempAlbum = tempAlbum.Replace(strSearchValue, frmOptions.arrReplaceValues(i))
                                 End If
                             Next i
-                            .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "AlbumHeader")).Text = Trim$(tempAlbum)
+                            .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "AlbumHeader")).Text = Trim$(tempAlbum)
                         End If
                         ' The status and _hasChanges are set for every MP3 row, even when no field
                         ' was enabled. This method never clears _hasChanges.
-                        .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "StatusHeader")).Text = My.Resources.General.Item_ConvertingStatus
+                        .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "StatusHeader")).Text = My.Resources.General.Item_ConvertingStatus
                         _hasChanges = True
                     End If
                 End With
@@ -201,29 +201,29 @@ Partial Public Class frmMainForm
 
                 With objItem
 
-                    If .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "FileTypeHeader")).Text = ID3.My.Resources.ID3.Filetype_MP3 Then
+                    If .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "FileTypeHeader")).Text = ID3.My.Resources.ID3.Filetype_MP3 Then
                         intItemCount += 1
                         ControlHelpers.PushItemCopy(stackUndo, objItem)
-                        strTempSongTitle = Trim$(.SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "TitleHeader")).Text)
-                        strTempArtist = Trim$(.SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "ArtistHeader")).Text)
-                        strTempAlbum = Trim$(.SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "AlbumHeader")).Text)
-                        strTempGenre = .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "GenreHeader")).Text
-                        strTempComment = .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "CommentHeader")).Text
+                        strTempSongTitle = Trim$(.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "TitleHeader")).Text)
+                        strTempArtist = Trim$(.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "ArtistHeader")).Text)
+                        strTempAlbum = Trim$(.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "AlbumHeader")).Text)
+                        strTempGenre = .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "GenreHeader")).Text
+                        strTempComment = .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "CommentHeader")).Text
 
                         ' The artist is the marker for the title, so both must be non-empty.
                         If frmOptions.arrReplaceInEnabled(0) And strTempSongTitle.Length > 0 And strTempArtist.Length > 0 Then
                             If frmOptions.arrReplaceAlbum(0) Then strNewSongTitle = TextHelpers.TextAfterMarker(strTempSongTitle, strTempArtist)
                             If booTrimExtra Then strNewSongTitle = TextHelpers.CleanText(strNewSongTitle, False)
-                            .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "TitleHeader")).Text = Trim$(strNewSongTitle)
-                            .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "StatusHeader")).Text = My.Resources.General.Item_ConvertingStatus
+                            .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "TitleHeader")).Text = Trim$(strNewSongTitle)
+                            .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "StatusHeader")).Text = My.Resources.General.Item_ConvertingStatus
                             _hasChanges = True
                         End If
                         ' The title is the marker for the artist, so both must be non-empty.
                         If frmOptions.arrReplaceInEnabled(1) And strTempArtist.Length > 0 And strTempSongTitle.Length > 0 Then
                             If frmOptions.arrReplaceArtist(1) Then strNewArtist = TextHelpers.TextAfterMarker(strTempArtist, strTempSongTitle)
                             If booTrimExtra Then strNewArtist = TextHelpers.CleanText(strNewArtist, False)
-                            .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "ArtistHeader")).Text = Trim$(strNewArtist)
-                            .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "StatusHeader")).Text = My.Resources.General.Item_ConvertingStatus
+                            .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "ArtistHeader")).Text = Trim$(strNewArtist)
+                            .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "StatusHeader")).Text = My.Resources.General.Item_ConvertingStatus
                             _hasChanges = True
                         End If
                         ' Reset for each row so the length checks below never see the previous
@@ -263,8 +263,8 @@ Partial Public Class frmMainForm
                                 ' digits it becomes just the artist, with no delimiter.
                                 strNewAlbum = strExtraNumericInfo & IIf(Len(strExtraNumericInfo) > 0, My.Resources.General.DateDelimeter, String.Empty) & strTempArtist
                             End If
-                            .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "AlbumHeader")).Text = Trim$(strNewAlbum)
-                            .SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), "StatusHeader")).Text = My.Resources.General.Item_ConvertingStatus
+                            .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "AlbumHeader")).Text = Trim$(strNewAlbum)
+                            .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "StatusHeader")).Text = My.Resources.General.Item_ConvertingStatus
                             _hasChanges = True
                         End If
                     End If

@@ -51,7 +51,7 @@ Partial Public Class frmMainForm
             ' skipped entirely and get no undo copy, so the undo count matches only the rows that
             ' change.
             If CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                    SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043166))),
+                    SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043166))),
                     StringResolver.ResolveString(-1449051060), CallType.Get) = StringResolver.ResolveString(-1449045042) Then
 
                 intActualModifications += 1
@@ -61,20 +61,20 @@ Partial Public Class frmMainForm
                 ControlHelpers.PushItemCopy(stackUndo, objItem)
 
                 strAlbum = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                    SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043745))),
+                    SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043745))),
                     StringResolver.ResolveString(-1449051060), CallType.Get))
                 strArtist = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                    SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043200))),
+                    SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043200))),
                     StringResolver.ResolveString(-1449051060), CallType.Get))
-                strGenre = SharedState.ColumnHelper.ResolveGenre(strArtist)
+                strGenre = SharedState.SharedInstance.ResolveGenre(strArtist)
                 strTrack = Trim(CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                    SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043763))),
+                    SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043763))),
                     StringResolver.ResolveString(-1449051060), CallType.Get)))
                 strYearNew = Trim(CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                    SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043784))),
+                    SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043784))),
                     StringResolver.ResolveString(-1449051060), CallType.Get)))
                 strComment = Trim(CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                    SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043831))),
+                    SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043831))),
                     StringResolver.ResolveString(-1449051060), CallType.Get)))
 
 
@@ -84,7 +84,7 @@ Partial Public Class frmMainForm
                 If frmCustomStringReplace.arrReplaceInEnabled(0) And strTrack.Length > 0 Then
                     strTrackNew = strTrack.Replace(frmCustomStringReplace.strValueToReplace, frmCustomStringReplace.strReplaceValue)
                     CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                        SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043763))),
+                        SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043763))),
                         StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strTrackNew))
                 End If
 
@@ -93,21 +93,21 @@ Partial Public Class frmMainForm
                 If frmCustomStringReplace.arrReplaceInEnabled(1) And strYearNew.Length > 0 Then
                     strAlbumNew = strYearNew.Replace(frmCustomStringReplace.strValueToReplace, frmCustomStringReplace.strReplaceValue)
                     CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                        SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043784))),
+                        SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043784))),
                         StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strAlbumNew))
                 End If
 
                 If frmCustomStringReplace.arrReplaceInEnabled(2) And strComment.Length > 0 Then
                     strCommentNew = strComment.Replace(frmCustomStringReplace.strValueToReplace, frmCustomStringReplace.strReplaceValue)
                     CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                        SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043831))),
+                        SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043831))),
                         StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strCommentNew))
                 End If
 
                 ' Every processed row gets this fixed marker, even when no enabled field actually
                 ' changed.
                 CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                    SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043718))),
+                    SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043718))),
                     StringResolver.ResolveString(-1449051060), CallType.Let, StringResolver.ResolveString(-1449022119))
 
                 _hasChanges = True
@@ -150,7 +150,7 @@ Partial Public Class frmMainForm
 
         For Each objItem In GetSecondaryView().SelectedItems
             If CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                    SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043166))),
+                    SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043166))),
                     StringResolver.ResolveString(-1449051060), CallType.Get) = StringResolver.ResolveString(-1449045042) Then
 
                 intActualModifications += 1
@@ -160,7 +160,7 @@ Partial Public Class frmMainForm
                 ' The text is read from the same column that is written back at the end of this
                 ' block.
                 strArtist = Trim(CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                    SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043831))),
+                    SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043831))),
                     StringResolver.ResolveString(-1449051060), CallType.Get)))
                 strArtistNew = String.Empty
                 Dim intIndexCounter1 As Integer
@@ -212,10 +212,10 @@ Partial Public Class frmMainForm
                 Next intIndexCounter1
 
                 CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                    SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043831))),
+                    SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043831))),
                     StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strArtistNew))
                 CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get,
-                    SharedState.ColumnHelper.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043718))),
+                    SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043718))),
                     StringResolver.ResolveString(-1449051060), CallType.Let, StringResolver.ResolveString(-1449022119))
 
                 _hasChanges = True
@@ -409,9 +409,9 @@ Partial Public Class frmMainForm
             GetOptionsPanelOne().Visible = True
             GetLabelTwo().Visible = True
 
-            GetSearchTextBox().Visible = True
+            GetStatusLabel().Visible = True
             GetLabelTwo().Text = StringResolver.ResolveString(-1449030027)
-            GetSearchTextBox().Text = String.Empty
+            GetStatusLabel().Text = String.Empty
             Application.DoEvents()
             ' The worker is set up again for each run and started only after the UI is prepared.
             InitBackgroundWorker()

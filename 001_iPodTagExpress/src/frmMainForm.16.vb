@@ -61,8 +61,8 @@ Partial Public Class frmMainForm
 
                     If originalTrack IsNot Nothing Then
                         Dim filePath As String = CStr(originalTrack.FilePath)
-                        Dim fileName As String = SharedState.SharedInstance.GetFileNameFromPath(filePath)
-                        Dim format As String = LCase(SharedState.SharedInstance.GetFileExtFromPath(filePath))
+                        Dim fileName As String = SharedState.SharedInstance.GetTextAfterLastBackslash(filePath)
+                        Dim format As String = LCase(SharedState.SharedInstance.GetTrailingSegment(filePath))
                         Dim tempDir As String = Global.AppState._backupFolder
                         ' The copy keeps the device file name inside the backup folder. It is
                         ' deleted after the fingerprint lookup, so only one temporary copy exists
@@ -211,7 +211,7 @@ Partial Public Class frmMainForm
                         If Me.GetCheckBoxFour().Checked Then
                             ' Keeps the first four characters, so "1999-05-01" becomes "1999".
                             ' Shorter values are kept whole.
-                            Me.GetSecondaryView().Items(RowIndex).SubItems.Item(Me.GetColumn19().Index).Text = Left(bwdArgs.ZuneAlbumInfo.strReleaseDate, 4)
+                            Me.GetSecondaryView().Items(RowIndex).SubItems.Item(Me.GetColumn19().Index).Text = Strings.Left(bwdArgs.ZuneAlbumInfo.strReleaseDate, 4)
                         End If
                         If Me.GetCheckBoxFive().Checked Then
                             If Len(bwdArgs.ZuneAlbumInfo.strTrackTitle) > 0 Then
@@ -269,7 +269,7 @@ Partial Public Class frmMainForm
                                 End If
                             End If
                             If Me.GetCheckBoxFour().Checked Then
-                                Me.GetSecondaryView().Items(RowIndex).SubItems.Item(Me.GetColumn19().Index).Text = Left(bwdArgs.ZuneAlbumInfo.strReleaseDate, 4)
+                                Me.GetSecondaryView().Items(RowIndex).SubItems.Item(Me.GetColumn19().Index).Text = Strings.Left(bwdArgs.ZuneAlbumInfo.strReleaseDate, 4)
                             End If
                             If Me.GetCheckBoxFive().Checked Then
                                 If Len(bwdArgs.ZuneAlbumInfo.strTrackTitle) > 0 Then
@@ -292,9 +292,9 @@ Partial Public Class frmMainForm
                                 ' while IsAutoSync is set.
                                 If Me.GetSecondaryView().Items(RowIndex).Selected AndAlso IsAutoSync Then
                                     If Me.GetPictureBoxOne().Image IsNot Nothing Then
-                                        Me.GetArtworkPreview().GetPreviewPictureBox().Image = Me.GetPictureBoxOne().Image
+                                        Me.GetArtworkPreview().GetArtworkPictureBox().Image = Me.GetPictureBoxOne().Image
                                     Else
-                                        Me.GetArtworkPreview().GetPreviewPictureBox().Image = Nothing
+                                        Me.GetArtworkPreview().GetArtworkPictureBox().Image = Nothing
                                     End If
                                 End If
                             End If

@@ -54,7 +54,7 @@ Partial Public Class frmMainForm
             If track IsNot Nothing Then
 
                 ' iPod file extension
-                Dim iPodFileName As String = LCase(SharedState.SharedInstance.GetFileExtension(track.FilePath))
+                Dim iPodFileName As String = LCase(SharedState.SharedInstance.GetTrailingSegment(track.FilePath))
 
                 ' This extension is refused before any copy or playback.
                 If iPodFileName = StringResolver.ResolveString(-1449065360) Then
@@ -73,7 +73,7 @@ Partial Public Class frmMainForm
                 Try
                     ' The destination is the backup folder plus the cleaned "artist, separator,
                     ' title" name and the original extension.
-                    DeviceState._exporter.IPod.FileSystem.CopyFileFromDevice(iPodSharedFile, Global.AppState._backupFolder + StringResolver.ResolveString(-1449065364) + SharedState.SharedInstance.CleanFileName(newFileName) + StringResolver.ResolveString(-1449065736) + iPodFileName)
+                    DeviceState._exporter.IPod.FileSystem.CopyFileFromDevice(iPodSharedFile, Global.AppState._backupFolder + StringResolver.ResolveString(-1449065364) + SharedState.SharedInstance.SanitizeFileName(newFileName) + StringResolver.ResolveString(-1449065736) + iPodFileName)
                 Catch ex As Exception
                     GetMainStatusBar().Text = StringResolver.ResolveString(-1449015649) + Trim(track.Title)
                     Cursor = Cursors.Arrow
@@ -82,7 +82,7 @@ Partial Public Class frmMainForm
 
                 ' This must build exactly the same path as the copy above, or the player opens a
                 ' file that does not exist.
-                m_strCurrentPlayingFile = Global.AppState._backupFolder + StringResolver.ResolveString(-1449065364) + SharedState.SharedInstance.CleanFileName(newFileName) + StringResolver.ResolveString(-1449065736) + iPodFileName
+                m_strCurrentPlayingFile = Global.AppState._backupFolder + StringResolver.ResolveString(-1449065364) + SharedState.SharedInstance.SanitizeFileName(newFileName) + StringResolver.ResolveString(-1449065736) + iPodFileName
                 Dim ap As New AudioPlayer
                 ap.m_strFileName = m_strCurrentPlayingFile
                 ap.Show()
@@ -270,7 +270,7 @@ Partial Public Class frmMainForm
 
             ' Only this extension gets explicit ID3v1 and ID3v2 handling. For other files both
             ' stay Nothing and only the generic tag is written.
-            If LCase(SharedState.SharedInstance.GetFileExtension(filePath)) = StringResolver.ResolveString(-1449065334) Then
+            If LCase(SharedState.SharedInstance.GetTrailingSegment(filePath)) = StringResolver.ResolveString(-1449065334) Then
 
                 ' set tags for this file
                 id3v1Tag = CType(tagFile.GetTag(taglib_sharp.TagTypes.Id3v1), taglib_id3v1.Tag)

@@ -211,7 +211,7 @@ Partial Public Class frmMainForm
             FileClose(intTreeFileList)
 
             Dim changeLog As New frmChangeLog
-            changeLog.RevisionTextBox.Text = strRevisionString
+            changeLog.txtRevisionText.Text = strRevisionString
             ' Tells the dialog which of the two sources it is showing.
             changeLog.booShowRevisionHistory = True
             changeLog.ShowDialog()
@@ -224,7 +224,7 @@ Partial Public Class frmMainForm
             FileClose(intTreeFileList)
 
             Dim changeLog As New frmChangeLog
-            changeLog.RevisionTextBox.Text = strRevisionString
+            changeLog.txtRevisionText.Text = strRevisionString
             changeLog.booShowRevisionHistory = False
             changeLog.ShowDialog()
 

@@ -12,7 +12,6 @@ Partial Public Class frmMainForm
 
 #Region " Controls "
 
-    Private WithEvents _artworkViewer As frmArtworkViewer
 
 #End Region
 
@@ -192,7 +191,7 @@ Partial Public Class frmMainForm
                 ' If saving fails, a second prompt follows. Yes tries the save once more and
                 ' closes whatever that returns. No closes without saving. Cancel keeps the form
                 ' open.
-                If Not AppState.SaveIfNeeded() = True Then
+                If Not DeviceState.SaveIfNeeded() = True Then
 
                     Dim drXMLResult As DialogResult
 
@@ -200,7 +199,7 @@ Partial Public Class frmMainForm
                                       My.Resources.XMLMissformedTitle)
 
                     If drXMLResult = Windows.Forms.DialogResult.Yes Then
-                        Call AppState.SaveIfNeeded()
+                        Call DeviceState.SaveIfNeeded()
                     ElseIf drXMLResult = Windows.Forms.DialogResult.No Then
                         'Do Nothing
                     ElseIf drXMLResult = Windows.Forms.DialogResult.Cancel Then
@@ -232,12 +231,12 @@ Partial Public Class frmMainForm
 
         End Try
 
-        If AppInfo.ForceDownload = True Then
+        If UpdateFlags.ForceDownload = True Then
 
             Dim frmAdvert As New frmProductAdvert
             frmAdvert.ShowDialog()
             ' Cleared after the dialog closes, so the advert shows once per flagged close.
-            AppInfo.ForceDownload = False
+            UpdateFlags.ForceDownload = False
 
         End If
 

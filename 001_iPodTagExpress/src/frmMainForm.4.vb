@@ -122,9 +122,9 @@ Partial Public Class frmMainForm
         ' The first tab page is removed for the busy state, and this method never restores it.
         GetMainTabControl().TabPages.Remove(GetTabPage01())
         GetPanel01().Visible = False
-        GetPanelView03().auv(Color.SteelBlue)
-        GetPanelView03().aux(New Font(StringResolver.ResolveString(-1449064828), 18, FontStyle.Regular, GraphicsUnit.Point, Byte.Parse("0")))
-        GetPanelView03().aut(StringResolver.ResolveString(-1449030570))
+        GetPanelView03().SetTextColor(Color.SteelBlue)
+        GetPanelView03().SetTextFont(New Font(StringResolver.ResolveString(-1449064828), 18, FontStyle.Regular, GraphicsUnit.Point, Byte.Parse("0")))
+        GetPanelView03().SetText(StringResolver.ResolveString(-1449030570))
         ' DoEvents lets the form paint the new status text before the caller goes on with blocking
         ' work on the UI thread.
         Application.DoEvents()
@@ -139,10 +139,10 @@ Partial Public Class frmMainForm
                 DeviceState.InitializeServices()
             End If
 
-            GetPanelView02().auv(Color.SteelBlue)
-            GetPanelView02().auz(-30)
-            GetPanelView02().aux(New Font(StringResolver.ResolveString(-1449064828), 20, FontStyle.Regular, GraphicsUnit.Point, Byte.Parse("0")))
-            GetPanelView02().aut(StringResolver.ResolveString(-1449030632))
+            GetPanelView02().SetTextColor(Color.SteelBlue)
+            GetPanelView02().SetTextOffsetY(-30)
+            GetPanelView02().SetTextFont(New Font(StringResolver.ResolveString(-1449064828), 20, FontStyle.Regular, GraphicsUnit.Point, Byte.Parse("0")))
+            GetPanelView02().SetText(StringResolver.ResolveString(-1449030632))
             Application.DoEvents()
 
             InitIPodHandlers()
@@ -188,7 +188,7 @@ Partial Public Class frmMainForm
         ' repeated every 3 seconds.
         GetTimer01().Enabled = False
         If DeviceState.IsConnectedAndReady() = False Then
-            GetPanelView02().aut(StringResolver.ResolveString(-1449030239))
+            GetPanelView02().SetText(StringResolver.ResolveString(-1449030239))
         End If
         ' Setting ActiveControl and calling Focus puts the caret in the search box once the status
         ' check is done.

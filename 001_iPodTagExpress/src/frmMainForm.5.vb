@@ -587,13 +587,13 @@ Partial Public Class frmMainForm
         GetColumn19().DisplayIndex = CInt(SettingControl20.GetValue(8))
         GetColumn20().DisplayIndex = CInt(SettingControl21.GetValue(9))
         ' Second column group: widths come from SettingControl26 to 32 and positions from 33 to
-        ' 39. The columns are listed as 03, 05, 04, 06, 09, 08, 07, matching the default positions
+        ' 39. The columns are listed as 03, 05, 04, 06, PlaylistColumn5, 08, 07, matching the default positions
         ' 2 to 8 below.
         GetColumn03().Width = CInt(SettingControl26.GetValue(165))
         GetColumn05().Width = CInt(SettingControl27.GetValue(230))
         GetColumn04().Width = CInt(SettingControl28.GetValue(68))
         GetColumn06().Width = CInt(SettingControl29.GetValue(40))
-        GetColumn09().Width = CInt(SettingControl30.GetValue(200))
+        GetPlaylistColumn5().Width = CInt(SettingControl30.GetValue(200))
         GetColumn08().Width = CInt(SettingControl31.GetValue(52))
         GetColumn07().Width = CInt(SettingControl32.GetValue(132))
         ' The defaults 2 through 8 leave positions 0 and 1 to columns not set here.
@@ -601,7 +601,7 @@ Partial Public Class frmMainForm
         GetColumn05().DisplayIndex = CInt(SettingControl34.GetValue(3))
         GetColumn04().DisplayIndex = CInt(SettingControl35.GetValue(4))
         GetColumn06().DisplayIndex = CInt(SettingControl36.GetValue(5))
-        GetColumn09().DisplayIndex = CInt(SettingControl37.GetValue(6))
+        GetPlaylistColumn5().DisplayIndex = CInt(SettingControl37.GetValue(6))
         GetColumn08().DisplayIndex = CInt(SettingControl38.GetValue(7))
         GetColumn07().DisplayIndex = CInt(SettingControl39.GetValue(8))
         ' The name comes from SettingControl23, the size from 25 and the style from 24. With

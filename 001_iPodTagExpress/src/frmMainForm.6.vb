@@ -74,7 +74,7 @@ Partial Public Class frmMainForm
         SettingControl45.SetValue(UseFastMode, True)
         SettingControl46.SetValue(PendingOuSetting, True)
         ' This is the only entry written with False as the second argument.
-        SettingControl47.SetValue(AppConfig.ViewOptions.DefaultView, False)
+        SettingControl47.SetValue(AppConfig.ViewOptions.Volume, False)
         SettingControl48.SetValue(DisableAutoPlay, True)
         SettingControl49.SetValue(Global.AppState._confirmOnExit, True)
         SettingControl50.SetValue(AutoRefresh, True)
@@ -360,10 +360,10 @@ Partial Public Class frmMainForm
         If booIsFormInitializing = True Then Exit Sub
         If UseFastMode = True Then
             UseFastMode = False
-            GetMenuItem19().Checked = UseFastMode
+            GetMenuItem20().Checked = UseFastMode
         Else
             UseFastMode = True
-            GetMenuItem19().Checked = UseFastMode
+            GetMenuItem20().Checked = UseFastMode
         End If
     End Sub
 

@@ -17,18 +17,18 @@ Partial Public Class frmMainForm
   Private Function CopySelectedFieldToClipboard(ByVal strField As String) As Integer
     If GetSecondaryView().SelectedItems.Count = 0 Then
       MsgBox(StringResolver.ResolveString(-1449022060), MsgBoxStyle.OkOnly)
-    ElseIf GetSecondaryView().SelectedItems(0).SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043166))).Text = StringResolver.ResolveString(-1449045042) Then
+    ElseIf GetSecondaryView().SelectedItems(0).SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043166))).Text = StringResolver.ResolveString(-1449045042) Then
       Select Case strField
         Case StringResolver.ResolveString(-1449058162)
-          Clipboard.SetDataObject(Trim(GetSecondaryView().SelectedItems(0).SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043763))).Text))
+          Clipboard.SetDataObject(Trim(GetSecondaryView().SelectedItems(0).SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043763))).Text))
         Case StringResolver.ResolveString(-1449058189)
-          Clipboard.SetDataObject(Trim(GetSecondaryView().SelectedItems(0).SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text))
+          Clipboard.SetDataObject(Trim(GetSecondaryView().SelectedItems(0).SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text))
         Case StringResolver.ResolveString(-1449062998)
-          Clipboard.SetDataObject(Trim(GetSecondaryView().SelectedItems(0).SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text))
+          Clipboard.SetDataObject(Trim(GetSecondaryView().SelectedItems(0).SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043831))).Text))
         Case StringResolver.ResolveString(-1449058201)
-          Clipboard.SetDataObject(Trim(GetSecondaryView().SelectedItems(0).SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043901))).Text))
+          Clipboard.SetDataObject(Trim(GetSecondaryView().SelectedItems(0).SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043901))).Text))
         Case StringResolver.ResolveString(-1449063158)
-          Clipboard.SetDataObject(Trim(GetSecondaryView().SelectedItems(0).SubItems(SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043920))).Text))
+          Clipboard.SetDataObject(Trim(GetSecondaryView().SelectedItems(0).SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043920))).Text))
       End Select
     End If
   End Function
@@ -80,7 +80,7 @@ Partial Public Class frmMainForm
       Application.DoEvents()
       intItemCount = 0
       For Each objItem As Object In GetSecondaryView().SelectedItems
-        If CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043166))), StringResolver.ResolveString(-1449051060), CallType.Get) = StringResolver.ResolveString(-1449045042) Then
+        If CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043166))), StringResolver.ResolveString(-1449051060), CallType.Get) = StringResolver.ResolveString(-1449045042) Then
           intItemCount += 1
           ' The row is copied onto the undo stack before any of its text changes, so the copy
           ' holds the old values.
@@ -95,18 +95,18 @@ Partial Public Class frmMainForm
           End If
           Select Case strField
             Case StringResolver.ResolveString(-1449058162)
-              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043763))), StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strValue))
+              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043763))), StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strValue))
             Case StringResolver.ResolveString(-1449058189)
-              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043784))), StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strValue))
+              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043784))), StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strValue))
             Case StringResolver.ResolveString(-1449062998)
-              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043831))), StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strValue))
+              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043831))), StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strValue))
             Case StringResolver.ResolveString(-1449058201)
-              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043901))), StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strValue))
+              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043901))), StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strValue))
             Case StringResolver.ResolveString(-1449063158)
-              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043920))), StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strValue))
+              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043920))), StringResolver.ResolveString(-1449051060), CallType.Let, Trim(strValue))
           End Select
           ' Every changed row also gets a fixed value written to another column.
-          CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043718))), StringResolver.ResolveString(-1449051060), CallType.Let, StringResolver.ResolveString(-1449022119))
+          CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043718))), StringResolver.ResolveString(-1449051060), CallType.Let, StringResolver.ResolveString(-1449022119))
           _hasChanges = True
           intCount += 1
         End If
@@ -173,32 +173,32 @@ Partial Public Class frmMainForm
       ' redrawn one at a time.
       GetSecondaryView().BeginUpdate()
       For Each objItem As Object In GetSecondaryView().SelectedItems
-        If CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043166))), StringResolver.ResolveString(-1449051060), CallType.Get) = StringResolver.ResolveString(-1449045042) Then
+        If CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043166))), StringResolver.ResolveString(-1449051060), CallType.Get) = StringResolver.ResolveString(-1449045042) Then
           intItemCount += 1
           ControlHelpers.PushItemCopy(stackUndo, CType(objItem, ListViewItem))
           Select Case strField
             Case StringResolver.ResolveString(-1449058162)
-              strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043763))), StringResolver.ResolveString(-1449051060), CallType.Get))
+              strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043763))), StringResolver.ResolveString(-1449051060), CallType.Get))
               ' ProperCase capitalises the first letter of each word and lowers the rest, so "the
               ' BEATLES" becomes "The Beatles".
-              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043763))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
+              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043763))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
             Case StringResolver.ResolveString(-1449058189)
-              strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043784))), StringResolver.ResolveString(-1449051060), CallType.Get))
-              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043784))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
+              strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043784))), StringResolver.ResolveString(-1449051060), CallType.Get))
+              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043784))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
             Case StringResolver.ResolveString(-1449062998)
-              strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043831))), StringResolver.ResolveString(-1449051060), CallType.Get))
-              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043831))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
+              strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043831))), StringResolver.ResolveString(-1449051060), CallType.Get))
+              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043831))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
             ' The combined case rewrites the same three columns as the three single-field cases
             ' above. Each column is read and then written back in turn.
             Case StringResolver.ResolveString(-1449040608)
-              strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043763))), StringResolver.ResolveString(-1449051060), CallType.Get))
-              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043763))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
-              strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043784))), StringResolver.ResolveString(-1449051060), CallType.Get))
-              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043784))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
-              strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043831))), StringResolver.ResolveString(-1449051060), CallType.Get))
-              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043831))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
+              strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043763))), StringResolver.ResolveString(-1449051060), CallType.Get))
+              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043763))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
+              strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043784))), StringResolver.ResolveString(-1449051060), CallType.Get))
+              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043784))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
+              strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043831))), StringResolver.ResolveString(-1449051060), CallType.Get))
+              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043831))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
           End Select
-          CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.GetColumnIndex(GetSecondaryView(), StringResolver.ResolveString(-1449043718))), StringResolver.ResolveString(-1449051060), CallType.Let, StringResolver.ResolveString(-1449022119))
+          CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043718))), StringResolver.ResolveString(-1449051060), CallType.Let, StringResolver.ResolveString(-1449022119))
           _hasChanges = True
           intCount += 1
         End If

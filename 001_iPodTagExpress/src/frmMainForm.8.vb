@@ -20,7 +20,7 @@ Partial Public Class frmMainForm
             Application.DoEvents()
             Me.Cursor = Cursors.WaitCursor
             If RenameIDevicePlayList(objRenamePlaylistForm.strOldPlaylistName, objRenamePlaylistForm.strNewPlaylistName) Then
-                GetPanelView03().SetLoadingLabelText(objRenamePlaylistForm.strNewPlaylistName)
+                GetPanelView03().SetText(objRenamePlaylistForm.strNewPlaylistName)
             End If
             GetPlaylistView().FocusedItem.Text = objRenamePlaylistForm.strNewPlaylistName
             Me.Cursor = Cursors.Arrow
@@ -36,7 +36,7 @@ Partial Public Class frmMainForm
             If strPlaylistName = m_strCurrentPlaylist Then
                 ResetPlaylist()
                 GetLabelOne().Visible = False
-                GetPanelView03().SetLoadingLabelText(NEW_PLAYLIST_FORM_TITLE)
+                GetPanelView03().SetText(NEW_PLAYLIST_FORM_TITLE)
             End If
             ' The list item is removed and repainted before the device call, which may block.
             GetPlaylistView().FocusedItem.Remove()
@@ -144,18 +144,18 @@ Partial Public Class frmMainForm
         Try
             ' The outer catch silently ends the handler on any failure, including when no item has
             ' focus.
-            If GetSecondaryView().FocusedItem.SubItems(SharedState.SharedInstance.GetSubItemIndex(GetSecondaryView(), "Location")).Text = "File" Then
+            If GetSecondaryView().FocusedItem.SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "Location")).Text = "File" Then
                 Try
                     If GetSecondaryView().FocusedItem.Tag IsNot Nothing Then
                         If GetMainTabControl().SelectedTab Is GetTabPageOne() Then
                             GetPictureBoxOne().Image = DirectCast(GetSecondaryView().FocusedItem.Tag, Image)
                             If IsAutoSync Then
-                                GetResizedPlaylistForm().GetPictureBoxCover().Image = GetPictureBoxOne().Image
+                                GetResizedPlaylistForm().GetArtworkPictureBox().Image = GetPictureBoxOne().Image
                             End If
                         Else
                             GetPictureBox01().Image = DirectCast(GetSecondaryView().FocusedItem.Tag, Image)
                             If IsAutoSync Then
-                                GetResizedPlaylistForm().GetPictureBoxCover().Image = DirectCast(GetSecondaryView().FocusedItem.Tag, Image)
+                                GetResizedPlaylistForm().GetArtworkPictureBox().Image = DirectCast(GetSecondaryView().FocusedItem.Tag, Image)
                             End If
                         End If
                     Else
@@ -183,7 +183,7 @@ Partial Public Class frmMainForm
                                     End If
 
                                     If IsAutoSync Then
-                                        GetResizedPlaylistForm().GetPictureBoxCover().Image = newImage
+                                        GetResizedPlaylistForm().GetArtworkPictureBox().Image = newImage
                                     End If
                                 End If
                             Else
@@ -193,7 +193,7 @@ Partial Public Class frmMainForm
                                     GetPictureBox01().Image = Nothing
                                 End If
                                 If IsAutoSync Then
-                                    GetResizedPlaylistForm().GetPictureBoxCover().Image = Nothing
+                                    GetResizedPlaylistForm().GetArtworkPictureBox().Image = Nothing
                                 End If
                             End If
                         Else
@@ -203,7 +203,7 @@ Partial Public Class frmMainForm
                                 GetPictureBox01().Image = Nothing
                             End If
                             If IsAutoSync Then
-                                GetResizedPlaylistForm().GetPictureBoxCover().Image = Nothing
+                                GetResizedPlaylistForm().GetArtworkPictureBox().Image = Nothing
                             End If
                         End If
                     End If
@@ -214,7 +214,7 @@ Partial Public Class frmMainForm
                         GetPictureBox01().Image = Nothing
                     End If
                     If IsAutoSync Then
-                        GetResizedPlaylistForm().GetPictureBoxCover().Image = Nothing
+                        GetResizedPlaylistForm().GetArtworkPictureBox().Image = Nothing
                     End If
                 End Try
             End If
@@ -394,7 +394,7 @@ Partial Public Class frmMainForm
             m_strCurrentPlaylist = e.Label
         End If
 
-        GetPanelView03().SetLoadingLabelText(m_strCurrentPlaylist)
+        GetPanelView03().SetText(m_strCurrentPlaylist)
 
         GetPlaylistView().Focus()
         ' Item 0 is taken to be the playlist just edited; turning LabelEdit off stops further
@@ -421,14 +421,14 @@ Partial Public Class frmMainForm
                 GetButton04().Text = "No iPod"
 
                 If DeviceState._isMissing Then
-                    GetPanelView02().SetLoadingLabelText(BASE_TEXT_REMOVE_IPOD)
+                    GetPanelView02().SetText(BASE_TEXT_REMOVE_IPOD)
                     ' The flag is cleared once its message is shown, so the next removal shows the
                     ' plain no-device text.
                     DeviceState._isMissing = False
                     GetButton05().Visible = True
                 Else
-                    GetPanelView02().SetButtonsVisible(-40)
-                    GetPanelView02().SetLoadingLabelText(BASE_TEXT_NO_IPOD)
+                    GetPanelView02().SetTextOffsetY(-40)
+                    GetPanelView02().SetText(BASE_TEXT_NO_IPOD)
                     GetButton05().Visible = False
                 End If
 
@@ -451,7 +451,7 @@ Partial Public Class frmMainForm
         Else
 
             Me.Cursor = Cursors.WaitCursor
-            GetPanelView02().SetLoadingLabelText(BASE_TEXT_IPOD_CONNECTED)
+            GetPanelView02().SetText(BASE_TEXT_IPOD_CONNECTED)
             Application.DoEvents()
             If DeviceState.TryConnect() Then
                 ' The handler exits early only when the connection succeeds but the device is not
@@ -459,7 +459,7 @@ Partial Public Class frmMainForm
                 If DeviceState.IsConnectedAndReady() Then
                     GetButton04().Text = "No Current Sync"
                 Else
-                    GetPanelView02().SetLoadingLabelText(BASE_TEXT_NO_IPOD)
+                    GetPanelView02().SetText(BASE_TEXT_NO_IPOD)
                     Exit Sub
                 End If
             End If

@@ -42,7 +42,7 @@ Partial Public Class frmMainForm
         For Each strFile In e
             lngTrackID = 0
             lngDBID = 0
-            iForm.UpdateStatus("Adding " + PathHelper.SharedInstance.GetFilenameFromPath(strFile) + "...")
+            iForm.UpdateStatus("Adding " + SharedState.SharedInstance.GetTextAfterLastBackslash(strFile) + "...")
             ipf = TagLib.File.Create(strFile)
 
             'setting up the peramaters for a new track object...
@@ -63,7 +63,7 @@ Partial Public Class frmMainForm
                 ' Trim turns Nothing into an empty string, so a missing title and a blank one both
                 ' fall back to the file name.
                 If Trim(ipf.Tag.Title) = String.Empty Then
-                    .Title = Trim(PathHelper.SharedInstance.GetFilenameFromPath(strFile))
+                    .Title = Trim(SharedState.SharedInstance.GetTextAfterLastBackslash(strFile))
                 Else
                     .Title = ipf.Tag.Title
                 End If
@@ -94,7 +94,7 @@ Partial Public Class frmMainForm
             Dim t As Track
             Try
                 'add the new track to the iPod
-                t = AppState.GetIPod().Tracks.Add(ip)
+                t = DeviceState.GetIPod().Tracks.Add(ip)
                 lngDBID = t.DBId
 
                 ' The temporary cover file is deleted only after Add has returned, so it exists
@@ -137,12 +137,12 @@ Partial Public Class frmMainForm
 
         ' The save runs even after a cancel or a duplicate stop, so tracks added before the stop
         ' are kept.
-        If AppState.GetIPod().NeedsSaving Then
+        If DeviceState.GetIPod().NeedsSaving Then
             Try
                 iForm.UpdateStatus("Saving iPod database...")
                 Threading.Thread.Sleep(1000)
                 Application.DoEvents()
-                AppState.GetIPod().SaveChanges()
+                DeviceState.GetIPod().SaveChanges()
                 Me.GetMainStatusBar().Text = "iPod database saved..."
             Catch ex As Exception
                 MsgBox("Could not save iPod database file. The following error occured: " + ex.Message)
@@ -161,7 +161,7 @@ Partial Public Class frmMainForm
         If FileLen(AppGlobals._logFolder + "\cannotimport.txt") > 0 Then
             Dim intFinished As DialogResult = MsgBox("Some files could not be imported. Would you like to see this file?", MsgBoxStyle.YesNo, String.Empty)
             If intFinished = DialogResult.Yes Then
-                PathHelper.SharedInstance.OpenTextFile(AppGlobals._logFolder + "\cannotimport.txt")
+                SharedState.SharedInstance.OpenInExplorer(AppGlobals._logFolder + "\cannotimport.txt", False)
             End If
         End If
     End Sub
@@ -196,7 +196,7 @@ Partial Public Class frmMainForm
         Dim fileCounter As Integer
         fileCounter = FreeFile()
         FileOpen(fileCounter, AppGlobals._logFolder + "\cannotexport.txt", OpenMode.Output)
-        AppState._exporter = New SharePodLib.Export.IPodFileExporter(AppState.GetIPod())
+        DeviceState._exporter = New SharePodLib.Export.IPodFileExporter(DeviceState.GetIPod())
 
         Dim pinfo As Track = Nothing
         Dim trackerCount As Integer = 0
@@ -205,7 +205,7 @@ Partial Public Class frmMainForm
         For Each cTrack As Long In e
             Dim lngtrackID As Long = 0
 
-            pinfo = AppState.GetIPod().Tracks.FindByDBId(cTrack)
+            pinfo = DeviceState.GetIPod().Tracks.FindByDBId(cTrack)
 
             If Not pinfo Is Nothing Then
                 Try
@@ -227,17 +227,17 @@ Partial Public Class frmMainForm
                             ' missing ids leave no gaps. e.Count is passed as the total.
                             strNewFilename = TextHelpers.FormatPrefixedNumber(Trim(pinfo.Artist) + " - " + TextHelpers.TrimLeadingPrefix(Trim(pinfo.Title)), trackerCount, e.Count)
                         Case "cleanonly"
-                            strNewFilename = PathHelper.SharedInstance.GetFilenameFromPath(strCoverFilePath)
-                            strNewFilename = PathHelper.SharedInstance.CleanPath(strNewFilename)
+                            strNewFilename = SharedState.SharedInstance.GetTextAfterLastBackslash(strCoverFilePath)
+                            strNewFilename = SharedState.SharedInstance.SanitizeFileName(strNewFilename)
                     End Select
 
                     If Len(strFolderName) > 0 Then strFolderName = Trim(strFolderName)
-                    Dim strExtension As String = LCase(PathHelper.SharedInstance.GetFileExtension(strCoverFilePath))
-                    Dim strPath As String = PathHelper.SharedInstance.BuildPath(strOutPath, "\" + strFolderName, False)
+                    Dim strExtension As String = LCase(SharedState.SharedInstance.GetTrailingSegment(strCoverFilePath))
+                    Dim strPath As String = SharedState.SharedInstance.CreateDirectoryPath(strOutPath, "\" + strFolderName, False)
 
                     ' RemoveInvalidChars is applied only to the file-name part. strPath goes in as
                     ' BuildPath returned it.
-                    AppState._exporter.IPod.FileSystem.CopyFileFromDevice(strCoverFilePath, strPath + " + " + PathHelper.SharedInstance.RemoveInvalidChars(strNewFilename) + StringTable.ResolveString(-1449065736) + strExtension)
+                    DeviceState._exporter.IPod.FileSystem.CopyFileFromDevice(strCoverFilePath, strPath + " + " + SharedState.SharedInstance.SanitizeFileName(strNewFilename) + StringTable.ResolveString(-1449065736) + strExtension)
 
                     ' The count rises only after the copy returns without an exception, so failed
                     ' copies do not use up the limit.
@@ -269,7 +269,7 @@ Partial Public Class frmMainForm
         Next
         ' The shared exporter is cleared on every path out of the loop, including a cancel or
         ' reaching the limit.
-        AppState._exporter = Nothing
+        DeviceState._exporter = Nothing
         FileClose(fileCounter)
 
         ' The limit message replaces the exported count whenever the limit is reached, even if
@@ -285,7 +285,7 @@ Partial Public Class frmMainForm
         If FileLen(AppGlobals._logFolder + "\cannotexport.txt") > 0 Then
             Dim intFinished As DialogResult = MsgBox("A number of files could not properly export. Would you like to see this file?", MsgBoxStyle.YesNo, String.Empty)
             If intFinished = DialogResult.Yes Then
-                PathHelper.SharedInstance.OpenTextFile(AppGlobals._logFolder + "\cannotexport.txt")
+                SharedState.SharedInstance.OpenInExplorer(AppGlobals._logFolder + "\cannotexport.txt", False)
             End If
         End If
         Me.Cursor = Cursors.Arrow
@@ -318,7 +318,7 @@ Partial Public Class frmMainForm
         Dim strTrackTitle As String = String.Empty
         Dim newarrID As Integer = 0
         Dim blnDupes As Boolean = False
-        AppState._exporter = New SharePodLib.Export.IPodFileExporter(AppState.GetIPod())
+        DeviceState._exporter = New SharePodLib.Export.IPodFileExporter(DeviceState.GetIPod())
 
         Dim pinfo As Track = Nothing
         Dim trackerCount As Integer = 0
@@ -328,7 +328,7 @@ Partial Public Class frmMainForm
         For Each cTrack As Long In e
             Dim lngtrackID As Long = 0
 
-            pinfo = AppState.GetIPod().Tracks.FindByDBId(cTrack)
+            pinfo = DeviceState.GetIPod().Tracks.FindByDBId(cTrack)
 
             If Not pinfo Is Nothing Then
                 Try
@@ -344,18 +344,18 @@ Partial Public Class frmMainForm
                         Case "artistAndtrack"
                             strNewFilename = TextHelpers.FormatPrefixedNumber(Trim(pinfo.Artist) + " - " + TextHelpers.TrimLeadingPrefix(Trim(pinfo.Title)), trackerCount, e.Count)
                         Case "cleanonly"
-                            strNewFilename = PathHelper.SharedInstance.GetFilenameFromPath(strCoverFilePath)
-                            strNewFilename = PathHelper.SharedInstance.CleanPath(strNewFilename)
+                            strNewFilename = SharedState.SharedInstance.GetTextAfterLastBackslash(strCoverFilePath)
+                            strNewFilename = SharedState.SharedInstance.SanitizeFileName(strNewFilename)
                     End Select
 
                     ' IIf evaluates both branches. The album is added only when it is not blank,
                     ' e.g. "Artist + Album", or just "Artist" without one.
                     Dim dir As String = Trim(pinfo.Artist) + IIf(Len(Trim(Trim(pinfo.Album))) > 0, " + " + Trim(pinfo.Album), String.Empty)
-                    Dim strExtension As String = LCase(PathHelper.SharedInstance.GetFileExtension(strCoverFilePath))
+                    Dim strExtension As String = LCase(SharedState.SharedInstance.GetTrailingSegment(strCoverFilePath))
                     ' The folder name comes straight from the track's artist and album tags.
-                    Dim strPath As String = PathHelper.SharedInstance.BuildPath(strOutPath, "\" + dir, False)
+                    Dim strPath As String = SharedState.SharedInstance.CreateDirectoryPath(strOutPath, "\" + dir, False)
 
-                    AppState._exporter.IPod.FileSystem.CopyFileFromDevice(strCoverFilePath, strPath + " + " + PathHelper.SharedInstance.RemoveInvalidChars(strNewFilename) + StringTable.ResolveString(-1449065736) + strExtension)
+                    DeviceState._exporter.IPod.FileSystem.CopyFileFromDevice(strCoverFilePath, strPath + " + " + SharedState.SharedInstance.SanitizeFileName(strNewFilename) + StringTable.ResolveString(-1449065736) + strExtension)
 
                     ' This count is separate from ExportTracksByPattern's, so each export mode
                     ' reaches the limit on its own.
@@ -381,7 +381,7 @@ Partial Public Class frmMainForm
                 End If
             End If
         Next
-        AppState._exporter = Nothing
+        DeviceState._exporter = Nothing
         FileClose(fileCounter)
 
         If AppGlobals._showTips AndAlso _exportSecondaryCount = AppGlobals._selectedItems(7) Then
@@ -394,7 +394,7 @@ Partial Public Class frmMainForm
         If FileLen(AppGlobals._logFolder + "\cannotexport.txt") > 0 Then
             Dim intFinished As DialogResult = MsgBox("A number of files could not properly export. Would you like to see this file?", MsgBoxStyle.YesNo, String.Empty)
             If intFinished = DialogResult.Yes Then
-                PathHelper.SharedInstance.OpenTextFile(AppGlobals._logFolder + "\cannotexport.txt")
+                SharedState.SharedInstance.OpenInExplorer(AppGlobals._logFolder + "\cannotexport.txt", False)
             End If
         End If
         Me.Cursor = Cursors.Arrow
@@ -409,9 +409,9 @@ Partial Public Class frmMainForm
         'This function removes a specified track from the iPod
         Try
             If lngIPodTrackID <> -1 Then
-                Dim t As Track = AppState.GetIPod().Tracks.FindByDBId(lngIPodTrackID)
+                Dim t As Track = DeviceState.GetIPod().Tracks.FindByDBId(lngIPodTrackID)
                 If t IsNot Nothing Then
-                    AppState.GetIPod().Tracks.Remove(t)
+                    DeviceState.GetIPod().Tracks.Remove(t)
                 Else
                     Return False
                 End If

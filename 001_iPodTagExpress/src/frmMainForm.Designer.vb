@@ -25,7 +25,7 @@ Partial Class frmMainForm
     Friend WithEvents _trackColumn14 As System.Windows.Forms.ColumnHeader
     Friend WithEvents _mainTabControl As System.Windows.Forms.TabControl
     Friend WithEvents _filterTabPage As System.Windows.Forms.TabPage
-    Friend WithEvents _tracksGridPanel As iPodTagExpress.GridPanelHeader
+    Friend WithEvents _tracksGridPanel As GridPanelHeader
     Friend WithEvents _playlistFilterByTitleButton As System.Windows.Forms.Button
     Friend WithEvents _playlistFilterTextBox As System.Windows.Forms.TextBox
     Friend WithEvents _playlistFilterByArtistButton As System.Windows.Forms.Button

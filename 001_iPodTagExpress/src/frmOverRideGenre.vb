@@ -200,13 +200,13 @@ Public Class frmOverRideGenre
     Private Sub frmOverRideGenre_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' Closing fires for Save, Cancel and the title-bar close alike, so the position is stored
         ' whichever way the dialog ends.
-        My.Forms.frmMain.OverrideGenreTop.SetValue(Me.Top, True)
-        My.Forms.frmMain.OverrideGenreLeft.SetValue(Me.Left, True)
+        My.Forms.frmMainForm.FilterSlotButton66.SetValue(Me.Top, True)
+        My.Forms.frmMainForm.FilterSlotButton67.SetValue(Me.Left, True)
     End Sub
 
     Private Sub HandleStartUpPosition()
-        Dim IntVal1 As Integer = My.Forms.frmMain.OverrideGenreTop.GetValue(Nothing)
-        Dim IntVal2 As Integer = My.Forms.frmMain.OverrideGenreLeft.GetValue(Nothing)
+        Dim IntVal1 As Integer = My.Forms.frmMainForm.FilterSlotButton66.GetValue(Nothing)
+        Dim IntVal2 As Integer = My.Forms.frmMainForm.FilterSlotButton67.GetValue(Nothing)
         ' A stored position of 0,0 means none was saved. A form really closed at the top left
         ' corner will also reopen centred.
         If IntVal1 = 0 And IntVal2 = 0 Then

@@ -31,8 +31,8 @@ Public Class frmOverRideTags
         ' Runs on every close, including Cancel. The Left setting stores Top and the Top setting
         ' stores Left; SetForm_Location reads them back the same crossed way, so both places must
         ' change together.
-        g_MySettings.TagEditor_Left.Save(Me.Top, True)
-        g_MySettings.TagEditor_Top.Save(Me.Left, True)
+        My.Forms.frmMainForm.FilterSlotButton73.SetValue(Me.Top, True)
+        My.Forms.frmMainForm.FilterSlotButton74.SetValue(Me.Left, True)
     End Sub
 
     Private Sub frmOverRideTags_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
@@ -68,8 +68,8 @@ Public Class frmOverRideTags
     Private Sub SetForm_Location()
         ' A saved 0,0 counts as never placed, so a window actually closed at the screen's top-left
         ' corner reopens centred.
-        Dim t As Integer = CType(g_MySettings.TagEditor_Left.Load(Nothing), Integer)
-        Dim l As Integer = CType(g_MySettings.TagEditor_Top.Load(Nothing), Integer)
+        Dim t As Integer = CType(My.Forms.frmMainForm.FilterSlotButton73.GetValue(Nothing), Integer)
+        Dim l As Integer = CType(My.Forms.frmMainForm.FilterSlotButton74.GetValue(Nothing), Integer)
 
         'If the form has never been moved before, then set "startposition" to "centerscreen".
 

@@ -26,8 +26,8 @@ Public Class frmOverRideTrackNumber
 	End Sub
 
 	Private Sub subLoadFormLocation()
-		Dim Top As Integer = CInt(My.GetFormCache().Program.Form_Tracknumber_Old_Top.GetValue(Nothing))
-		Dim Left As Integer = CInt(My.GetFormCache().Program.Form_Tracknumber_Old_Left.GetValue(Nothing))
+		Dim Top As Integer = CInt(My.Forms.frmMainForm.FilterSlotButton75.GetValue(Nothing))
+		Dim Left As Integer = CInt(My.Forms.frmMainForm.FilterSlotButton76.GetValue(Nothing))
 
 		' Both zero means no position was saved, so a window left exactly at 0,0 reopens centred.
 		If Top = 0 AndAlso Left = 0 Then
@@ -43,8 +43,8 @@ Public Class frmOverRideTrackNumber
 	''' time.
 	''' </summary>
 	Private Sub subSaveFormLocation(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-		My.GetFormCache().Program.Form_Tracknumber_Old_Top.SetValue(Me.Top, True)
-		My.GetFormCache().Program.Form_Tracknumber_Old_Left.SetValue(Me.Left, True)
+		My.Forms.frmMainForm.FilterSlotButton75.SetValue(Me.Top, True)
+		My.Forms.frmMainForm.FilterSlotButton76.SetValue(Me.Left, True)
 	End Sub
 #End Region
 

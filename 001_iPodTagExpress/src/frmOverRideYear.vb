@@ -13,8 +13,8 @@ Public Class frmOverRideYear
         ControlHelpers.SetVisualStyleRecursive(Me, Not (AppState._autoSave))
     End Sub
     Private Sub DisplayLocation()
-        Dim sngTop As Integer = CInt(My.GetFormCache().Presentation().SetLocationTop.GetValue(Nothing))
-        Dim sngLeft As Integer = CInt(My.GetFormCache().Presentation().SetLocationLeft.GetValue(Nothing))
+        Dim sngTop As Integer = CInt(My.Forms.frmMainForm.FilterSlotButton77.GetValue(Nothing))
+        Dim sngLeft As Integer = CInt(My.Forms.frmMainForm.FilterSlotButton78.GetValue(Nothing))
 
         ' A saved position of 0,0 counts as none, so a dialog left at the top-left corner reopens
         ' centred.
@@ -30,8 +30,8 @@ Public Class frmOverRideYear
     ''' The position is saved on every close, whether by Save, Cancel or the title bar.
     ''' </summary>
     Private Sub frmOverRideYear_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        My.GetFormCache().Presentation().SetLocationTop.SetValue(Me.Top, True)
-        My.GetFormCache().Presentation().SetLocationLeft.SetValue(Me.Left, True)
+        My.Forms.frmMainForm.FilterSlotButton77.SetValue(Me.Top, True)
+        My.Forms.frmMainForm.FilterSlotButton78.SetValue(Me.Left, True)
     End Sub
     Private Sub frmOverRideYear_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview is on, so the form sees Enter before the focused box does. Handled stops the

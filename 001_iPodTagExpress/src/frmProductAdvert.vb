@@ -12,7 +12,7 @@ Public Class frmProductAdvert
     End Sub
 
     Private Sub LearnMore(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LearnMoreButton.Click
-        System.Diagnostics.Process.Start(AppInfo.AppInfo.WebSite)
+        System.Diagnostics.Process.Start(AppInfo.AppInfo.WebsiteUrl)
     End Sub
 
     Private Sub SetButtonFlatStyle(ByVal ctl As Control, ByVal value As Boolean)

@@ -17,7 +17,7 @@ Partial Class frmSelectFilesFromAddedFolder
     'Requird by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents grdPnlHeader As iPodTagExpress.GridPanelHeader
+    Friend WithEvents grdPnlHeader As GridPanelHeader
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents btnBeginCopy As System.Windows.Forms.Button
@@ -30,7 +30,7 @@ Partial Class frmSelectFilesFromAddedFolder
     Friend WithEvents chkPrefSkipForm As System.Windows.Forms.CheckBox
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents tsslStatus As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents ListViewTracksToCopy As iPodTagExpress.TagListView
+    Friend WithEvents ListViewTracksToCopy As TagListView
     Friend WithEvents colFullFileName As System.Windows.Forms.ColumnHeader
     Friend WithEvents colTagTrackNum As System.Windows.Forms.ColumnHeader
     Friend WithEvents tsmiSelectAll As System.Windows.Forms.ToolStripMenuItem
@@ -54,10 +54,10 @@ Partial Class frmSelectFilesFromAddedFolder
         Me.tsmiMoveToBottom = New System.Windows.Forms.ToolStripMenuItem
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip
         Me.tsslStatus = New System.Windows.Forms.ToolStripStatusLabel
-        Me.ListViewTracksToCopy = New iPodTagExpress.TagListView
+        Me.ListViewTracksToCopy = New TagListView
         Me.colFullFileName = New System.Windows.Forms.ColumnHeader
         Me.colTagTrackNum = New System.Windows.Forms.ColumnHeader
-        Me.grdPnlHeader = New iPodTagExpress.GridPanelHeader
+        Me.grdPnlHeader = New GridPanelHeader
         Me.chkPrefSkipForm = New System.Windows.Forms.CheckBox
         Me.btnCancel = New System.Windows.Forms.Button
         Me.btnBeginCopy = New System.Windows.Forms.Button

@@ -45,19 +45,19 @@ Public Class frmSelectFilesFromAddedFolder
         ' not overwritten by maximized or minimized geometry. The maximized flag is saved
         ' separately below.
         If Me.WindowState <> FormWindowState.Maximized AndAlso Me.WindowState <> FormWindowState.Minimized Then
-            My.Forms.frmMain.frmSelectFilesFromAddedFolder_Top.WriteCache(Me.Top, True)
-            My.Forms.frmMain.frmSelectFilesFromAddedFolder_Left.WriteCache(Me.Left, True)
-            My.Forms.frmMain.frmSelectFilesFromAddedFolder_Width.WriteCache(Me.Width, True)
-            My.Forms.frmMain.frmSelectFilesFromAddedFolder_Height.WriteCache(Me.Height, True)
+            My.Forms.frmMainForm.FilterSlotButton83.SetValue(Me.Top, True)
+            My.Forms.frmMainForm.FilterSlotButton84.SetValue(Me.Left, True)
+            My.Forms.frmMainForm.FilterSlotButton85.SetValue(Me.Width, True)
+            My.Forms.frmMainForm.FilterSlotButton86.SetValue(Me.Height, True)
         End If
-        My.Forms.frmMain.frmSelectFilesFromAddedFolder_Maximized.WriteCache(IIf(Me.WindowState = FormWindowState.Maximized, True, False), True)
+        My.Forms.frmMainForm.FilterSlotButton87.SetValue(IIf(Me.WindowState = FormWindowState.Maximized, True, False), True)
     End Sub
 
     Private Sub RestoreFormSizeAndPosition()
-        Dim cachedTop As Integer = My.Forms.frmMain.frmSelectFilesFromAddedFolder_Top.ReadCache(Nothing)
-        Dim cachedLeft As Integer = My.Forms.frmMain.frmSelectFilesFromAddedFolder_Left.ReadCache(Nothing)
-        Dim cachedWidth As Integer = My.Forms.frmMain.frmSelectFilesFromAddedFolder_Width.ReadCache(1000)
-        Dim cachedHeight As Integer = My.Forms.frmMain.frmSelectFilesFromAddedFolder_Height.ReadCache(640)
+        Dim cachedTop As Integer = My.Forms.frmMainForm.FilterSlotButton83.GetValue(Nothing)
+        Dim cachedLeft As Integer = My.Forms.frmMainForm.FilterSlotButton84.GetValue(Nothing)
+        Dim cachedWidth As Integer = My.Forms.frmMainForm.FilterSlotButton85.GetValue(1000)
+        Dim cachedHeight As Integer = My.Forms.frmMainForm.FilterSlotButton86.GetValue(640)
 
         Me.Width = cachedWidth
         Me.Height = cachedHeight
@@ -71,7 +71,7 @@ Public Class frmSelectFilesFromAddedFolder
             Me.Left = cachedLeft
         End If
 
-        Me.WindowState = IIf(CBool(My.Forms.frmMain.frmSelectFilesFromAddedFolder_Maximized.ReadCache(False)), FormWindowState.Maximized, FormWindowState.Normal)
+        Me.WindowState = IIf(CBool(My.Forms.frmMainForm.FilterSlotButton87.GetValue(False)), FormWindowState.Maximized, FormWindowState.Normal)
 
     End Sub
 
@@ -249,11 +249,11 @@ Public Class frmSelectFilesFromAddedFolder
     ''' </summary>
     Private Sub chkPrefSkipForm_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPrefSkipForm.CheckedChanged
         If chkPrefSkipForm.Checked = True Then
-            My.Forms.frmMain.cfgSkipSelectFilesForm = True
-            My.Forms.frmMain.tsmiShowConfirmCopyForm.Checked = False
+            My.Forms.frmMainForm.DisableAutoPlay = True
+            My.Forms.frmMainForm.GetAutoPlayMenuItem().Checked = False
         Else
-            My.Forms.frmMain.cfgSkipSelectFilesForm = False
-            My.Forms.frmMain.tsmiShowConfirmCopyForm.Checked = True
+            My.Forms.frmMainForm.DisableAutoPlay = False
+            My.Forms.frmMainForm.GetAutoPlayMenuItem().Checked = True
         End If
     End Sub
 
@@ -267,7 +267,7 @@ Public Class frmSelectFilesFromAddedFolder
 
         Try
             Dim strFullFileName As String = Me.ListViewTracksToCopy.SelectedItems.Item(0).Text
-            Dim strExtension As String = LCase(PathHelper.MiscFuncs.GetFileExtensionFromFilename(strFullFileName))
+            Dim strExtension As String = LCase(SharedState.SharedInstance.GetTrailingSegment(strFullFileName))
 
             ' The extension is lowercased first, so ".EC3" is refused here as well.
             If strExtension = ".ec3" Then

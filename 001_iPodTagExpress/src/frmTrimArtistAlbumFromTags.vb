@@ -50,16 +50,16 @@ Partial Public Class frmTrimArtistAlbumFromTags
     ''' </summary>
     Private Sub frmTrimArtistAlbumFromTags_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
-        My.GetFormCache().frmMain.TopSetting.SaveValue(Me.Top, True)
-        My.GetFormCache().frmMain.LeftSetting.SaveValue(Me.Left, True)
-        My.GetFormCache().frmMain.ReplaceInArtistSetting.SaveValue(Me.chkReplaceInArtist.Checked, True)
-        My.GetFormCache().frmMain.ReplaceInAlbumSetting.SaveValue(Me.chkReplaceInAlbum.Checked, True)
-        My.GetFormCache().frmMain.ReplaceInTitleSetting.SaveValue(Me.chkReplaceInTitle.Checked, True)
-        My.GetFormCache().frmMain.TrimAlbumFromArtistSetting.SaveValue(Me.chkTrimAlbumFromArtist.Checked, True)
-        My.GetFormCache().frmMain.TrimArtistFromAlbumSetting.SaveValue(Me.chkTrimArtistFromAlbum.Checked, True)
-        My.GetFormCache().frmMain.TrimArtistFromTitleSetting.SaveValue(Me.chkTrimArtistFromTitle.Checked, True)
-        My.GetFormCache().frmMain.TrimAlbumFromTitleSetting.SaveValue(Me.chkTrimAlbumFromTitle.Checked, True)
-        My.GetFormCache().frmMain.TrimExtraSetting.SaveValue(Me.chkTrimExtra.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton88.SetValue(Me.Top, True)
+        My.Forms.frmMainForm.FilterSlotButton89.SetValue(Me.Left, True)
+        My.Forms.frmMainForm.FilterSlotButton90.SetValue(Me.chkReplaceInArtist.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton91.SetValue(Me.chkReplaceInAlbum.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton92.SetValue(Me.chkReplaceInTitle.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton93.SetValue(Me.chkTrimAlbumFromArtist.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton94.SetValue(Me.chkTrimArtistFromAlbum.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton95.SetValue(Me.chkTrimArtistFromTitle.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton96.SetValue(Me.chkTrimAlbumFromTitle.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton97.SetValue(Me.chkTrimExtra.Checked, True)
 
     End Sub
 
@@ -87,8 +87,8 @@ Partial Public Class frmTrimArtistAlbumFromTags
         Dim intLeft As Integer
         Dim intTop As Integer
 
-        intTop = CInt(My.GetFormCache().frmMain.TrimTagsTopSetting.LoadValue(Nothing))
-        intLeft = CInt(My.GetFormCache().frmMain.TrimTagsLeftSetting.LoadValue(Nothing))
+        intTop = CInt(My.Forms.frmMainForm.FilterSlotButton88.GetValue(Nothing))
+        intLeft = CInt(My.Forms.frmMainForm.FilterSlotButton89.GetValue(Nothing))
 
         ' A stored 0,0 counts as no saved position, so a window really placed at the top-left
         ' corner reopens centred.
@@ -100,14 +100,14 @@ Partial Public Class frmTrimArtistAlbumFromTags
         End If
 
         ' On first use the album, title and extra-trim options start ticked; the rest start clear.
-        Me.chkReplaceInArtist.Checked = CBool(My.GetFormCache().frmMain.ReplaceInArtistSetting.LoadValue(False))
-        Me.chkReplaceInAlbum.Checked = CBool(My.GetFormCache().frmMain.ReplaceInAlbumSetting.LoadValue(True))
-        Me.chkReplaceInTitle.Checked = CBool(My.GetFormCache().frmMain.ReplaceInTitleSetting.LoadValue(True))
-        Me.chkTrimAlbumFromArtist.Checked = CBool(My.GetFormCache().frmMain.TrimAlbumFromArtistSetting.LoadValue(False))
-        Me.chkTrimArtistFromAlbum.Checked = CBool(My.GetFormCache().frmMain.TrimArtistFromAlbumSetting.LoadValue(False))
-        Me.chkTrimArtistFromTitle.Checked = CBool(My.GetFormCache().frmMain.TrimArtistFromTitleSetting.LoadValue(False))
-        Me.chkTrimAlbumFromTitle.Checked = CBool(My.GetFormCache().frmMain.TrimAlbumFromTitleSetting.LoadValue(False))
-        Me.chkTrimExtra.Checked = CBool(My.GetFormCache().frmMain.TrimExtraSetting.LoadValue(True))
+        Me.chkReplaceInArtist.Checked = CBool(My.Forms.frmMainForm.FilterSlotButton90.GetValue(False))
+        Me.chkReplaceInAlbum.Checked = CBool(My.Forms.frmMainForm.FilterSlotButton91.GetValue(True))
+        Me.chkReplaceInTitle.Checked = CBool(My.Forms.frmMainForm.FilterSlotButton92.GetValue(True))
+        Me.chkTrimAlbumFromArtist.Checked = CBool(My.Forms.frmMainForm.FilterSlotButton93.GetValue(False))
+        Me.chkTrimArtistFromAlbum.Checked = CBool(My.Forms.frmMainForm.FilterSlotButton94.GetValue(False))
+        Me.chkTrimArtistFromTitle.Checked = CBool(My.Forms.frmMainForm.FilterSlotButton95.GetValue(False))
+        Me.chkTrimAlbumFromTitle.Checked = CBool(My.Forms.frmMainForm.FilterSlotButton96.GetValue(False))
+        Me.chkTrimExtra.Checked = CBool(My.Forms.frmMainForm.FilterSlotButton97.GetValue(True))
 
     End Sub
 

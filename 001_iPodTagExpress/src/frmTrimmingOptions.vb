@@ -67,31 +67,31 @@ Public Class frmTrimmingOptions
     ''' </summary>
     Private Sub Me_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         'save position and size data
-        My.Forms.frmMain.TrimTop.SetValue(Me.Top, True)
-        My.Forms.frmMain.TrimLeft.SetValue(Me.Left, True)
-        My.Forms.frmMain.TrimInArtist.SetValue(InArtistCheckBox.Checked, True)
-        My.Forms.frmMain.TrimInAlbum.SetValue(InAlbumCheckBox.Checked, True)
-        My.Forms.frmMain.TrimInTitle.SetValue(InTitleCheckBox.Checked, True)
-        My.Forms.frmMain.TrimSquareBrackets.SetValue(SquareBracketsCheckBox.Checked, True)
-        My.Forms.frmMain.TrimRoundBrackets.SetValue(RoundBracketsCheckBox.Checked, True)
-        My.Forms.frmMain.TrimCurlyBraces.SetValue(CurlyBracesCheckBox.Checked, True)
-        My.Forms.frmMain.TrimSharpChar.SetValue(SharpCharCheckBox.Checked, True)
-        My.Forms.frmMain.TrimPercentTwenty.SetValue(PercentTwentyCheckBox.Checked, True)
-        My.Forms.frmMain.TrimDashes.SetValue(DashesCheckBox.Checked, True)
-        My.Forms.frmMain.TrimUnderscores.SetValue(UnderscoresCheckBox.Checked, True)
-        My.Forms.frmMain.TrimSpaces.SetValue(SpacesCheckBox.Checked, True)
-        My.Forms.frmMain.TrimSquareBracketsWith.SetValue(SquareBracketsWithTextBox.Text, True)
-        My.Forms.frmMain.TrimRoundBracketsWith.SetValue(RoundBracketsWithTextBox.Text, True)
-        My.Forms.frmMain.TrimCurlyBracesWith.SetValue(CurlyBracesWithTextBox.Text, True)
-        My.Forms.frmMain.TrimSharpCharWith.SetValue(SharpCharWithTextBox.Text, True)
-        My.Forms.frmMain.TrimPercentTwentyWith.SetValue(PercentTwentyWithTextBox.Text, True)
+        My.Forms.frmMainForm.FilterSlotButton98.SetValue(Me.Top, True)
+        My.Forms.frmMainForm.FilterSlotButton99.SetValue(Me.Left, True)
+        My.Forms.frmMainForm.FilterSlotButton100.SetValue(InArtistCheckBox.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton101.SetValue(InAlbumCheckBox.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton102.SetValue(InTitleCheckBox.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton103.SetValue(SquareBracketsCheckBox.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton104.SetValue(RoundBracketsCheckBox.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton105.SetValue(CurlyBracesCheckBox.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton106.SetValue(SharpCharCheckBox.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton107.SetValue(PercentTwentyCheckBox.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton108.SetValue(DashesCheckBox.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton109.SetValue(UnderscoresCheckBox.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton110.SetValue(SpacesCheckBox.Checked, True)
+        My.Forms.frmMainForm.FilterSlotButton111.SetValue(SquareBracketsWithTextBox.Text, True)
+        My.Forms.frmMainForm.FilterSlotButton112.SetValue(RoundBracketsWithTextBox.Text, True)
+        My.Forms.frmMainForm.FilterSlotButton113.SetValue(CurlyBracesWithTextBox.Text, True)
+        My.Forms.frmMainForm.FilterSlotButton114.SetValue(SharpCharWithTextBox.Text, True)
+        My.Forms.frmMainForm.FilterSlotButton115.SetValue(PercentTwentyWithTextBox.Text, True)
         ' Quantities are stored as a character count, so a Qty box holding "---" stores 3.
-        My.Forms.frmMain.TrimDashQty.SetValue(DashQtyTextBox.Text.Length, True)
-        My.Forms.frmMain.TrimUnderscoreQty.SetValue(UnderscoreQtyTextBox.Text.Length, True)
-        My.Forms.frmMain.TrimSpaceQty.SetValue(SpaceQtyTextBox.Text.Length, True)
-        My.Forms.frmMain.TrimDashWith.SetValue(DashWithTextBox.Text, True)
-        My.Forms.frmMain.TrimUnderscoreWith.SetValue(UnderscoreWithTextBox.Text, True)
-        My.Forms.frmMain.TrimSpaceWith.SetValue(SpaceWithTextBox.Text, True)
+        My.Forms.frmMainForm.FilterSlotButton116.SetValue(DashQtyTextBox.Text.Length, True)
+        My.Forms.frmMainForm.FilterSlotButton117.SetValue(UnderscoreQtyTextBox.Text.Length, True)
+        My.Forms.frmMainForm.FilterSlotButton118.SetValue(SpaceQtyTextBox.Text.Length, True)
+        My.Forms.frmMainForm.FilterSlotButton119.SetValue(DashWithTextBox.Text, True)
+        My.Forms.frmMainForm.FilterSlotButton120.SetValue(UnderscoreWithTextBox.Text, True)
+        My.Forms.frmMainForm.FilterSlotButton121.SetValue(SpaceWithTextBox.Text, True)
     End Sub
 
 
@@ -338,8 +338,8 @@ Public Class frmTrimmingOptions
 #Region "Helper Functions"
     Private Sub loadPositionSizeandLastData()
         'Get Position Data
-        Dim intTop As Integer = My.Forms.frmMain.TrimTop.GetValue(Nothing)
-        Dim intLeft As Integer = My.Forms.frmMain.TrimLeft.GetValue(Nothing)
+        Dim intTop As Integer = My.Forms.frmMainForm.FilterSlotButton98.GetValue(Nothing)
+        Dim intLeft As Integer = My.Forms.frmMainForm.FilterSlotButton99.GetValue(Nothing)
 
         ' A saved 0,0 is read as "no position saved yet". A window that really was closed at the
         ' top-left corner is therefore centered again on the next open.
@@ -351,45 +351,45 @@ Public Class frmTrimmingOptions
         End If
 
         'restore last used Selections
-        InArtistCheckBox.Checked = My.Forms.frmMain.TrimInArtist.GetValue(True)
-        InAlbumCheckBox.Checked = My.Forms.frmMain.TrimInAlbum.GetValue(True)
-        InTitleCheckBox.Checked = My.Forms.frmMain.TrimInTitle.GetValue(True)
+        InArtistCheckBox.Checked = My.Forms.frmMainForm.FilterSlotButton100.GetValue(True)
+        InAlbumCheckBox.Checked = My.Forms.frmMainForm.FilterSlotButton101.GetValue(True)
+        InTitleCheckBox.Checked = My.Forms.frmMainForm.FilterSlotButton102.GetValue(True)
         ' Each assignment raises the matching CheckedChanged handler, which enables or disables
         ' the related text boxes.
-        SquareBracketsCheckBox.Checked = My.Forms.frmMain.TrimSquareBrackets.GetValue(False)
-        RoundBracketsCheckBox.Checked = My.Forms.frmMain.TrimRoundBrackets.GetValue(False)
-        CurlyBracesCheckBox.Checked = My.Forms.frmMain.TrimCurlyBraces.GetValue(False)
-        SharpCharCheckBox.Checked = My.Forms.frmMain.TrimSharpChar.GetValue(False)
-        PercentTwentyCheckBox.Checked = My.Forms.frmMain.TrimPercentTwenty.GetValue(False)
-        DashesCheckBox.Checked = My.Forms.frmMain.TrimDashes.GetValue(False)
-        UnderscoresCheckBox.Checked = My.Forms.frmMain.TrimUnderscores.GetValue(False)
-        SpacesCheckBox.Checked = My.Forms.frmMain.TrimSpaces.GetValue(False)
+        SquareBracketsCheckBox.Checked = My.Forms.frmMainForm.FilterSlotButton103.GetValue(False)
+        RoundBracketsCheckBox.Checked = My.Forms.frmMainForm.FilterSlotButton104.GetValue(False)
+        CurlyBracesCheckBox.Checked = My.Forms.frmMainForm.FilterSlotButton105.GetValue(False)
+        SharpCharCheckBox.Checked = My.Forms.frmMainForm.FilterSlotButton106.GetValue(False)
+        PercentTwentyCheckBox.Checked = My.Forms.frmMainForm.FilterSlotButton107.GetValue(False)
+        DashesCheckBox.Checked = My.Forms.frmMainForm.FilterSlotButton108.GetValue(False)
+        UnderscoresCheckBox.Checked = My.Forms.frmMainForm.FilterSlotButton109.GetValue(False)
+        SpacesCheckBox.Checked = My.Forms.frmMainForm.FilterSlotButton110.GetValue(False)
 
         ' An empty saved value is shown as "nothing", which keeps it consistent with the Leave
         ' handlers.
-        SquareBracketsWithTextBox.Text = My.Forms.frmMain.TrimSquareBracketsWith.GetValue(String.Empty)
+        SquareBracketsWithTextBox.Text = My.Forms.frmMainForm.FilterSlotButton111.GetValue(String.Empty)
         If SquareBracketsWithTextBox.Text.Length = 0 Then SquareBracketsWithTextBox.Text = "nothing"
-        RoundBracketsWithTextBox.Text = My.Forms.frmMain.TrimRoundBracketsWith.GetValue(String.Empty)
+        RoundBracketsWithTextBox.Text = My.Forms.frmMainForm.FilterSlotButton112.GetValue(String.Empty)
         If RoundBracketsWithTextBox.Text.Length = 0 Then RoundBracketsWithTextBox.Text = "nothing"
-        CurlyBracesWithTextBox.Text = My.Forms.frmMain.TrimCurlyBracesWith.GetValue(String.Empty)
+        CurlyBracesWithTextBox.Text = My.Forms.frmMainForm.FilterSlotButton113.GetValue(String.Empty)
         If CurlyBracesWithTextBox.Text.Length = 0 Then CurlyBracesWithTextBox.Text = "nothing"
-        SharpCharWithTextBox.Text = My.Forms.frmMain.TrimSharpCharWith.GetValue(String.Empty)
+        SharpCharWithTextBox.Text = My.Forms.frmMainForm.FilterSlotButton114.GetValue(String.Empty)
         If SharpCharWithTextBox.Text.Length = 0 Then SharpCharWithTextBox.Text = "nothing"
-        PercentTwentyWithTextBox.Text = My.Forms.frmMain.TrimPercentTwentyWith.GetValue(String.Empty)
+        PercentTwentyWithTextBox.Text = My.Forms.frmMainForm.FilterSlotButton115.GetValue(String.Empty)
         If PercentTwentyWithTextBox.Text.Length = 0 Then PercentTwentyWithTextBox.Text = "underscore"
 
         ' The saved value is a character count, so the text is rebuilt by repeating the character.
         ' Changing the text raises TextChanged, which refills an empty box and updates the check
         ' box caption.
-        DashQtyTextBox.Text = SharedState.SharedInstance.RepeatText("-", My.Forms.frmMain.TrimDashQty.GetValue(0))
-        UnderscoreQtyTextBox.Text = SharedState.SharedInstance.RepeatText("_", My.Forms.frmMain.TrimUnderscoreQty.GetValue(0))
-        SpaceQtyTextBox.Text = SharedState.SharedInstance.RepeatText(" ", My.Forms.frmMain.TrimSpaceQty.GetValue(0))
+        DashQtyTextBox.Text = SharedState.SharedInstance.RepeatString("-", My.Forms.frmMainForm.FilterSlotButton116.GetValue(0))
+        UnderscoreQtyTextBox.Text = SharedState.SharedInstance.RepeatString("_", My.Forms.frmMainForm.FilterSlotButton117.GetValue(0))
+        SpaceQtyTextBox.Text = SharedState.SharedInstance.RepeatString(" ", My.Forms.frmMainForm.FilterSlotButton118.GetValue(0))
         ' These three get no "nothing" fallback here. An empty saved value stays empty until the
         ' box gains and loses focus, and btnReplace_Click passes it on as an empty string either
         ' way.
-        DashWithTextBox.Text = My.Forms.frmMain.TrimDashWith.GetValue(String.Empty)
-        UnderscoreWithTextBox.Text = My.Forms.frmMain.TrimUnderscoreWith.GetValue(String.Empty)
-        SpaceWithTextBox.Text = My.Forms.frmMain.TrimSpaceWith.GetValue(String.Empty)
+        DashWithTextBox.Text = My.Forms.frmMainForm.FilterSlotButton119.GetValue(String.Empty)
+        UnderscoreWithTextBox.Text = My.Forms.frmMainForm.FilterSlotButton120.GetValue(String.Empty)
+        SpaceWithTextBox.Text = My.Forms.frmMainForm.FilterSlotButton121.GetValue(String.Empty)
     End Sub
 
     ''' <summary>

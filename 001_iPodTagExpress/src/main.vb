@@ -84,8 +84,8 @@ End Class
 #Region "ListviewItemComparer Class"
 Partial Public NotInheritable Class ListViewDateComparer
     Implements IComparer
-    Private col As Integer, _colmode As SortOrder2
-    Sub New(ByVal column As Integer, ByVal comparermode As SortOrder2)
+    Private col As Integer, _colmode As SortOrder
+    Sub New(ByVal column As Integer, ByVal comparermode As SortOrder)
         col = column
         _colmode = comparermode
     End Sub
@@ -100,7 +100,7 @@ Partial Public NotInheritable Class ListViewDateComparer
         Else
             test = Date.Compare(CType(xItem.SubItems(col).Text, Date), CType(yItem.SubItems(col).Text, Date))
         End If
-        If _colmode = SortOrder2.ReverseCompare Then
+        If _colmode = SortOrder.Descending Then
             ' Negating flips the order; equal dates stay at 0.
             test = -test
         End If

@@ -12,5 +12,30 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        'The update server, the product website and the support address; App.config points them at this machine.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8087/update/")> _
+        Public ReadOnly Property UpdateUrl() As String
+            Get
+                Return CType(Me("UpdateUrl"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8087")> _
+        Public ReadOnly Property WebsiteUrl() As String
+            Get
+                Return CType(Me("WebsiteUrl"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("support@localhost")> _
+        Public ReadOnly Property SupportEmailAddress() As String
+            Get
+                Return CType(Me("SupportEmailAddress"), String)
+            End Get
+        End Property
     End Class
 End Namespace
