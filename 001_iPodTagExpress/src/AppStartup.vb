@@ -24,11 +24,12 @@ Module AppStartup
         dialog.ErrorBox.Text = e.Exception.Message
         dialog.txtMore.Text = e.Exception.ToString()
         dialog.btn1.Text = "&Abort"
-        dialog.btn2.Visible = False
+        dialog.btn2.Text = "&Ignore"
         dialog.btn3.Visible = False
-        dialog.ShowDialog()
-        ' The program may be half initialised (a failed Load skips the licence check), so it ends.
-        End
+        ' Going on is offered only once the SharePodLib licence was accepted: an error before that,
+        ' such as a failed Load, ends the program so that nothing runs past the check.
+        dialog.btn2.Visible = DeviceState._isLicensed
+        If dialog.ShowDialog() <> DialogResult.Ignore Then End
     End Sub
 
 End Module

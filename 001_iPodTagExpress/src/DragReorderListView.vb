@@ -182,6 +182,8 @@ Friend NotInheritable Class DragReorderListView
 			' Insert the items at the drop index
 			For i As Integer = clones.Count - 1 To 0 Step -1
 				Dim cloneItem As ListViewItem = DirectCast(clones(i), ListViewItem)
+				' Mono's Clone copies Selected; a selected copy would be removed with the originals.
+				cloneItem.Selected = False
 				Items.Insert(iTo, cloneItem)
 			Next
 

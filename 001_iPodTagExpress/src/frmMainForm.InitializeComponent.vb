@@ -718,6 +718,7 @@ Partial Public Class frmMainForm
         '_filterPanelControl
         '
         Me._filterPanelControl.BackColor = System.Drawing.Color.Transparent
+        Me._filterPanelControl.ForeColor = System.Drawing.SystemColors.ControlText
         Me._filterPanelControl.Controls.Add(Me._filterClickCaptionLabel)
         Me._filterPanelControl.Controls.Add(Me._playlistFilterByGenreCombo)
         Me._filterPanelControl.Controls.Add(Me._playlistFilterByTitleButton)
@@ -791,6 +792,7 @@ Partial Public Class frmMainForm
         '_filterRolodexPanel
         '
         Me._filterRolodexPanel.BackColor = System.Drawing.Color.Transparent
+        Me._filterRolodexPanel.ForeColor = System.Drawing.SystemColors.ControlText
         Me._filterRolodexPanel.Controls.Add(Me._filterArtistZButton)
         Me._filterRolodexPanel.Controls.Add(Me._filterArtistYButton)
         Me._filterRolodexPanel.Controls.Add(Me._filterArtistXButton)
@@ -831,7 +833,7 @@ Partial Public Class frmMainForm
         Me._filterArtistAllButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me._filterArtistAllButton.Location = New System.Drawing.Point(4, 4)
         Me._filterArtistAllButton.Name = StringResolver.ResolveString(-1449034840)
-        Me._filterArtistAllButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistAllButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistAllButton.TabIndex = 0
         Me._filterArtistAllButton.Text = "All"
         AddHandler Me._filterArtistAllButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -840,9 +842,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistNumericButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistNumericButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistNumericButton.Location = New System.Drawing.Point(36, 4)
+        Me._filterArtistNumericButton.Location = New System.Drawing.Point(34, 4)
         Me._filterArtistNumericButton.Name = "filterArtistNumericButton"
-        Me._filterArtistNumericButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistNumericButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistNumericButton.TabIndex = 1
         Me._filterArtistNumericButton.Text = StringResolver.ResolveString(-1449035939)
         AddHandler Me._filterArtistNumericButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -851,9 +853,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistAButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistAButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistAButton.Location = New System.Drawing.Point(68, 4)
+        Me._filterArtistAButton.Location = New System.Drawing.Point(64, 4)
         Me._filterArtistAButton.Name = "filterArtistAButton"
-        Me._filterArtistAButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistAButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistAButton.TabIndex = 2
         Me._filterArtistAButton.Text = "A"
         AddHandler Me._filterArtistAButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -862,9 +864,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistBButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistBButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistBButton.Location = New System.Drawing.Point(100, 4)
+        Me._filterArtistBButton.Location = New System.Drawing.Point(94, 4)
         Me._filterArtistBButton.Name = "filterArtistBButton"
-        Me._filterArtistBButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistBButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistBButton.TabIndex = 3
         Me._filterArtistBButton.Text = "B"
         AddHandler Me._filterArtistBButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -873,9 +875,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistCButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistCButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistCButton.Location = New System.Drawing.Point(132, 4)
+        Me._filterArtistCButton.Location = New System.Drawing.Point(124, 4)
         Me._filterArtistCButton.Name = "filterArtistCButton"
-        Me._filterArtistCButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistCButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistCButton.TabIndex = 4
         Me._filterArtistCButton.Text = "C"
         AddHandler Me._filterArtistCButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -884,9 +886,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistDButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistDButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistDButton.Location = New System.Drawing.Point(164, 4)
+        Me._filterArtistDButton.Location = New System.Drawing.Point(154, 4)
         Me._filterArtistDButton.Name = "filterArtistDButton"
-        Me._filterArtistDButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistDButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistDButton.TabIndex = 5
         Me._filterArtistDButton.Text = "D"
         AddHandler Me._filterArtistDButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -895,9 +897,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistEButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistEButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistEButton.Location = New System.Drawing.Point(196, 4)
+        Me._filterArtistEButton.Location = New System.Drawing.Point(184, 4)
         Me._filterArtistEButton.Name = "filterArtistEButton"
-        Me._filterArtistEButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistEButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistEButton.TabIndex = 6
         Me._filterArtistEButton.Text = "E"
         AddHandler Me._filterArtistEButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -906,9 +908,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistFButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistFButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistFButton.Location = New System.Drawing.Point(228, 4)
+        Me._filterArtistFButton.Location = New System.Drawing.Point(214, 4)
         Me._filterArtistFButton.Name = "filterArtistFButton"
-        Me._filterArtistFButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistFButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistFButton.TabIndex = 7
         Me._filterArtistFButton.Text = "F"
         AddHandler Me._filterArtistFButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -917,9 +919,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistGButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistGButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistGButton.Location = New System.Drawing.Point(260, 4)
+        Me._filterArtistGButton.Location = New System.Drawing.Point(244, 4)
         Me._filterArtistGButton.Name = "filterArtistGButton"
-        Me._filterArtistGButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistGButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistGButton.TabIndex = 8
         Me._filterArtistGButton.Text = "G"
         AddHandler Me._filterArtistGButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -928,9 +930,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistHButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistHButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistHButton.Location = New System.Drawing.Point(292, 4)
+        Me._filterArtistHButton.Location = New System.Drawing.Point(274, 4)
         Me._filterArtistHButton.Name = "filterArtistHButton"
-        Me._filterArtistHButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistHButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistHButton.TabIndex = 9
         Me._filterArtistHButton.Text = "H"
         AddHandler Me._filterArtistHButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -939,9 +941,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistIButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistIButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistIButton.Location = New System.Drawing.Point(324, 4)
+        Me._filterArtistIButton.Location = New System.Drawing.Point(304, 4)
         Me._filterArtistIButton.Name = "filterArtistIButton"
-        Me._filterArtistIButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistIButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistIButton.TabIndex = 10
         Me._filterArtistIButton.Text = "I"
         AddHandler Me._filterArtistIButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -950,9 +952,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistJButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistJButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistJButton.Location = New System.Drawing.Point(356, 4)
+        Me._filterArtistJButton.Location = New System.Drawing.Point(334, 4)
         Me._filterArtistJButton.Name = "filterArtistJButton"
-        Me._filterArtistJButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistJButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistJButton.TabIndex = 11
         Me._filterArtistJButton.Text = "J"
         AddHandler Me._filterArtistJButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -961,9 +963,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistKButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistKButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistKButton.Location = New System.Drawing.Point(388, 4)
+        Me._filterArtistKButton.Location = New System.Drawing.Point(364, 4)
         Me._filterArtistKButton.Name = "filterArtistKButton"
-        Me._filterArtistKButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistKButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistKButton.TabIndex = 12
         Me._filterArtistKButton.Text = "K"
         AddHandler Me._filterArtistKButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -972,9 +974,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistLButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistLButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistLButton.Location = New System.Drawing.Point(420, 4)
+        Me._filterArtistLButton.Location = New System.Drawing.Point(394, 4)
         Me._filterArtistLButton.Name = "filterArtistLButton"
-        Me._filterArtistLButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistLButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistLButton.TabIndex = 13
         Me._filterArtistLButton.Text = "L"
         AddHandler Me._filterArtistLButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -983,9 +985,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistMButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistMButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistMButton.Location = New System.Drawing.Point(452, 4)
+        Me._filterArtistMButton.Location = New System.Drawing.Point(424, 4)
         Me._filterArtistMButton.Name = "filterArtistMButton"
-        Me._filterArtistMButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistMButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistMButton.TabIndex = 14
         Me._filterArtistMButton.Text = "M"
         AddHandler Me._filterArtistMButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -994,9 +996,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistNButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistNButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistNButton.Location = New System.Drawing.Point(484, 4)
+        Me._filterArtistNButton.Location = New System.Drawing.Point(454, 4)
         Me._filterArtistNButton.Name = "filterArtistNButton"
-        Me._filterArtistNButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistNButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistNButton.TabIndex = 15
         Me._filterArtistNButton.Text = "N"
         AddHandler Me._filterArtistNButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -1005,9 +1007,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistOButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistOButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistOButton.Location = New System.Drawing.Point(516, 4)
+        Me._filterArtistOButton.Location = New System.Drawing.Point(484, 4)
         Me._filterArtistOButton.Name = "filterArtistOButton"
-        Me._filterArtistOButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistOButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistOButton.TabIndex = 16
         Me._filterArtistOButton.Text = "O"
         AddHandler Me._filterArtistOButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -1016,9 +1018,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistPButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistPButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistPButton.Location = New System.Drawing.Point(548, 4)
+        Me._filterArtistPButton.Location = New System.Drawing.Point(514, 4)
         Me._filterArtistPButton.Name = "filterArtistPButton"
-        Me._filterArtistPButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistPButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistPButton.TabIndex = 17
         Me._filterArtistPButton.Text = "P"
         AddHandler Me._filterArtistPButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -1027,9 +1029,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistQButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistQButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistQButton.Location = New System.Drawing.Point(580, 4)
+        Me._filterArtistQButton.Location = New System.Drawing.Point(544, 4)
         Me._filterArtistQButton.Name = "filterArtistQButton"
-        Me._filterArtistQButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistQButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistQButton.TabIndex = 18
         Me._filterArtistQButton.Text = "Q"
         AddHandler Me._filterArtistQButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -1038,9 +1040,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistRButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistRButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistRButton.Location = New System.Drawing.Point(612, 4)
+        Me._filterArtistRButton.Location = New System.Drawing.Point(574, 4)
         Me._filterArtistRButton.Name = "filterArtistRButton"
-        Me._filterArtistRButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistRButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistRButton.TabIndex = 19
         Me._filterArtistRButton.Text = "R"
         AddHandler Me._filterArtistRButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -1049,9 +1051,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistSButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistSButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistSButton.Location = New System.Drawing.Point(644, 4)
+        Me._filterArtistSButton.Location = New System.Drawing.Point(604, 4)
         Me._filterArtistSButton.Name = "filterArtistSButton"
-        Me._filterArtistSButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistSButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistSButton.TabIndex = 20
         Me._filterArtistSButton.Text = "S"
         AddHandler Me._filterArtistSButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -1060,9 +1062,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistTButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistTButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistTButton.Location = New System.Drawing.Point(676, 4)
+        Me._filterArtistTButton.Location = New System.Drawing.Point(634, 4)
         Me._filterArtistTButton.Name = "filterArtistTButton"
-        Me._filterArtistTButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistTButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistTButton.TabIndex = 21
         Me._filterArtistTButton.Text = "T"
         AddHandler Me._filterArtistTButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -1071,9 +1073,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistUButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistUButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistUButton.Location = New System.Drawing.Point(708, 4)
+        Me._filterArtistUButton.Location = New System.Drawing.Point(664, 4)
         Me._filterArtistUButton.Name = "filterArtistUButton"
-        Me._filterArtistUButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistUButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistUButton.TabIndex = 22
         Me._filterArtistUButton.Text = "U"
         AddHandler Me._filterArtistUButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -1082,9 +1084,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistVButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistVButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistVButton.Location = New System.Drawing.Point(740, 4)
+        Me._filterArtistVButton.Location = New System.Drawing.Point(694, 4)
         Me._filterArtistVButton.Name = "filterArtistVButton"
-        Me._filterArtistVButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistVButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistVButton.TabIndex = 23
         Me._filterArtistVButton.Text = "V"
         AddHandler Me._filterArtistVButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -1093,9 +1095,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistWButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistWButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistWButton.Location = New System.Drawing.Point(772, 4)
+        Me._filterArtistWButton.Location = New System.Drawing.Point(724, 4)
         Me._filterArtistWButton.Name = "filterArtistWButton"
-        Me._filterArtistWButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistWButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistWButton.TabIndex = 24
         Me._filterArtistWButton.Text = "W"
         AddHandler Me._filterArtistWButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -1104,9 +1106,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistXButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistXButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistXButton.Location = New System.Drawing.Point(804, 4)
+        Me._filterArtistXButton.Location = New System.Drawing.Point(754, 4)
         Me._filterArtistXButton.Name = "filterArtistXButton"
-        Me._filterArtistXButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistXButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistXButton.TabIndex = 25
         Me._filterArtistXButton.Text = "X"
         AddHandler Me._filterArtistXButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -1115,9 +1117,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistYButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistYButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistYButton.Location = New System.Drawing.Point(836, 4)
+        Me._filterArtistYButton.Location = New System.Drawing.Point(784, 4)
         Me._filterArtistYButton.Name = "filterArtistYButton"
-        Me._filterArtistYButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistYButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistYButton.TabIndex = 26
         Me._filterArtistYButton.Text = "Y"
         AddHandler Me._filterArtistYButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -1126,9 +1128,9 @@ Partial Public Class frmMainForm
         '
         Me._filterArtistZButton.BackColor = System.Drawing.Color.LightGray
         Me._filterArtistZButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me._filterArtistZButton.Location = New System.Drawing.Point(868, 4)
+        Me._filterArtistZButton.Location = New System.Drawing.Point(814, 4)
         Me._filterArtistZButton.Name = "filterArtistZButton"
-        Me._filterArtistZButton.Size = New System.Drawing.Size(30, 24)
+        Me._filterArtistZButton.Size = New System.Drawing.Size(28, 24)
         Me._filterArtistZButton.TabIndex = 27
         Me._filterArtistZButton.Text = "Z"
         AddHandler Me._filterArtistZButton.Click, AddressOf Me.OnPlaylistButtonClick
@@ -1167,6 +1169,7 @@ Partial Public Class frmMainForm
         '
         '_playlistsSaveChangesButton
         '
+        Me._playlistsSaveChangesButton.ForeColor = System.Drawing.SystemColors.ControlText
         Me._playlistsSaveChangesButton.Visible = False
         Me._playlistsSaveChangesButton.Location = New System.Drawing.Point(8, 84)
         Me._playlistsSaveChangesButton.Name = "playlistsSaveChangesButton"
@@ -1177,6 +1180,7 @@ Partial Public Class frmMainForm
         '
         '_playlistTabCopyTracksToPCButton
         '
+        Me._playlistTabCopyTracksToPCButton.ForeColor = System.Drawing.SystemColors.ControlText
         Me._playlistTabCopyTracksToPCButton.Visible = False
         Me._playlistTabCopyTracksToPCButton.Location = New System.Drawing.Point(102, 84)
         Me._playlistTabCopyTracksToPCButton.Name = "playlistTabCopyTracksToPCButton"
@@ -1187,6 +1191,7 @@ Partial Public Class frmMainForm
         '
         '_playlistTabCopyPlaylistToPCButton
         '
+        Me._playlistTabCopyPlaylistToPCButton.ForeColor = System.Drawing.SystemColors.ControlText
         Me._playlistTabCopyPlaylistToPCButton.Visible = False
         Me._playlistTabCopyPlaylistToPCButton.Location = New System.Drawing.Point(196, 84)
         Me._playlistTabCopyPlaylistToPCButton.Name = "playlistTabCopyPlaylistToPCButton"
@@ -1198,6 +1203,7 @@ Partial Public Class frmMainForm
         '_createM3uOnCopyCheckBox
         '
         Me._createM3uOnCopyCheckBox.BackColor = System.Drawing.Color.Transparent
+        Me._createM3uOnCopyCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
         Me._createM3uOnCopyCheckBox.Visible = False
         Me._createM3uOnCopyCheckBox.AutoSize = True
         Me._createM3uOnCopyCheckBox.Location = New System.Drawing.Point(292, 88)
@@ -1208,6 +1214,7 @@ Partial Public Class frmMainForm
         '
         '_playlistsTabShuffleButton
         '
+        Me._playlistsTabShuffleButton.ForeColor = System.Drawing.SystemColors.ControlText
         Me._playlistsTabShuffleButton.Visible = False
         Me._playlistsTabShuffleButton.Location = New System.Drawing.Point(346, 84)
         Me._playlistsTabShuffleButton.Name = "playlistsTabShuffleButton"
@@ -1218,6 +1225,7 @@ Partial Public Class frmMainForm
         '
         '_playlistsTabDeleteButton
         '
+        Me._playlistsTabDeleteButton.ForeColor = System.Drawing.SystemColors.ControlText
         Me._playlistsTabDeleteButton.Visible = False
         Me._playlistsTabDeleteButton.Location = New System.Drawing.Point(440, 84)
         Me._playlistsTabDeleteButton.Name = "playlistsTabDeleteButton"
@@ -1228,6 +1236,7 @@ Partial Public Class frmMainForm
         '
         '_playlistClearPlaylistButton
         '
+        Me._playlistClearPlaylistButton.ForeColor = System.Drawing.SystemColors.ControlText
         Me._playlistClearPlaylistButton.Location = New System.Drawing.Point(534, 84)
         Me._playlistClearPlaylistButton.Name = "playlistClearPlaylistButton"
         Me._playlistClearPlaylistButton.Size = New System.Drawing.Size(90, 24)
@@ -1238,6 +1247,7 @@ Partial Public Class frmMainForm
         '_playListTotalTimeLabel
         '
         Me._playListTotalTimeLabel.BackColor = System.Drawing.Color.Transparent
+        Me._playListTotalTimeLabel.ForeColor = System.Drawing.SystemColors.ControlText
         Me._playListTotalTimeLabel.Visible = False
         Me._playListTotalTimeLabel.AutoSize = True
         Me._playListTotalTimeLabel.Location = New System.Drawing.Point(640, 90)
@@ -1274,6 +1284,7 @@ Partial Public Class frmMainForm
         '_onlineLookupControlPanel
         '
         Me._onlineLookupControlPanel.BackColor = System.Drawing.Color.Transparent
+        Me._onlineLookupControlPanel.ForeColor = System.Drawing.SystemColors.ControlText
         Me._onlineLookupControlPanel.Controls.Add(Me._onlineLookupThumbnailPictureBox)
         Me._onlineLookupControlPanel.Controls.Add(Me._legendNoMatchFoundLabel)
         Me._onlineLookupControlPanel.Controls.Add(Me._legendCertainMatchLabel)
@@ -1791,6 +1802,7 @@ Partial Public Class frmMainForm
         '
         '_reconnectIPodButton
         '
+        Me._reconnectIPodButton.ForeColor = System.Drawing.SystemColors.ControlText
         Me._reconnectIPodButton.Visible = False
         Me._reconnectIPodButton.Location = New System.Drawing.Point(354, 184)
         Me._reconnectIPodButton.Name = "reconnectIPodButton"
