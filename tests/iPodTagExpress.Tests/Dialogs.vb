@@ -1,0 +1,55 @@
+Imports System.Windows.Forms
+
+''' <summary>
+''' Answers the dialogs that the program opens while a test runs: each open window other than the
+''' main window is handed to the next queued answer (or closed when none is queued). Message boxes
+''' are recorded with their text.
+''' </summary>
+Public NotInheritable Class Dialogs
+    Private Shared ReadOnly _answers As New Queue(Of Action(Of Form))
+    Private Shared ReadOnly _timer As New Timer With {.Interval = 100}
+    Public Shared ReadOnly Messages As New List(Of String)
+
+    Public Shared Sub Watch()
+        AddHandler _timer.Tick, AddressOf Answer
+        _timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' The next dialog is handed to answer.
+    ''' </summary>
+    Public Shared Sub Expect(ByVal answer As Action(Of Form))
+        _answers.Enqueue(answer)
+    End Sub
+
+    ''' <summary>
+    ''' The next message box is answered with the button whose caption is given.
+    ''' </summary>
+    Public Shared Sub ExpectMessage(ByVal button As String)
+        Expect(Sub(box) Click(box, button))
+    End Sub
+
+    Public Shared Sub Click(ByVal dialog As Control, ByVal caption As String)
+        For Each child As Control In dialog.Controls
+            If TypeOf child Is Button AndAlso child.Text.Replace("&", String.Empty) = caption AndAlso child.Visible Then
+                CType(child, Button).PerformClick()
+                Exit Sub
+            End If
+            Click(child, caption)
+        Next
+    End Sub
+
+    Private Shared Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
+        For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If open Is iPodTagExpress.My.MyProject.Forms.frmMainForm OrElse Not open.Visible Then Continue For
+            Dim text As Reflection.FieldInfo = open.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(open)))
+            If _answers.Count > 0 Then
+                _answers.Dequeue().Invoke(open)
+            Else
+                open.Close()
+            End If
+        Next
+    End Sub
+
+End Class
