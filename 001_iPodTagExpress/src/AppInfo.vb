@@ -8,8 +8,8 @@ Namespace Global.AppInfo
         Public Shared ReleaseTitle As String = "iPodTagExpress"
         Public Shared Version2 As String = "iPodTagExpressBeta"
         Public Shared StableVersionFile As String = "iPodTagExpress"
-        Public Shared ReleaseRevision As String = Windows.Forms.Application.ProductVersion
-        Public Shared PRODUCT_VERSION As String = Windows.Forms.Application.ProductVersion
+        Public Shared ReleaseRevision As String = Reflection.Assembly.GetExecutingAssembly().GetName().Version.ToString()
+        Public Shared PRODUCT_VERSION As String = ReleaseRevision
         Public Shared PRODUCT_FULL_VERSION As String = Reflection.Assembly.GetExecutingAssembly().FullName
         ' The update check reads this as MM/DD/YYYY.
         Public Shared ReleaseDate As String = IO.File.GetLastWriteTime(Reflection.Assembly.GetExecutingAssembly().Location).ToString("MM/dd/yyyy")

@@ -2,12 +2,13 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' Answers the dialogs that the program opens while a test runs: each open window other than the
-''' main window is handed to the next queued answer (or closed when none is queued). Message boxes
+''' main window that the program shows modally is handed to the next queued answer (or closed when none is queued). Message boxes
 ''' are recorded with their text.
 ''' </summary>
 Public NotInheritable Class Dialogs
     Private Shared ReadOnly _answers As New Queue(Of Action(Of Form))
     Private Shared ReadOnly _timer As New Timer With {.Interval = 100}
+    Private Shared ReadOnly _answered As New HashSet(Of Form)
     Public Shared ReadOnly Messages As New List(Of String)
 
     Public Shared Sub Watch()
@@ -41,7 +42,12 @@ Public NotInheritable Class Dialogs
 
     Private Shared Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If open Is iPodTagExpress.My.MyProject.Forms.frmMainForm OrElse Not open.Visible Then Continue For
+            If Not open.Modal OrElse Not open.Visible Then Continue For
+            ' A dialog that its answer left open is closed on the next tick.
+            If Not _answered.Add(open) Then
+                open.Close()
+                Continue For
+            End If
             Dim text As Reflection.FieldInfo = open.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
             If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(open)))
             If _answers.Count > 0 Then
