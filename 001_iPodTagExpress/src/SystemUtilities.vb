@@ -863,13 +863,4 @@ NotInheritable Friend Class SystemUtilities
         Return genre
     End Function
 
-    ''' <summary>
-    ''' Repaints every open window so that status texts changed elsewhere show at once.
-    ''' </summary>
-    Public Sub RefreshStatus()
-        For Each openForm As Form In Application.OpenForms
-            openForm.Refresh()
-        Next
-    End Sub
-
 End Class

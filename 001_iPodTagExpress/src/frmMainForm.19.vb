@@ -117,10 +117,10 @@ Partial Public Class frmMainForm
     End Function
 
     Private Sub RefreshDeviceStatus(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' The marker is pushed before RefreshStatus and popped after it returns, so the stack
-        ' depth is the same afterwards.
+        ' The marker is pushed before the deliberate error, which skips the pop and goes to the
+        ' unhandled-error dialog, so the marker stays on the stack.
         Global.AppState._undoStack.Push(StringResolver.ResolveString(-1449015689))
-        SharedState.SharedInstance.RefreshStatus()
+        SharedState.SharedInstance.TriggerDivideByZero()
         Global.AppState._undoStack.Pop()
 
     End Sub

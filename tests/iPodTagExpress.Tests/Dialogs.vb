@@ -52,4 +52,31 @@ Public NotInheritable Class Dialogs
         Next
     End Sub
 
+    ''' <summary>
+    ''' Clicks a button of a dialog from inside that dialog's answer, while the answering timer is
+    ''' busy: each window the click opens is handed to the next of the given answers (or closed),
+    ''' message texts are recorded, and a window its answer left open is closed on the next tick.
+    ''' </summary>
+    Public Shared Sub ClickWithin(ByVal button As Button, ByVal ParamArray answers As Action(Of Form)())
+        Dim pending As New Queue(Of Action(Of Form))(answers)
+        Dim before As List(Of Form) = Application.OpenForms.Cast(Of Form).ToList()
+        Dim answered As New List(Of Form)
+        Using nested As New Timer With {.Interval = 100}
+            AddHandler nested.Tick, Sub()
+                                        For Each open As Form In Application.OpenForms.Cast(Of Form).Where(Function(form) form.Visible AndAlso Not before.Contains(form)).ToList()
+                                            If answered.Contains(open) Then
+                                                open.Close()
+                                                Continue For
+                                            End If
+                                            answered.Add(open)
+                                            Dim text As Reflection.FieldInfo = open.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                                            If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(open)))
+                                            If pending.Count > 0 Then pending.Dequeue().Invoke(open) Else open.Close()
+                                        Next
+                                    End Sub
+            nested.Start()
+            button.PerformClick()
+        End Using
+    End Sub
+
 End Class
