@@ -630,8 +630,8 @@ Partial Public Class frmMainForm
 
         ' Each pass picks a random row still in the list and removes it, so rows are drawn without
         ' replacement. The upper bound of Next is exclusive, so i stays in range as the list
-        ' shrinks.
-        For Each lvi As ListViewItem In GetPrimaryView.Items
+        ' shrinks. The loop runs over a copy of the rows, so it makes one pass per row.
+        For Each lvi As ListViewItem In GetPrimaryView.Items.Cast(Of ListViewItem).ToArray()
 
 
             Dim i As Integer = rnd.Next(0, GetPrimaryView.Items.Count)

@@ -21,6 +21,9 @@ Partial Public Class frmMainForm
             Me.Cursor = Cursors.WaitCursor
             If RenameIDevicePlayList(objRenamePlaylistForm.strOldPlaylistName, objRenamePlaylistForm.strNewPlaylistName) Then
                 GetPanelView03().SetText(objRenamePlaylistForm.strNewPlaylistName)
+                ' The marks and saves look the playlist up by its item key and the current name.
+                GetPlaylistView().FocusedItem.Name = objRenamePlaylistForm.strNewPlaylistName
+                m_strCurrentPlaylist = objRenamePlaylistForm.strNewPlaylistName
             End If
             GetPlaylistView().FocusedItem.Text = objRenamePlaylistForm.strNewPlaylistName
             Me.Cursor = Cursors.Arrow

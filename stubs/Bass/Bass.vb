@@ -44,10 +44,12 @@ Namespace Un4seen.Bass
 
         ' Returns a new handle, or 0 when the file is missing or its length cannot be read.
         ' The program always passes offset 0 and length 0 (the whole file).
+        ' Like the real library, the format comes from the content: a name with no known extension
+        ' is read as MPEG audio, which fails on anything else.
         Public Shared Function BASS_StreamCreateFile(ByVal file As String, ByVal offset As Long, ByVal length As Long, ByVal flags As BASSStream) As Integer
             Dim c As New Channel
             Try
-                Using f As TagLib.File = TagLib.File.Create(file)
+                Using f As TagLib.File = OpenAudio(file)
                     c.Length = f.Properties.Duration.TotalSeconds
                 End Using
             Catch
@@ -56,6 +58,14 @@ Namespace Un4seen.Bass
             m_iLastHandle += 1
             m_Channels.Add(m_iLastHandle, c)
             Return m_iLastHandle
+        End Function
+
+        Private Shared Function OpenAudio(ByVal file As String) As TagLib.File
+            Try
+                Return TagLib.File.Create(file)
+            Catch ex As TagLib.UnsupportedFormatException
+                Return TagLib.File.Create(file, "taglib/mp3", TagLib.ReadStyle.Average)
+            End Try
         End Function
 
         Public Shared Function BASS_StreamFree(ByVal handle As Integer) As Boolean
