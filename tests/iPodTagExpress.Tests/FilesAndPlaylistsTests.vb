@@ -120,6 +120,8 @@ Public Class FilesAndPlaylistsTests
         MainWindow.Connect()
         form.GetMainTabControl().SelectedTab = form.GetMainTabPage()
         form._playlistsNewPlaylistButton.PerformClick()
+        EndLabelEdit(form.GetPlaylistView(), "evening")
+        Assert.Equal("'New Playlist' is already created. Please rename this playlist.", form.GetMainStatusBar().Text)
         EndLabelEdit(form.GetPlaylistView(), "Morning Mix")
 
         SelectTracks(form, "Morning Tide")
