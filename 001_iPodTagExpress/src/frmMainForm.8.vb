@@ -246,7 +246,7 @@ Partial Public Class frmMainForm
         ' "Filter..." is the placeholder text, not a filter, so the list is left alone.
         If GetSelectionComboBox().Text = "Filter..." Then Exit Sub
         GetSecondaryView().Items.Clear()
-        PopulateTrackList(m_strCurrentPlaylist, GetSelectionComboBox().Text, False)
+        PopulateTrackList(StringResolver.ResolveString(-1449063158), GetSelectionComboBox().Text, False)
         Application.DoEvents()
         GetSecondaryView().Focus()
         Application.DoEvents()
