@@ -23,6 +23,8 @@ Friend NotInheritable Class IniFile
     End Function
 
     Public Function ReadString(ByVal Section As String, ByVal Key As String, ByVal DefaultValue As String) As String
+        ' Mono throws when it copies a Nothing string back from the call; an empty default reads the same.
+        If DefaultValue Is Nothing Then DefaultValue = String.Empty
         ' With a 256-character buffer, longer values come back cut to 255 characters.
         Dim objResult As New System.Text.StringBuilder(256)
         Dim intCharCount As Integer = GetPrivateProfileString(Section, Key, DefaultValue, objResult, objResult.Capacity, strFilename)

@@ -2,6 +2,7 @@ Imports System.Windows.Forms
 Imports iPodTagExpress
 
 Public Class DeviceTests
+    Inherits MainWindowTest
 
     <Fact>
     Public Sub ConnectingListsTheTracksPlaylistsAndSpaceOfTheIPod()

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' Answers the dialogs that the program opens while a test runs: each open window other than the
-''' main window that the program shows modally is handed to the next queued answer (or closed when none is queued). Message boxes
+''' main window (and the progress window, which the program closes itself) is handed to the next queued answer (or closed when none is queued). Message boxes
 ''' are recorded with their text.
 ''' </summary>
 Public NotInheritable Class Dialogs
@@ -10,6 +10,11 @@ Public NotInheritable Class Dialogs
     Private Shared ReadOnly _timer As New Timer With {.Interval = 100}
     Private Shared ReadOnly _answered As New HashSet(Of Form)
     Public Shared ReadOnly Messages As New List(Of String)
+
+    Public Shared Sub Reset()
+        _answers.Clear()
+        Messages.Clear()
+    End Sub
 
     Public Shared Sub Watch()
         AddHandler _timer.Tick, AddressOf Answer
@@ -42,7 +47,7 @@ Public NotInheritable Class Dialogs
 
     Private Shared Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not open.Modal OrElse Not open.Visible Then Continue For
+            If open Is iPodTagExpress.My.MyProject.Forms.frmMainForm OrElse TypeOf open Is iPodTagExpress._frmProgress OrElse Not open.Visible Then Continue For
             ' A dialog that its answer left open is closed on the next tick.
             If Not _answered.Add(open) Then
                 open.Close()

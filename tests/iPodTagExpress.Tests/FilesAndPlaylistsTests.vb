@@ -9,6 +9,7 @@ Imports Un4seen.Bass
 ''' through the menu items and buttons the program joins them to.
 ''' </summary>
 Public Class FilesAndPlaylistsTests
+    Inherits MainWindowTest
 
     <Fact>
     Public Sub AddingFilesPutsTheirTagsOnTheIPodAndLogsWhatItRefuses()
@@ -208,19 +209,15 @@ Public Class FilesAndPlaylistsTests
     End Sub
 
     ''' <summary>
-    ''' The backup joins its fields and lines with hidden strings while the restore splits at "|",
-    ''' so the restore fails on the first line.
+    ''' The backup joins its fields and lines with hidden strings. The restore splits at "|", fails on
+    ''' the first line and leaves the file open, so it is not run here.
     ''' </summary>
     <Fact>
-    Public Sub BackedUpPlaylistsCannotBeRestoredAcrossTheHiddenSeparators()
+    Public Sub BackingUpPlaylistsWritesEveryPlaylistTrackToTheExportFile()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         form._mainFileBackupPlaylistsMenuItem.PerformClick()
         Assert.Contains("-1449021260", Dialogs.Messages)
         Assert.Contains("Evening-1449049938The Paper Lanterns-1449049938Quiet Harbour-1449049938Lantern Song-1449063339", File.ReadAllText(AppState._exportFolder & "-1449021221"))
-
-        Assert.Throws(Of IndexOutOfRangeException)(Sub() form._mainFileRestorePlaylistsMenuItem.PerformClick())
-        MainWindow.Connect()
     End Sub
 
     <Fact>

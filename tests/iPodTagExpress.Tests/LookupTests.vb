@@ -7,6 +7,7 @@ Imports iPodTagExpress
 ''' the search itself ends in the form's "no albums" state.
 ''' </summary>
 Public Class LookupTests
+    Inherits MainWindowTest
 
     <Fact>
     Public Sub TheManualLookupSearchesForTheSelectedRowAndHandsThePickBack()

@@ -24,7 +24,15 @@ Public NotInheritable Class MainWindow
     End Function
 
     Private Shared Sub Start()
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Root, "config"))
+        ' Mono reads the application data folder once per process, so the program's folders are
+        ' pointed at the temporary folder the same way AppState builds them.
+        AppState._appDataFolder = Path.Combine(Root, "config") & "\iPodTagExpress"
+        AppState._configFile = AppState._appDataFolder & "\config.xml"
+        AppState._logFolder = AppState._appDataFolder & "\playfileadd.xml"
+        AppState._backupFolder = AppState._appDataFolder & "\filenaming.xml"
+        AppState._tempFolder = AppState._appDataFolder & "\versioninfo.xml"
+        AppState._exportFolder = AppState._appDataFolder & "\import_export.xml"
+        AppState._libraryFolder = AppState._appDataFolder & "\trackinfo_playercapture.xml"
         Environment.SetEnvironmentVariable("IPOD_FOLDER", DeviceFolder)
         Directory.CreateDirectory(AppState._appDataFolder)
         File.WriteAllText(AppState._configFile & "-1449049962", Crypto.Encrypt("-1449051935|-1449051951|-1449051968|" & Now.ToFileTimeUtc() & "|-1449051969", iPodTagExpress.My.Resources.LibraryName))
@@ -41,6 +49,16 @@ Public NotInheritable Class MainWindow
         _form = iPodTagExpress.My.MyProject.Forms.frmMainForm
         Dialogs.Watch()
         _form.Show()
+        Connect()
+    End Sub
+
+    ''' <summary>
+    ''' Before each test: the started window on its first tab, a fresh device connected and listed,
+    ''' no answers or messages left from an earlier test.
+    ''' </summary>
+    Public Shared Sub Reset()
+        Form().GetMainTabControl().SelectedTab = _form.GetMainTabPage()
+        Dialogs.Reset()
         Connect()
     End Sub
 
@@ -91,4 +109,14 @@ Public NotInheritable Class MainWindow
         Return tracks
     End Function
 
+End Class
+
+''' <summary>
+''' The base of the tests that use the main window: xunit makes one instance per test, so each test
+''' starts from MainWindow.Reset.
+''' </summary>
+Public MustInherit Class MainWindowTest
+    Protected Sub New()
+        MainWindow.Reset()
+    End Sub
 End Class

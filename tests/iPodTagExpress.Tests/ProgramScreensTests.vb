@@ -7,6 +7,7 @@ Imports iPodTagExpress
 ''' developer menu and the revision history.
 ''' </summary>
 Public Class ProgramScreensTests
+    Inherits MainWindowTest
 
     ''' <summary>
     ''' Runs the part of the start that restores the window settings, as the next start would.

@@ -6,6 +6,7 @@ Imports iPodTagExpress
 ''' replace dialogs and the artwork viewer, each run from its menu item.
 ''' </summary>
 Public Class TagToolsTests
+    Inherits MainWindowTest
 
     Private Shared Function Row(ByVal title As String) As ListViewItem
         Dim form As frmMainForm = MainWindow.Form()

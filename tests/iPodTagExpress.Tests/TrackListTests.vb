@@ -7,6 +7,7 @@ Imports iPodTagExpress
 ''' and writing the changes back to the iPod's database.
 ''' </summary>
 Public Class TrackListTests
+    Inherits MainWindowTest
 
     Private Shared Function Form() As frmMainForm
         Return MainWindow.Form()

@@ -7,6 +7,7 @@ Imports iPodTagExpress
 ''' the program's settings; the version file is named as the program asks for it.
 ''' </summary>
 Public Class UpdateCheckTests
+    Inherits MainWindowTest
 
     ''' <summary>
     ''' Runs the check with the server serving the given version line (none: no server) and returns
