@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Threading
 
 ''' <summary>
-''' Prepares what the main form needs before it loads: the application data folders, and the error
+''' Prepares what the main form needs before it loads: the application data folders (System holds the revision history), and the error
 ''' dialog for errors that nothing else handles.
 ''' </summary>
 Module AppStartup
@@ -11,7 +11,7 @@ Module AppStartup
     ''' With debugging True, unhandled errors are left to the debugger instead of ErrorDialog.
     ''' </summary>
     Public Sub InitializeComponents(ByVal debugging As Boolean)
-        For Each folder As String In New String() {AppState._appDataFolder, AppState._logFolder, AppState._backupFolder, AppState._tempFolder, AppState._exportFolder, AppState._libraryFolder}
+        For Each folder As String In New String() {AppState._appDataFolder, AppState._logFolder, AppState._backupFolder, AppState._tempFolder, AppState._exportFolder, AppState._libraryFolder, AppState._appDataFolder & "\System"}
             Directory.CreateDirectory(folder)
         Next
         If Not debugging Then

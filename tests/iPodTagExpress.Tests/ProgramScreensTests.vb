@@ -118,7 +118,6 @@ Public Class ProgramScreensTests
         Dim folder As String = Path.Combine(AppState._appDataFolder, "System")
         Dim history As String = Path.Combine(folder, AppInfo.AppInfo.Version2 & "Revision_History.txt")
         Dim marker As String = Path.Combine(folder, AppInfo.AppInfo.Version2 & ".xml")
-        Directory.CreateDirectory(folder)
         File.WriteAllText(history, "Older notes" & vbCrLf)
         File.WriteAllText(marker, String.Empty)
         Dim changeLog As New frmChangeLog

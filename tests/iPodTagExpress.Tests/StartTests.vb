@@ -9,4 +9,15 @@ Public Class StartTests
         Assert.Equal(9, fields.Length)
     End Sub
 
+    <Fact>
+    Public Sub TheSharePodLibLicenceIsRefusedAndTheDeviceStaysUnlicensed()
+        Dim wasLicensed As Boolean = DeviceState._isLicensed
+        Try
+            Assert.ThrowsAny(Of Exception)(Sub() DeviceState.InitializeServices())
+            Assert.False(DeviceState._isLicensed)
+        Finally
+            DeviceState._isLicensed = wasLicensed
+        End Try
+    End Sub
+
 End Class
