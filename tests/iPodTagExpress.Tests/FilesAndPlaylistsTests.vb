@@ -14,7 +14,6 @@ Public Class FilesAndPlaylistsTests
     <Fact>
     Public Sub AddingFilesPutsTheirTagsOnTheIPodAndLogsWhatItRefuses()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         Dim folder As String = NewFolder()
         Dim dawn As String = MakeMp3(Path.Combine(folder, "dawn.mp3"), "Nova Reed", "Glass Hours", "Dawn Bells", 8)
         Dim field As String = MakeMp3(Path.Combine(folder, "field.mp3"), "Nova Reed", "Glass Hours", "Quiet Field", 8)
@@ -43,7 +42,6 @@ Public Class FilesAndPlaylistsTests
     <Fact>
     Public Sub AddingAFolderFindsNoFilesThroughTheHiddenSearchPatterns()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         Dim folder As String = NewFolder()
         MakeMp3(Path.Combine(folder, "dawn.mp3"), "Nova Reed", "Glass Hours", "Dawn Bells", 8)
         Dialogs.Expect(Sub(dialog) ChooseFolder(dialog, folder))
@@ -56,7 +54,6 @@ Public Class FilesAndPlaylistsTests
     <Fact>
     Public Sub RemovingSelectedTracksDeletesThemFromTheIPod()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         form._removeSelectedTracksFromIDeviceMenuItem.PerformClick()
         Assert.Contains("-1449022819", Dialogs.Messages)
 
@@ -78,7 +75,6 @@ Public Class FilesAndPlaylistsTests
     <Fact>
     Public Sub CopyingTracksToOneFolderWritesThemOffTheIPod()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         Dim target As String = NewFolder()
         SelectTracks(form, "Lantern Song", "Open Window")
         Dialogs.Expect(Sub(dialog) ChooseFolder(dialog, target))
@@ -94,7 +90,6 @@ Public Class FilesAndPlaylistsTests
     <Fact>
     Public Sub CopyingTracksToArtistAlbumFoldersStopsAtTheTrialCap()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         Dim target As String = NewFolder()
         SelectTracks(form, "Lantern Song", "Open Window")
         Dialogs.Expect(Sub(dialog) ChooseFolder(dialog, target))
@@ -118,7 +113,6 @@ Public Class FilesAndPlaylistsTests
     <Fact>
     Public Sub NewPlaylistTakesTracksByMenuAndByDropAndIsRenamedAndDeleted()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         form.GetMainTabControl().SelectedTab = form.GetMainTabPage()
         form._playlistsNewPlaylistButton.PerformClick()
         EndLabelEdit(form.GetPlaylistView(), "evening")
@@ -158,7 +152,6 @@ Public Class FilesAndPlaylistsTests
     <Fact>
     Public Sub EditingAPlaylistMovesRemovesShufflesSavesAndClearsItsTracks()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         OpenPlaylist(form, "Evening")
         SelectRows(form.GetPrimaryView(), "First Light")
         form._playlistEditorMoveToTopMenuItem.PerformClick()
@@ -189,7 +182,6 @@ Public Class FilesAndPlaylistsTests
     <Fact>
     Public Sub CopyingAPlaylistOrItsSelectedTracksWritesThemOffTheIPod()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         Dim target As String = NewFolder()
         OpenPlaylist(form, "Road Trip")
         form._playlistTabCopyTracksToPCButton.PerformClick()
@@ -223,7 +215,6 @@ Public Class FilesAndPlaylistsTests
     <Fact>
     Public Sub PlayingATrackPlaysACopyThatIsRemovedOnClose()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         ' About ten seconds of sound in place of the sample's one-second file.
         MakeMp3(DeviceFile("F03", "T1003.mp3"), "Mira Okafor", "Northern Rooms", "First Light", 400)
         form.GetMainTabControl().SelectedTab = form.GetMainTabPage()
@@ -259,7 +250,6 @@ Public Class FilesAndPlaylistsTests
     <Fact>
     Public Sub ExitAsksToSaveChangedPlaylistsAndThenSavesTheSettings()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         OpenPlaylist(form, "Evening")
         SelectRows(form.GetPrimaryView(), "First Light")
         form._playlistEditorMoveToTopMenuItem.PerformClick()
@@ -286,7 +276,7 @@ Public Class FilesAndPlaylistsTests
         ' The window goes on as after a new start: the closing code dropped the undo stack, and the
         ' settings it wrote are read back.
         AppState._undoStack = New Collections.Stack
-        sender.GetType().GetMethod("LoadWindowSettings", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(sender, Nothing)
+        MainWindow.ReadSettingsBack()
     End Sub
 
     ''' <summary>

@@ -12,7 +12,6 @@ Public Class LookupTests
     <Fact>
     Public Sub TheManualLookupSearchesForTheSelectedRowAndHandsThePickBack()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         Dim row As ListViewItem = form.GetSecondaryView().Items.Cast(Of ListViewItem).First(Function(item) item.SubItems(form.GetColumn23().Index).Text <> String.Empty)
         form.GetSecondaryView().SelectedItems.Clear()
         row.Selected = True

@@ -76,6 +76,24 @@ Public NotInheritable Class MainWindow
         _form._filterArtistAllButton.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' After a test has let the program's closing code run and cancelled the close: the settings it wrote
+    ''' are read back as at a new start. The folder caches keep what this session chose, because the
+    ''' program reads them once per run: read back, an empty folder turns into Nothing, which a second
+    ''' close in the same process refuses to save.
+    ''' </summary>
+    Public Shared Sub ReadSettingsBack()
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Dim caches As Reflection.FieldInfo() = {GetType(frmMainForm).GetField("LastFolderPathCache", flags), GetType(frmMainForm).GetField("LastImportPathCache", flags)}
+        Dim kept As Object() = caches.Select(Function(cache) cache.GetValue(_form)).ToArray()
+        For Each name As String In {"LoadWindowSettings", "RestoreMenuState"}
+            GetType(frmMainForm).GetMethod(name, flags).Invoke(_form, Nothing)
+        Next
+        For i As Integer = 0 To caches.Length - 1
+            caches(i).SetValue(_form, kept(i))
+        Next
+    End Sub
+
     Public Shared Sub WaitFor(ByVal condition As Func(Of Boolean))
         Dim deadline As Date = Now.AddSeconds(20)
         Do Until condition()

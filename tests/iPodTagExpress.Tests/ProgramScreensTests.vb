@@ -9,18 +9,8 @@ Imports iPodTagExpress
 Public Class ProgramScreensTests
     Inherits MainWindowTest
 
-    ''' <summary>
-    ''' Runs the part of the start that restores the window settings, as the next start would.
-    ''' </summary>
-    Private Shared Sub RestoreSettingsAsAtStart(ByVal form As frmMainForm)
-        For Each name As String In {"LoadWindowSettings", "RestoreMenuState"}
-            GetType(frmMainForm).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, Nothing)
-        Next
-    End Sub
-
     <Fact>
     Public Sub SettingsSavedOnClosingComeBackAtTheNextStartAndTheAdvertShowsOnce()
-        MainWindow.Connect()
         Dim form As frmMainForm = MainWindow.Form()
         Dim filterAsYouType As Boolean = form.GetMenuItem20().Checked
         form.GetMenuItem20().PerformClick()
@@ -41,7 +31,7 @@ Public Class ProgramScreensTests
         form.GetMenuItem20().PerformClick()
         form.Width = 900
         form.GetColumn14().Width = 80
-        RestoreSettingsAsAtStart(form)
+        MainWindow.ReadSettingsBack()
         Dim restored As Boolean() = {form.GetMenuItem20().Checked, form.Width = 1000, form.GetColumn14().Width = 123}
         form.GetMenuItem20().PerformClick()
         form._filterArtistAllButton.PerformClick()

@@ -25,7 +25,6 @@ Public Class TagToolsTests
     <Fact>
     Public Sub CopyArtistPutsTheFirstSelectedTracksArtistOnTheClipboard()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         SelectRows("Lantern Song", "Open Window")
         form._copyArtistMenuItem.PerformClick()
         Assert.Equal("The Paper Lanterns", Clipboard.GetText())
@@ -34,7 +33,6 @@ Public Class TagToolsTests
     <Fact>
     Public Sub PastedAlbumInfoAndArtworkReachTheIPodOnSync()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         SelectRows("Morning Tide")
         ' The preview keeps a track's artwork in its row's Tag; its own load stops at hidden strings.
         Row("Morning Tide").Tag = New Drawing.Bitmap(8, 8)
@@ -52,7 +50,6 @@ Public Class TagToolsTests
     <Fact>
     Public Sub TrackNumbersRenumberTheSelectionAndSortItsRows()
         Dim form As frmMainForm = MainWindow.Form()
-        MainWindow.Connect()
         SelectRows("Lantern Song", "First Light")
         form._sortTracksByTrackNumberMenuItem.PerformClick()
         Assert.Equal(Row("Lantern Song").Index - 1, Row("First Light").Index)

@@ -13,14 +13,6 @@ Public Class TrackListTests
         Return MainWindow.Form()
     End Function
 
-    ''' <summary>
-    ''' A fresh copy of the sample device, with the window started first.
-    ''' </summary>
-    Private Shared Sub Reconnect()
-        Form()
-        MainWindow.Connect()
-    End Sub
-
     Private Shared Function Titles() As List(Of String)
         Return MainWindow.ListedTracks().Select(Function(track) track.Split("|"c)(2)).ToList()
     End Function
@@ -50,13 +42,11 @@ Public Class TrackListTests
 
     <Fact>
     Public Sub RemovingTheIPodEmptiesTheListAndHidesTheTabs()
-        Reconnect()
         Directory.Delete(MainWindow.DeviceFolder, True)
         MainWindow.WaitFor(Function() Not DeviceState.IsConnectedAndReady())
         Assert.Empty(Form().GetSecondaryView().Items)
         Assert.False(Form().GetMainTabControl().Visible)
         Assert.True(Form().GetPanelView02().Visible)
-        Reconnect()
     End Sub
 
     <Fact>
@@ -71,7 +61,6 @@ Public Class TrackListTests
 
     <Fact>
     Public Sub FilterBoxEnterListsMatchesAndRefreshListsAllAgain()
-        Reconnect()
         Form().GetSearchTextBox().Text = "okafor"
         PressEnter(Form().GetSearchTextBox())
         Assert.Equal({"First Light", "Open Window"}, Titles())
@@ -81,7 +70,6 @@ Public Class TrackListTests
 
     <Fact>
     Public Sub FilterButtonsMatchArtistAlbumAndTitle()
-        Reconnect()
         Form().GetSearchTextBox().Text = "lanterns"
         Form()._playlistFilterByArtistButton.PerformClick()
         Assert.Equal({"Morning Tide", "Lantern Song"}, Titles())
@@ -98,7 +86,6 @@ Public Class TrackListTests
 
     <Fact>
     Public Sub GenreComboFiltersByTheGenreTyped()
-        Reconnect()
         Form().GetSelectionComboBox().Text = "jazz"
         PressEnter(Form().GetSelectionComboBox())
         Assert.Equal({"First Light", "Open Window"}, Titles())
@@ -106,7 +93,6 @@ Public Class TrackListTests
 
     <Fact>
     Public Sub ColumnClickSortsByTitleAndASecondClickReverses()
-        Reconnect()
         Dim column As Integer = Form().GetColumn17().Index
         Raise(Form().GetSecondaryView(), "OnColumnClick", New ColumnClickEventArgs(column))
         Assert.Equal({"First Light", "Lantern Song", "Morning Tide", "Open Window"}, Titles())
@@ -116,7 +102,6 @@ Public Class TrackListTests
 
     <Fact>
     Public Sub SelectAllSelectsTheTrackRowsOnly()
-        Reconnect()
         Form().GetSecondaryView().SelectedItems.Clear()
         Form()._selectAllMenuItem.PerformClick()
         Assert.Equal(4, Form().GetSecondaryView().SelectedItems.Count)
@@ -124,7 +109,6 @@ Public Class TrackListTests
 
     <Fact>
     Public Sub CheckAndUncheckSelectedAndAllOnTheLookupTab()
-        Reconnect()
         Dim view As ListView = Form().GetSecondaryView()
         Form().GetMainTabControl().SelectedTab = Form().GetTabPageOne()
         Try
@@ -154,7 +138,6 @@ Public Class TrackListTests
 
     <Fact>
     Public Sub EachOverrideDialogChangesItsFieldInTheSelectedRows()
-        Reconnect()
         SelectTracks("Morning Tide", "Lantern Song")
         Dialogs.Expect(Sub(dialog) Save(CType(dialog, frmOverRideTags).NewTagValueTextBox, "Lanterns", CType(dialog, frmOverRideTags).SaveButton))
         Form()._editArtistMenuItem.PerformClick()
@@ -176,7 +159,6 @@ Public Class TrackListTests
 
     <Fact>
     Public Sub SyncChangesWritesTheEditedRowsToTheIPod()
-        Reconnect()
         SelectTracks("First Light", "Open Window")
         Dialogs.Expect(Sub(dialog) Save(CType(dialog, frmOverRideYear).txtNewYearValue, "2020", CType(dialog, frmOverRideYear).btnSave))
         Form()._editYearMenuItem.PerformClick()
@@ -187,7 +169,6 @@ Public Class TrackListTests
 
     <Fact>
     Public Sub TrackNumberAndYearDialogsRefuseABadEntry()
-        Reconnect()
         SelectTracks("Morning Tide")
         Dialogs.Messages.Clear()
         Dialogs.Expect(Sub(dialog) Save(CType(dialog, frmOverRideTrackNumber).txtNewTrackNumberValue, String.Empty, CType(dialog, frmOverRideTrackNumber).btnSave))
