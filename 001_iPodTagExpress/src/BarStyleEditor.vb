@@ -26,7 +26,7 @@ Friend NotInheritable Class BarStyleEditor
             bar = CType(context.Instance, BarHost).Settings
         End If
 
-        Dim dlg As New GradientEditorDialog
+        Using dlg As New GradientEditorDialog
         With dlg
             Dim intWidth As Integer = 0
             Dim intHeight As Integer = 0
@@ -77,5 +77,6 @@ Friend NotInheritable Class BarStyleEditor
         editorService.ShowDialog(dlg)
         bar.Refresh()
         Return dlg.GetShape().BarSize
+        End Using
     End Function
 End Class
