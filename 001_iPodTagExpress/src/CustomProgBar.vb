@@ -41,7 +41,7 @@ Friend NotInheritable Class CornersPropertyConverter
                     CStr(value) & StringResolver.ResolveString(-1449130292))
             End Try
         Else
-            Return New ProgBar.CornersProperty
+            Return MyBase.ConvertFrom(context, culture, value)
         End If
         Return MyBase.ConvertFrom(context, culture, value)
     End Function
@@ -99,6 +99,7 @@ Friend NotInheritable Class ProgBarDesigner
                         Dim daMatrix As New System.Drawing.Drawing2D.Matrix
                         daMatrix.Rotate(ctl.GetTextAngle(ctl.TextAngle))
                         daStruct.DrawPath.Transform(daMatrix)
+                        daMatrix.Dispose()
                     End If
                     ' Rotate w/in rectangle.
                     '  --Needed to translate transform path.
