@@ -203,7 +203,7 @@ Friend NotInheritable Class DragReorderListView
 			End If
 
 			' Give back the focus to the item the drag ended on
-			If m_iDragIndexEnd > 0 Then
+			If m_iDragIndexEnd >= 0 Then
 				Items(m_iDragIndexEnd).Focused = True
 			End If
 		End If
@@ -303,8 +303,6 @@ Friend NotInheritable Class DragReorderListView
 			' The object that is being dragged is not text.
 			e.Effect = DragDropEffects.None
 		Else
-			MyBase.OnDragEnter(e)
-
 			' Get the type of the object that is being dragged.
 			Dim o As String = CStr(e.Data.GetData(m_strName.GetType()))
 
