@@ -105,12 +105,13 @@ Public NotInheritable Class GradientPanel
     Protected Overrides Sub OnPaintBackground(ByVal e As PaintEventArgs)
         MyBase.OnPaintBackground(e)
         e.Graphics.FillRectangle(_brush, Me.ClientRectangle)
-        Dim Sf As New StringFormat
+        Using Sf As New StringFormat, textBrush As New SolidBrush(_textColor)
         With Sf
             .Alignment = StringAlignment.Center
             .LineAlignment = StringAlignment.Center
-            e.Graphics.DrawString(_text, _textFont, New SolidBrush(_textColor), Convert.ToInt32(Me.ClientSize.Width / 2), Convert.ToInt32(Me.ClientSize.Height / 2) + _textOffsetY, Sf)
+            e.Graphics.DrawString(_text, _textFont, textBrush, Convert.ToInt32(Me.ClientSize.Width / 2), Convert.ToInt32(Me.ClientSize.Height / 2) + _textOffsetY, Sf)
         End With
+        End Using
     End Sub
 
     Protected Overrides Sub OnResize(ByVal e As EventArgs)
@@ -119,8 +120,8 @@ Public NotInheritable Class GradientPanel
             Try
                 RefreshBrush()
             Catch ex As Exception
-                MyBase.OnResize(e)
             End Try
+            MyBase.OnResize(e)
         End If
     End Sub
 
