@@ -361,6 +361,7 @@ Friend NotInheritable Class GradientProgressBar
 		Dim _rectangle As Rectangle = New Rectangle(0, -h, _fade.Width, _fade.Height)
 
 		_destinationGraphics.DrawImage(_fade, _rectangle, 0, 0, _fade.Width, _fade.Height, GraphicsUnit.Pixel, _attributes)
+		_attributes.Dispose()
 
 		_destinationGraphics.Restore(_state)
 		' The bar is drawn after the reflection so that it covers the part where the two overlap.
@@ -389,8 +390,9 @@ Friend NotInheritable Class GradientProgressBar
 		' Each tick closes one fifth of the remaining gap. Going from 50 to 100 gives 60, then 68,
 		' then 74.4.
 		_Value -= (_Value - _TargetValue) / 5
+		If Math.Abs(_Value - _TargetValue) < 0.1F Then _Value = _TargetValue
 
-		_ValueTimer.Enabled = If(_Increase = False, _Value <= _TargetValue, _Value >= _TargetValue)
+		_ValueTimer.Enabled = If(_Increase = False, _Value < _TargetValue, _Value > _TargetValue)
 
 		Refresh()
 
