@@ -584,22 +584,20 @@ NotInheritable Friend Class SystemUtilities
     End Function
 
     Public Function FormatFileSize(size As Long) As String
-        Dim formatted As String = String.Format(StringResolver.ResolveString(-1449003595), size)
-
         ' Thresholds are decimal powers of 1000, not 1024. Negative sizes fall in this branch, so
         ' the final Return is never reached.
         If size < 1000 Then
             Return StringResolver.ResolveString(-1449003605)
 
         ElseIf size >= 1000 And size < 1000000 Then
-            Return formatted & StringResolver.ResolveString(-1449064833)
+            Return String.Format(StringResolver.ResolveString(-1449003595), size / 1000) & StringResolver.ResolveString(-1449064833)
 
 
         ElseIf size >= 1000000 And size < 1000000000 Then
-            Return formatted & StringResolver.ResolveString(-1449003618)
+            Return String.Format(StringResolver.ResolveString(-1449003595), size / 1000000) & StringResolver.ResolveString(-1449003618)
 
         ElseIf size >= 1000000000 Then
-            Return formatted & StringResolver.ResolveString(-1449003644)
+            Return String.Format(StringResolver.ResolveString(-1449003595), size / 1000000000) & StringResolver.ResolveString(-1449003644)
 
         End If
         Return StringResolver.ResolveString(-1449003638)
@@ -663,7 +661,7 @@ NotInheritable Friend Class SystemUtilities
             process.StartInfo.FileName = StringResolver.ResolveString(-1449004387)
 
             If System.Environment.OSVersion.Version.Major >= 6 Then
-                process.StartInfo.UseShellExecute = False
+                process.StartInfo.UseShellExecute = True
                 process.StartInfo.Verb = StringResolver.ResolveString(-1449004405)
             End If
 
@@ -718,7 +716,7 @@ NotInheritable Friend Class SystemUtilities
         While searching
 
 
-            Dim item As New System.Windows.Forms.ListViewItem
+            Dim item As System.Windows.Forms.ListViewItem = Nothing
             If targetList.Items.Count > 0 Then
                 ' FindItemWithText matches items whose text begins with searchText,
                 ' case-insensitively.
