@@ -28,8 +28,10 @@ Module UpdateChecker
                 Exit Sub
             End If
             If UpdateWorker IsNot Nothing Then
-                ProgressFormHolder.GetProgressForm().WindowState = FormWindowState.Normal
-                ProgressFormHolder.GetProgressForm().BringToFront()
+                If ProgressFormHolder.GetProgressForm() IsNot Nothing Then
+                    ProgressFormHolder.GetProgressForm().WindowState = FormWindowState.Normal
+                    ProgressFormHolder.GetProgressForm().BringToFront()
+                End If
                 Exit Sub
             End If
             If ProgressFormHolder.GetProgressForm() IsNot Nothing AndAlso ProgressFormHolder.GetProgressForm().Visible Then
@@ -101,9 +103,10 @@ Module UpdateChecker
                         ProgressFormHolder.GetProgressForm().BringToFront()
                         Application.DoEvents()
                         Try
-                            Dim RetryRequest As System.Net.WebRequest = System.Net.WebRequest.Create(AppInfo.AppInfo.BetaUpdateUrl)
+                            Dim RetryRequest As System.Net.WebRequest = System.Net.WebRequest.Create(WebRequestO.RequestUri)
                             RetryRequest.Timeout = 5000
                             Dim RetryResponse As System.Net.WebResponse = RetryRequest.GetResponse
+                            RetryResponse.Close()
                             connUP = True
                         Catch ex2 As Exception
                             Application.DoEvents()
@@ -151,6 +154,7 @@ Module UpdateChecker
                 If Not IsSilent Then
                     MsgBox(ex.Message.ToString, MsgBoxStyle.OkOnly, Nothing)
                 End If
+                CheckFailed = True
             End If
             Exit Function
         End Try
@@ -180,9 +184,9 @@ Module UpdateChecker
                             Else
                                 If Not IsSilent Then
                                     MsgBox("There was a Problem accessing the Release Title on the update server. The title is invalid. Cancelling Beta-Check.", MsgBoxStyle.OkOnly, Nothing)
-                                    HasUpdate = False
-                                    Exit For
                                 End If
+                                HasUpdate = False
+                                Exit For
                             End If
                         Case Is = 1
                             'Filename
@@ -213,7 +217,10 @@ Module UpdateChecker
 
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.OkOnly, Nothing)
+            FileClose(FFile)
+            If Not IsSilent Then
+                MsgBox(ex.Message.ToString, MsgBoxStyle.OkOnly, Nothing)
+            End If
             CheckForBetaPrograms = False
             Exit Function
         End Try

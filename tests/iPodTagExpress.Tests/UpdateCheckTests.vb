@@ -10,8 +10,8 @@ Public Class UpdateCheckTests
     Inherits MainWindowTest
 
     ''' <summary>
-    ''' Runs the check with the server serving the given version line (none: no server) and returns
-    ''' the texts of the messages shown; an offered update is declined.
+    ''' Runs the check with the server serving the given version line (none: no server; empty: no
+    ''' version file) and returns the texts of the messages shown; an offered update is declined.
     ''' </summary>
     Private Shared Function CheckForUpdates(ByVal versionLine As String) As List(Of String)
         Dim form As frmMainForm = MainWindow.Form()
@@ -19,7 +19,11 @@ Public Class UpdateCheckTests
         If versionLine IsNot Nothing Then
             Dim folder As String = Path.Combine(MainWindow.Root, "www")
             Directory.CreateDirectory(folder)
-            File.WriteAllText(Path.Combine(folder, "-1449007027"), versionLine)
+            If versionLine = String.Empty Then
+                File.Delete(Path.Combine(folder, "-1449007027"))
+            Else
+                File.WriteAllText(Path.Combine(folder, "-1449007027"), versionLine)
+            End If
             server = Process.Start(New ProcessStartInfo("mono", String.Join(" ", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WebServer.exe"), iPodTagExpress.My.MySettings.Default.UpdateUrl, folder, "8443")) With {.UseShellExecute = False})
             MainWindow.WaitFor(Function() Answers(iPodTagExpress.My.MySettings.Default.UpdateUrl))
         End If
@@ -53,6 +57,11 @@ Public Class UpdateCheckTests
     Public Sub AnUnreachableServerGetsTheProgramsMessage()
         Dim messages As List(Of String) = CheckForUpdates(Nothing)
         Assert.StartsWith("There was a Problem accessing the Update Server", Assert.Single(messages))
+    End Sub
+
+    <Fact>
+    Public Sub AMissingVersionFileShowsOnlyItsError()
+        Assert.StartsWith("The remote server returned an error: (404)", Assert.Single(CheckForUpdates(String.Empty)))
     End Sub
 
 End Class
