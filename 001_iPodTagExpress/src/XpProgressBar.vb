@@ -110,6 +110,11 @@ Partial Friend NotInheritable Class XpProgressBar
                 Me._blockGradient2.Dispose()
             End If
 
+            'Dispose of the border pens
+            Me._highlightBorderPen.Dispose()
+            Me._innerBorderPen.Dispose()
+            Me._outerBorderPen.Dispose()
+
             MyBase.Dispose(disposing)
 
         End If
