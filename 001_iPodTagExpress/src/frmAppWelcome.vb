@@ -207,8 +207,7 @@ Searching!")
     '.. Keep the user updated with live device stats
     Public Sub UpdateDeviceConsumptionStats()
         ' Sizes use decimal units (1000, not 1024). Example: TotalSize 16,000,000,000 and
-        ' AvailableFreeSpace 4,250,000,000 give 16 GB total and 4.25 GB free. deviceCapacity is
-        ' then 16 - 4.25 = 11.75, which Math.Round makes 11.8.
+        ' AvailableFreeSpace 4,250,000,000 give 16 GB total and 4.25 GB free.
         Dim availableFreeSpaceinMB As Integer = CInt(Int(DeviceState.GetIPod().FileSystem.AvailableFreeSpace / 1000 / 1000))
         Dim totalSizeinMB As Integer = CInt(Int(DeviceState.GetIPod().FileSystem.TotalSize / 1000 / 1000))
 
@@ -216,12 +215,9 @@ Searching!")
         ' The total is rounded to whole GB, while free space keeps two decimals.
         Dim totalGigaSpace As Double = Math.Round(DeviceState.GetIPod().FileSystem.TotalSize / 1000 / 1000 / 1000, 0)
 
-        Dim deviceCapacity As Double = CDbl(totalGigaSpace - availableGigaSpace)
-        deviceCapacity = Math.Round(deviceCapacity, 1)
-
         Dim deviceiPercentageFullQuotient As Double = ((CInt(totalSizeinMB) - CInt(availableFreeSpaceinMB)) / CInt(totalSizeinMB)) * 100
 
-        Me.grdPnlCheckIDeviceConnectivity.SetText(DeviceState.GetErrorDescription(DeviceState.GetIPod().DeviceInfo.FamilyId) & " - Version " & DeviceState.GetIPod().DeviceInfo.Version & vbNewLine & " with " & deviceCapacity.ToString & " GB of " & totalGigaSpace.ToString & " GB" & vbNewLine & " contents free")
+        Me.grdPnlCheckIDeviceConnectivity.SetText(DeviceState.GetErrorDescription(DeviceState.GetIPod().DeviceInfo.FamilyId) & " - Version " & DeviceState.GetIPod().DeviceInfo.Version & vbNewLine & " with " & availableGigaSpace.ToString & " GB of " & totalGigaSpace.ToString & " GB" & vbNewLine & " contents free")
     End Sub
 
 
