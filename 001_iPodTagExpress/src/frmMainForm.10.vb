@@ -25,6 +25,7 @@ Partial Public Class frmMainForm
 
         End If
         If Not _clonedItems.Count = 0 Then _clonedItems.Clear()
+        If filterType = StringResolver.ResolveString(-1449019948) Then ReDim _genres(-1)
 
         Me.GetSecondaryView().SuspendLayout()
         Me.GetSecondaryView().BeginUpdate()
@@ -156,7 +157,7 @@ Partial Public Class frmMainForm
 
                 If filterType = StringResolver.ResolveString(-1449019948) Then
                     Dim found As Boolean = False
-                    ' _genres must not be Nothing before the first genre pass. The comparison is
+                    ' _genres starts empty on each genre pass. The comparison is
                     ' trimmed but case-sensitive, so genres that differ only in case are kept as
                     ' separate entries.
                     For j As Integer = 0 To _genres.Length - 1
