@@ -133,6 +133,8 @@ Partial Public Class frmMainForm
             Application.DoEvents()
             AddFilesToDevice(fileCopyList)
             GetMainStatusBar.Text = StringResolver.ResolveString(-1449020958) & LastImportPathCache & StringResolver.ResolveString(-1449065736)
+            GetProgressBar01.Visible = False
+            Me.Cursor = Cursors.Arrow
             Application.DoEvents()
             Exit Sub
         End If
@@ -254,6 +256,7 @@ Partial Public Class frmMainForm
                 GetProgressBar01.Value = x
             Next
         End If
+        frm.Dispose()
 
 
         GetProgressBar01.Visible = False
