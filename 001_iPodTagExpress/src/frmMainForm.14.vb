@@ -212,6 +212,7 @@ Partial Public Class frmMainForm
 
                         ' The artist is the marker for the title, so both must be non-empty.
                         If frmOptions.arrReplaceInEnabled(0) And strTempSongTitle.Length > 0 And strTempArtist.Length > 0 Then
+                            strNewSongTitle = strTempSongTitle
                             If frmOptions.arrReplaceAlbum(0) Then strNewSongTitle = TextHelpers.TextAfterMarker(strTempSongTitle, strTempArtist)
                             If booTrimExtra Then strNewSongTitle = TextHelpers.CleanText(strNewSongTitle, False)
                             .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "TitleHeader")).Text = Trim$(strNewSongTitle)
@@ -220,6 +221,7 @@ Partial Public Class frmMainForm
                         End If
                         ' The title is the marker for the artist, so both must be non-empty.
                         If frmOptions.arrReplaceInEnabled(1) And strTempArtist.Length > 0 And strTempSongTitle.Length > 0 Then
+                            strNewArtist = strTempArtist
                             If frmOptions.arrReplaceArtist(1) Then strNewArtist = TextHelpers.TextAfterMarker(strTempArtist, strTempSongTitle)
                             If booTrimExtra Then strNewArtist = TextHelpers.CleanText(strNewArtist, False)
                             .SubItems(SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), "ArtistHeader")).Text = Trim$(strNewArtist)
@@ -228,7 +230,7 @@ Partial Public Class frmMainForm
                         End If
                         ' Reset for each row so the length checks below never see the previous
                         ' row's album.
-                        strNewAlbum = String.Empty
+                        strNewAlbum = strTempAlbum
                         If frmOptions.arrReplaceInEnabled(2) And strTempAlbum.Length > 0 Then
                             Dim booExtraInfoTrimmed As Boolean = False
                             If frmOptions.arrReplaceArtist(2) And strTempSongTitle.Length > 0 Then
