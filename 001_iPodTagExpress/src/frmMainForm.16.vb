@@ -75,10 +75,13 @@ Partial Public Class frmMainForm
                         ' When the track was not found, originalTrackFileName keeps the row's Tag
                         ' value.
                         If Len(originalTrackFileName) > 0 Then
-                            mipAlbumInfoToUse = GetTrackInfoFromMusicIP(Global.AppState._selectedPath & StringResolver.ResolveString(-1449017874), """" & originalTrackFileName & """")
-                            ' Runs only after the lookup returns. If the lookup throws, the copy
-                            ' is left in the backup folder.
-                            Kill(originalTrackFileName)
+                            Try
+                                mipAlbumInfoToUse = GetTrackInfoFromMusicIP(Global.AppState._selectedPath & StringResolver.ResolveString(-1449017874), """" & originalTrackFileName & """")
+                            Finally
+                                ' Runs whether or not the lookup throws, so the copy is not left
+                                ' in the backup folder.
+                                Kill(originalTrackFileName)
+                            End Try
                         End If
                     Catch ex As Exception
                         Throw ex
@@ -150,7 +153,7 @@ Partial Public Class frmMainForm
     ''' </summary>
     Private Sub LookupWorkerProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs)
         If Me.GetLabelTwo().Text <> "Pause" Then
-            Me.GetLabelTwo().Text = "Pause " & " - " & Me.GetOptionsPanelOne().GetValue().ToString & "%" & " complete"
+            Me.GetLabelTwo().Text = "Pause " & " - " & Format(Me.GetOptionsPanelOne().GetValue() / Me.GetOptionsPanelOne().Maximum, "0%") & " complete"
         End If
         Dim bwdArgs As AlbumLookupState = CType(e.UserState, AlbumLookupState)
         Dim RowIndex As Integer = bwdArgs.ItemIndex
@@ -315,38 +318,35 @@ Partial Public Class frmMainForm
     End Sub
 
     Private Sub LookupWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
-        ' On error, only the message is shown. The tabs, cursor and _cancelRequested keep their
-        ' current state.
+        ' On error, the message is shown and the form is then restored as after any other run.
         If Not e.Error Is Nothing Then
             MessageBox.Show(e.Error.Message)
+        ElseIf e.Cancelled Then
+            Me.GetMainStatusBar().Text = StringResolver.ResolveString(-1449018007)
         Else
-            If e.Cancelled Then
-                Me.GetMainStatusBar().Text = StringResolver.ResolveString(-1449018007)
-            Else
-                Me.GetLabelTwo().Text = StringResolver.ResolveString(-1449018040)
-            End If
-            _isCoverChanged = False
-            Me.GetOptionsPanelOne().Visible = False
-            ' Removing TabPageOne first and adding it last places it after the other two pages.
-            Me.GetMainTabControl().TabPages.Remove(Me.GetTabPageOne())
-            Me.GetMainTabControl().TabPages.Add(Me.GetMainTabPage())
-            Me.GetMainTabControl().TabPages.Add(Me.GetTabPage02())
-            Me.GetMainTabControl().TabPages.Add(Me.GetTabPageOne())
-            Me.GetMainTabControl().SelectedTab = Me.GetTabPageOne()
-            Me.GetButtonThree().Text = StringResolver.ResolveString(-1449033010)
-            Me.GetLabelTwo().Visible = False
-            Me.GetStatusLabel().Visible = False
-            Me.GetLabelTwo().Text = String.Empty
-            Me.GetStatusLabel().Text = String.Empty
-            If Me._hasUpdates Or Me.GetButton04().Text = StringResolver.ResolveString(-1449041536) Then
-                Me.GetButtonFour().Visible = True
-            End If
-            Me.Cursor = Cursors.Arrow
-            Application.DoEvents()
-            ' _cancelRequested is cleared only here, so a run that ended with an error keeps it
-            ' set.
-            _cancelRequested = False
+            Me.GetLabelTwo().Text = StringResolver.ResolveString(-1449018040)
         End If
+        _isCoverChanged = False
+        Me.GetOptionsPanelOne().Visible = False
+        ' Removing TabPageOne first and adding it last places it after the other two pages.
+        Me.GetMainTabControl().TabPages.Remove(Me.GetTabPageOne())
+        Me.GetMainTabControl().TabPages.Add(Me.GetMainTabPage())
+        Me.GetMainTabControl().TabPages.Add(Me.GetTabPage02())
+        Me.GetMainTabControl().TabPages.Add(Me.GetTabPageOne())
+        Me.GetMainTabControl().SelectedTab = Me.GetTabPageOne()
+        Me.GetButtonThree().Text = StringResolver.ResolveString(-1449033010)
+        Me.GetLabelTwo().Visible = False
+        Me.GetStatusLabel().Visible = False
+        Me.GetLabelTwo().Text = String.Empty
+        Me.GetStatusLabel().Text = String.Empty
+        If Me._hasUpdates Or Me.GetButton04().Text = StringResolver.ResolveString(-1449041536) Then
+            Me.GetButtonFour().Visible = True
+        End If
+        Me.Cursor = Cursors.Arrow
+        Application.DoEvents()
+        ' _cancelRequested is cleared here after every run, including one that ended with an
+        ' error.
+        _cancelRequested = False
     End Sub
 
     ''' <summary>
@@ -365,7 +365,7 @@ Partial Public Class frmMainForm
         Dim zuneUriBuilder As UriBuilder = New UriBuilder(StringResolver.ResolveString(-1449018070))
         ' The artist is appended with a leading space only when non-empty. The LCID comes from the
         ' current culture, for example 1033 for en-US.
-        zuneUriBuilder.Query = String.Format(StringResolver.ResolveString(-1449018668), strAlbumFind, IIf(strPerformerFind <> String.Empty, " " & strPerformerFind, String.Empty), CultureInfo.CurrentCulture.LCID, StringResolver.ResolveString(-1449018761), StringResolver.ResolveString(-1449018755), StringResolver.ResolveString(-1449018783))
+        zuneUriBuilder.Query = String.Format(StringResolver.ResolveString(-1449018668), Uri.EscapeDataString(strAlbumFind), IIf(strPerformerFind <> String.Empty, " " & Uri.EscapeDataString(strPerformerFind), String.Empty), CultureInfo.CurrentCulture.LCID, StringResolver.ResolveString(-1449018761), StringResolver.ResolveString(-1449018755), StringResolver.ResolveString(-1449018783))
         Dim zuneWebReg As WebRequest = WebRequest.Create(zuneUriBuilder.Uri)
         zuneWebReg.Proxy = WebRequest.GetSystemWebProxy()
         ' 10000 ms per request. With three requests in sequence, timeouts alone can delay the
@@ -373,8 +373,11 @@ Partial Public Class frmMainForm
         zuneWebReg.Timeout = 10000
         ' Network and parse errors from this request and the metadata request are not caught and
         ' reach the caller.
-        Dim zuneStream As Stream = zuneWebReg.GetResponse.GetResponseStream()
-        Dim zuneXPath As XPathNavigator = New XPathDocument(XmlReader.Create(zuneStream, xmlSettings)).CreateNavigator()
+        Dim zuneXPath As XPathNavigator
+        Using zuneSearchResponse As WebResponse = zuneWebReg.GetResponse()
+            Dim zuneStream As Stream = zuneSearchResponse.GetResponseStream()
+            zuneXPath = New XPathDocument(XmlReader.Create(zuneStream, xmlSettings)).CreateNavigator()
+        End Using
         If zuneXPath IsNot Nothing Then
             zuneUriBuilder = New UriBuilder(StringResolver.ResolveString(-1449018795))
             Try
@@ -387,7 +390,9 @@ Partial Public Class frmMainForm
             zuneWebReg = WebRequest.Create(zuneUriBuilder.Uri)
             zuneWebReg.Proxy = WebRequest.GetSystemWebProxy()
             zuneWebReg.Timeout = 10000
-            zuneXPath = New XPathDocument(XmlReader.Create(zuneWebReg.GetResponse().GetResponseStream(), xmlSettings)).CreateNavigator()
+            Using zuneMetaResponse As WebResponse = zuneWebReg.GetResponse()
+                zuneXPath = New XPathDocument(XmlReader.Create(zuneMetaResponse.GetResponseStream(), xmlSettings)).CreateNavigator()
+            End Using
             ' Unlike the search step, a missing metadata node is not caught here, and the
             ' exception reaches the caller.
             Dim zunePrefix As String = zuneXPath.SelectSingleNode("/ImageMetadata/prefix").Value
@@ -398,7 +403,12 @@ Partial Public Class frmMainForm
             Dim zuneImg As Image
             Try
                 ' Any failure to fetch or decode the image yields Nothing instead of an exception.
-                zuneImg = Image.FromStream(zuneWebReg.GetResponse().GetResponseStream())
+                Using zuneImgResponse As WebResponse = zuneWebReg.GetResponse()
+                    Dim zuneImgBuffer As New MemoryStream()
+                    zuneImgResponse.GetResponseStream().CopyTo(zuneImgBuffer)
+                    zuneImgBuffer.Position = 0
+                    zuneImg = Image.FromStream(zuneImgBuffer)
+                End Using
             Catch ex As Exception
                 zuneImg = Nothing
             End Try
