@@ -32,7 +32,7 @@ Partial Public Class frmMainForm
             _musicIpProcess.StartInfo.UseShellExecute = True
             _musicIpProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             _musicIpProcess.Start()
-            _musicIpProcess.WaitForExit()
+            If Not _musicIpProcess.WaitForExit(10000) Then _musicIpProcess.Kill()
             Dim dtmStartTime, dtmNowTime As Date
             Dim tmsSpan As TimeSpan
             dtmStartTime = Now()
@@ -182,7 +182,7 @@ Partial Public Class frmMainForm
 
         Dim ubBuilder As New UriBuilder("http://musicsearch.zune.net/musicsearchhandler.axd")
         ubBuilder.Query = String.Format("search={0}{1}&language={2}&method=FindAlbum&v=7.2&pr=0&pl=0", _
-                                        strAlbum, IIf(strPerformer <> String.Empty, "&drilldown=artist:" & strPerformer, String.Empty), _
+                                        Uri.EscapeDataString(String.Empty & strAlbum), IIf(strPerformer <> String.Empty, "&drilldown=artist:" & Uri.EscapeDataString(String.Empty & strPerformer), String.Empty), _
                                         Globalization.CultureInfo.CurrentCulture.LCID, _
                                         StringResolver.ResolveString(-1449018761), StringResolver.ResolveString(-1449018755), StringResolver.ResolveString(-1449018783))
 
@@ -217,7 +217,7 @@ Partial Public Class frmMainForm
 
                         ubBuilder = New UriBuilder("http://catalog.zune.net/v3.2/en-US/?method=GetAlbum&pucv=6&rag=n&id=")
                         Try
-                            ubBuilder.Query = String.Format("id={0}&language={1}&color={2}", strAlbumId, Globalization.CultureInfo.CurrentCulture.LCID, "4695DC")
+                            ubBuilder.Query = String.Format("method=GetAlbum&pucv=6&rag=n&id={0}&language={1}&color={2}", strAlbumId, Globalization.CultureInfo.CurrentCulture.LCID, "4695DC")
                         Catch excep As Exception
                             Return Nothing
                         End Try
@@ -225,7 +225,9 @@ Partial Public Class frmMainForm
                         req = WebRequest.Create(ubBuilder.Uri)
                         req.Proxy = WebRequest.GetSystemWebProxy
                         req.Timeout = 15000
-                        reader = New XPathDocument(XmlReader.Create(req.GetResponse.GetResponseStream, New XmlReaderSettings With {.DtdProcessing = DtdProcessing.Ignore, .XmlResolver = Nothing}))
+                        Using detailsResp As WebResponse = req.GetResponse
+                            reader = New XPathDocument(XmlReader.Create(detailsResp.GetResponseStream, New XmlReaderSettings With {.DtdProcessing = DtdProcessing.Ignore, .XmlResolver = Nothing}))
+                        End Using
                         Dim AlbumDetailsXmlReader As XPathNavigator = reader.CreateNavigator
                         Dim AlbumDetails As New dsAlbumDetails
 
@@ -243,10 +245,12 @@ Partial Public Class frmMainForm
                             req.Timeout = 15000
 
                             Try
-                                Dim imgArtwork As Image = Image.FromStream(req.GetResponse.GetResponseStream)
-                                If Not imgArtwork Is Nothing Then
-                                    albumInfo.imgAlbumArtwork = imgArtwork
-                                End If
+                                Using imgResp As WebResponse = req.GetResponse, imgSource As Image = Image.FromStream(imgResp.GetResponseStream)
+                                    Dim imgArtwork As Image = New Bitmap(imgSource)
+                                    If Not imgArtwork Is Nothing Then
+                                        albumInfo.imgAlbumArtwork = imgArtwork
+                                    End If
+                                End Using
                             Catch excep As Exception
                                 albumInfo.imgAlbumArtwork = Nothing
                             End Try
@@ -274,6 +278,8 @@ Partial Public Class frmMainForm
 
         Catch ex As Exception
             Throw ex
+        Finally
+            resp.Close()
         End Try
 
         Return albumInfo
@@ -298,7 +304,7 @@ Partial Public Class frmMainForm
         Dim strPerformer As String = p_strArtist
 
         Dim ubBuilder As New UriBuilder("http://music.lastfm/sr/")
-        ubBuilder.Query = String.Format(StringResolver.ResolveString(-1449019350), StringResolver.ResolveString(-1449018888), StringResolver.ResolveString(-1449018924), strPerformer, strAlbum)
+        ubBuilder.Query = String.Format(StringResolver.ResolveString(-1449019350), StringResolver.ResolveString(-1449018888), StringResolver.ResolveString(-1449018924), Uri.EscapeDataString(String.Empty & strPerformer), Uri.EscapeDataString(String.Empty & strAlbum))
 
         Dim req As WebRequest = WebRequest.Create(ubBuilder.Uri)
         req.Proxy = WebRequest.GetSystemWebProxy
@@ -331,7 +337,7 @@ Partial Public Class frmMainForm
 
                         ubBuilder = New UriBuilder("http://catalog.zune.net/v3.2/en-US/?method=GetAlbum&pucv=6&rag=n&id=")
                         Try
-                            ubBuilder.Query = String.Format("id={0}&language={1}&color={2}", strAlbumId, Globalization.CultureInfo.CurrentCulture.LCID, "4695DC")
+                            ubBuilder.Query = String.Format("method=GetAlbum&pucv=6&rag=n&id={0}&language={1}&color={2}", strAlbumId, Globalization.CultureInfo.CurrentCulture.LCID, "4695DC")
                         Catch excep As Exception
                             Return Nothing
                         End Try
@@ -339,7 +345,9 @@ Partial Public Class frmMainForm
                         req = WebRequest.Create(ubBuilder.Uri)
                         req.Proxy = WebRequest.GetSystemWebProxy
                         req.Timeout = 15000
-                        reader = New XPathDocument(XmlReader.Create(req.GetResponse.GetResponseStream, New XmlReaderSettings With {.DtdProcessing = DtdProcessing.Ignore, .XmlResolver = Nothing}))
+                        Using detailsResp As WebResponse = req.GetResponse
+                            reader = New XPathDocument(XmlReader.Create(detailsResp.GetResponseStream, New XmlReaderSettings With {.DtdProcessing = DtdProcessing.Ignore, .XmlResolver = Nothing}))
+                        End Using
                         Dim AlbumDetailsXmlReader As XPathNavigator = reader.CreateNavigator
                         Dim AlbumDetails As New dsAlbumDetails
 
@@ -357,10 +365,12 @@ Partial Public Class frmMainForm
                             req.Timeout = 15000
 
                             Try
-                                Dim imgArtwork As Image = Image.FromStream(req.GetResponse.GetResponseStream)
-                                If Not imgArtwork Is Nothing Then
-                                    albumInfo.imgAlbumArtwork = imgArtwork
-                                End If
+                                Using imgResp As WebResponse = req.GetResponse, imgSource As Image = Image.FromStream(imgResp.GetResponseStream)
+                                    Dim imgArtwork As Image = New Bitmap(imgSource)
+                                    If Not imgArtwork Is Nothing Then
+                                        albumInfo.imgAlbumArtwork = imgArtwork
+                                    End If
+                                End Using
                             Catch excep As Exception
                                 albumInfo.imgAlbumArtwork = Nothing
                             End Try
@@ -388,6 +398,8 @@ Partial Public Class frmMainForm
 
         Catch ex As Exception
             Throw ex
+        Finally
+            resp.Close()
         End Try
 
         Return albumInfo
