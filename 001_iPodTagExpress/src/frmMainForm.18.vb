@@ -16,8 +16,20 @@ Partial Public Class frmMainForm
         Dim settings As New XmlReaderSettings
         settings.DtdProcessing = DtdProcessing.Ignore
         settings.XmlResolver = Nothing
+        settings.CloseInput = True
         Using reader As XmlReader = XmlReader.Create(responseStream, settings)
             Return New XPathDocument(reader).CreateNavigator
+        End Using
+    End Function
+
+    Private Shared Function LoadImageFromResponse(ByVal request As WebRequest) As System.Drawing.Image
+        Using resp As WebResponse = request.GetResponse()
+            Using s As Stream = resp.GetResponseStream()
+                Dim ms As New MemoryStream
+                s.CopyTo(ms)
+                ms.Position = 0
+                Return System.Drawing.Image.FromStream(ms)
+            End Using
         End Using
     End Function
 
@@ -50,7 +62,7 @@ Partial Public Class frmMainForm
         Dim ub As New UriBuilder(StringResolver.ResolveString(-1449018070))
 
         ub.Query = _
-            String.Format(StringResolver.ResolveString(-1449018945), p_strTrackTitle, _
+            String.Format(StringResolver.ResolveString(-1449018945), Uri.EscapeDataString(String.Empty & p_strTrackTitle), _
                           System.Globalization.CultureInfo. _
                           CurrentCulture.LCID, _
                           StringResolver.ResolveString(-1449019053), StringResolver.ResolveString(-1449064350), _
@@ -147,8 +159,7 @@ Partial Public Class frmMainForm
 
                                     Try
                                         Dim img As System.Drawing.Image = _
-                                            System.Drawing.Image.FromStream( _
-                                                wr.GetResponse().GetResponseStream())
+                                            LoadImageFromResponse(wr)
                                         If IsNothing(img) = False Then
                                             zai.imgAlbumArtwork = img
                                         End If
@@ -196,9 +207,9 @@ Partial Public Class frmMainForm
             Dim ub As New UriBuilder(StringResolver.ResolveString(-1449018070))
 
             ub.Query = _
-                String.Format(StringResolver.ResolveString(-1449018668), strTmpTitle, _
+                String.Format(StringResolver.ResolveString(-1449018668), Uri.EscapeDataString(String.Empty & strTmpTitle), _
                               IIf(strTmpArtist <> String.Empty, _
-                                  StringResolver.ResolveString(-1449065619) & strTmpArtist, String.Empty), _
+                                  StringResolver.ResolveString(-1449065619) & Uri.EscapeDataString(String.Empty & strTmpArtist), String.Empty), _
                               System.Globalization.CultureInfo.CurrentCulture.LCID, _
                               StringResolver.ResolveString(-1449018761), StringResolver.ResolveString(-1449018755), _
                               StringResolver.ResolveString(-1449018783))
@@ -262,8 +273,7 @@ Partial Public Class frmMainForm
         wr.Proxy = WebRequest.GetSystemWebProxy()
         wr.Timeout = 10000
         Try
-            Return _
-                System.Drawing.Image.FromStream(wr.GetResponse().GetResponseStream())
+            Return LoadImageFromResponse(wr)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -359,8 +369,7 @@ Partial Public Class frmMainForm
 
                             Try
                                 Dim img As System.Drawing.Image = _
-                                    System.Drawing.Image.FromStream( _
-                                        wr.GetResponse().GetResponseStream())
+                                    LoadImageFromResponse(wr)
                                 If IsNothing(img) = False Then
                                     zai.imgAlbumArtwork = img
                                 End If
@@ -624,15 +633,17 @@ Partial Public Class frmMainForm
         GetSecondaryView().BeginUpdate()
 
         For Each lvwItem As ListViewItem In GetSecondaryView().SelectedItems
-            Dim lvwClone As New ListViewItem
+            Dim lvwClone As ListViewItem = Nothing
             ' _clonedItems is a 1-based Collection, so the loop runs from 1 to Count.
             For i As Integer = 1 To _clonedItems.Count
                 If CallByName(CallByName(_clonedItems(i), StringResolver.ResolveString(-1449022122), CallType.Get, GetColumn23().Index), _
                               StringResolver.ResolveString(-1449051060), CallType.Get) = lvwItem.SubItems(GetColumn23().Index).Text Then
                     lvwClone = CType(CallByName(_clonedItems(i), StringResolver.ResolveString(-1449019047), CallType.Get), ListViewItem)
-                    GetSecondaryView().Items(lvwItem.Index) = lvwClone
                 End If
             Next
+            If lvwClone IsNot Nothing Then
+                GetSecondaryView().Items(lvwItem.Index) = CType(lvwClone.Clone(), ListViewItem)
+            End If
         Next
         GetSecondaryView().EndUpdate()
     End Sub
