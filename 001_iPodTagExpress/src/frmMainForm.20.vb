@@ -215,6 +215,7 @@ Partial Public Class frmMainForm
             ' Tells the dialog which of the two sources it is showing.
             changeLog.booShowRevisionHistory = True
             changeLog.ShowDialog()
+            changeLog.Dispose()
         Else
             ' Read in the current changelog
             FileOpen(intTreeFileList, System.Windows.Forms.Application.StartupPath & StringResolver.ResolveString(-1449016429), OpenMode.Input)
@@ -227,6 +228,7 @@ Partial Public Class frmMainForm
             changeLog.txtRevisionText.Text = strRevisionString
             changeLog.booShowRevisionHistory = False
             changeLog.ShowDialog()
+            changeLog.Dispose()
 
         End If
 
