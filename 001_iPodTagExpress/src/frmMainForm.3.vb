@@ -112,7 +112,7 @@ Partial Public Class frmMainForm
         ' "C:\App\" into "C:\App".
         AppGlobals._selectedPath = AppGlobals._selectedPath.Substring(0, AppGlobals._selectedPath.Length - 1)
 
-        If Strings.Right(AppGlobals._selectedPath, 29) = "iPodTagExpress\Executables\1" Then
+        If Strings.Right(AppGlobals._selectedPath, 28) = "iPodTagExpress\Executables\1" Then
             AppGlobals._hasChanges = True
         End If
 
