@@ -157,7 +157,7 @@ Partial Public Class frmMainForm
             If sender.Name = _hoveredButton.Name Then Exit Sub
         End If
         Dim ctlButtonX As Control = DirectCast(sender, Control)
-        Me.ForeColor = Color.Black
+        ctlButtonX.ForeColor = Color.Black
         ctlButtonX.BackColor = clrBtnHoverColor
         ctlButtonX = Nothing
     End Sub
