@@ -39,11 +39,19 @@ Partial Public Class frmMainForm
 
         Dim intDuplicateTracks As Integer = 0
         lngProgress = 0
+        Try
         For Each strFile In e
             lngTrackID = 0
             lngDBID = 0
             iForm.UpdateStatus("Adding " + SharedState.SharedInstance.GetTextAfterLastBackslash(strFile) + "...")
-            ipf = TagLib.File.Create(strFile)
+            Try
+                ipf = TagLib.File.Create(strFile)
+            Catch ex As Exception
+                Print(fileCounter, "Error adding """ + ex.Message.ToString + """ with file " + strFile + StringTable.ResolveString(-1449063339))
+                lngProgress = lngProgress + 1
+                iForm.UpdateProgress(lngProgress)
+                Continue For
+            End Try
 
             'setting up the peramaters for a new track object...
             ip = New SharePodLib.NewTrack()
@@ -76,15 +84,14 @@ Partial Public Class frmMainForm
                 .DiscNumber = ipf.Tag.Disc
                 .TotalDiscCount = ipf.Tag.DiscCount
                 .AlbumTrackCount = ipf.Tag.TrackCount
-                .IsVideo = False
             End With
             Dim blnAddCover As Boolean = False
             Dim strTempCoverFileName As String = String.Empty
             If ipf.Tag.Pictures.Length > 0 Then
-                strTempCoverFileName = System.IO.Path.GetTempFileName()
                 ' Only the first embedded picture is used, and only when it holds more than 100
                 ' bytes; otherwise the track is added with no artwork.
                 If ipf.Tag.Pictures(0).Data.Count > 100 Then
+                    strTempCoverFileName = System.IO.Path.GetTempFileName()
                     File.WriteAllBytes(strTempCoverFileName, ipf.Tag.Pictures(0).Data.Data)
                     ip.ArtworkFile = strTempCoverFileName
                     blnAddCover = True
@@ -96,12 +103,8 @@ Partial Public Class frmMainForm
                 'add the new track to the iPod
                 t = DeviceState.GetIPod().Tracks.Add(ip)
                 lngDBID = t.DBId
-
-                ' The temporary cover file is deleted only after Add has returned, so it exists
-                ' for the whole call.
-                If blnAddCover Then
-                    File.Delete(strTempCoverFileName)
-                End If
+                'count files
+                intFileCount = intFileCount + 1
             Catch ex As Exception
                 ' These branches match the library's exception message text exactly. A duplicate
                 ' file stops the whole import, while a duplicate track is logged and the loop goes
@@ -117,10 +120,14 @@ Partial Public Class frmMainForm
                     'Reporting any other error
                     Print(fileCounter, "Error adding """ + ex.Message.ToString + """ with file " + strFile + StringTable.ResolveString(-1449063339))
                 End If
+            Finally
+                ' The temporary cover file is deleted only after Add has finished, so it exists
+                ' for the whole call.
+                If blnAddCover Then
+                    File.Delete(strTempCoverFileName)
+                End If
             End Try
 
-            'count files
-            intFileCount = intFileCount + 1
             lngProgress = lngProgress + 1
             iForm.UpdateProgress(lngProgress)
             Application.DoEvents()
@@ -130,10 +137,11 @@ Partial Public Class frmMainForm
                 End If
             End If
         Next
-
+        Finally
         ' The log is closed before FileLen reads its size below, so the check sees everything
         ' written in this run.
         FileClose(fileCounter)
+        End Try
 
         ' The save runs even after a cancel or a duplicate stop, so tracks added before the stop
         ' are kept.

@@ -46,6 +46,8 @@ Public NotInheritable Class Dialogs
     End Sub
 
     Private Shared Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
+        ' Mono's file dialogs show the same window each time, so a hidden one is answered anew.
+        _answered.RemoveWhere(Function(form) Not form.Visible)
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
             If open Is iPodTagExpress.My.MyProject.Forms.frmMainForm OrElse TypeOf open Is iPodTagExpress._frmProgress OrElse Not open.Visible Then Continue For
             ' A dialog that its answer left open is closed on the next tick.

@@ -28,6 +28,15 @@ Public Class FilesAndPlaylistsTests
         Assert.Contains("File is already on iPod (Duplicate track in database): " & again, File.ReadAllText(AppState._logFolder & "\cannotimport.txt"))
         Assert.Contains("Some files could not be imported. Would you like to see this file?", Dialogs.Messages)
 
+        ' A file that TagLib cannot read is logged, and the import goes on with the next one.
+        Dim broken As String = Path.Combine(folder, "broken.mp3")
+        File.WriteAllText(broken, "not audio")
+        Dim noon As String = MakeMp3(Path.Combine(folder, "noon.mp3"), "Nova Reed", "Glass Hours", "Noon Light", 8)
+        Dialogs.Expect(Sub(dialog) ChooseFiles(dialog, broken, noon))
+        form._mainFileAddFilesMenuItem.PerformClick()
+        Assert.Contains("Title=""Noon Light""", DeviceDatabase())
+        Assert.Contains("with file " & broken, File.ReadAllText(AppState._logFolder & "\cannotimport.txt"))
+
         ' A file already on the iPod stops the import there.
         Dim evening As String = MakeMp3(Path.Combine(folder, "evening.mp3"), "Nova Reed", "Glass Hours", "Evening Rain", 8)
         Dialogs.Expect(Sub(dialog) ChooseFiles(dialog, dawn, evening))
