@@ -55,7 +55,7 @@ Public Class frmOverRideYear
 
         If Me.strOldYearValue.Length > 0 And Me.txtNewYearValue.Text.Length <> 4 Then
             MsgBox("Year can only be four characters in length")
-            Me.txtYearValue.Text = Me.strOldYearValue
+            Me.txtNewYearValue.Text = Me.strOldYearValue
             Exit Sub
         End If
 
