@@ -1,9 +1,9 @@
 Public Class frmProductAdvert
 
     Private Sub ProductAdvert_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Replaces the designer's "Text" placeholder at load, with Chr(30) placed between the
+        ' Replaces the designer's "Text" placeholder at load, with a line break placed between the
         ' message and the URL.
-        ProductAdvertLabel.Text = StringTable.vbMessage.RegistrationAdvertisement & Chr(30) & "http://www.vendor.example/ipod-tag-express/endorsement/"
+        ProductAdvertLabel.Text = StringTable.vbMessage.RegistrationAdvertisement & vbCrLf & "http://www.vendor.example/ipod-tag-express/endorsement/"
     End Sub
 
 
