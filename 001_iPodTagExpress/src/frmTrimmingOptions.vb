@@ -376,7 +376,7 @@ Public Class frmTrimmingOptions
         SharpCharWithTextBox.Text = My.Forms.frmMainForm.FilterSlotButton114.GetValue(String.Empty)
         If SharpCharWithTextBox.Text.Length = 0 Then SharpCharWithTextBox.Text = "nothing"
         PercentTwentyWithTextBox.Text = My.Forms.frmMainForm.FilterSlotButton115.GetValue(String.Empty)
-        If PercentTwentyWithTextBox.Text.Length = 0 Then PercentTwentyWithTextBox.Text = "underscore"
+        If PercentTwentyWithTextBox.Text.Length = 0 Then PercentTwentyWithTextBox.Text = "nothing"
 
         ' The saved value is a character count, so the text is rebuilt by repeating the character.
         ' Changing the text raises TextChanged, which refills an empty box and updates the check
