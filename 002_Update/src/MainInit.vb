@@ -15,13 +15,13 @@ Module MainInit
 
         Dim strTemp As String
 
-        Do While fFirstParsePass = True
+        Do While fFirstParsePass = True AndAlso i < Len(strPathToTrim)
 
             i += 1
 
             If Mid(strPathToTrim, i, 1) = "\" Then
 
-                If Mid(strPathToTrim, i - 1, 1) <> ":" Then
+                If i = 1 OrElse Mid(strPathToTrim, i - 1, 1) <> ":" Then
 
                     iSlashCount += 1
 
