@@ -61,6 +61,8 @@ Public Class frmUpdate
             Catch ex As Exception
 
                 MsgBox("Can't un-install application")
+                strUpdaterState = "TERMINATE"
+                End
 
             End Try
 
@@ -95,6 +97,8 @@ Public Class frmUpdate
             Catch ex As Exception
 
                 MsgBox("Can't install update")
+                strUpdaterState = "TERMINATE"
+                End
 
             End Try
 
