@@ -112,8 +112,8 @@ Friend Class ProgressBarPlus
         End Set
     End Property
 
-    ' The main form drives its bar through these: SetMaxValue(0) empties the bar before a run,
-    ' SetThumbSize gives the number of steps, SetValue reports the steps done.
+    ' The main form drives its bar through these: SetValue(0) empties the bar before a run,
+    ' SetMaximum gives the number of steps, SetValue reports the steps done.
     Public Function GetValue() As Integer
         Return Me.Value
     End Function
@@ -122,11 +122,7 @@ Friend Class ProgressBarPlus
         Me.Value = value
     End Sub
 
-    Public Sub SetMaxValue(ByVal value As Integer)
-        Me.Value = value
-    End Sub
-
-    Public Sub SetThumbSize(ByVal value As Integer)
+    Public Sub SetMaximum(ByVal value As Integer)
         Me.Maximum = value
     End Sub
 

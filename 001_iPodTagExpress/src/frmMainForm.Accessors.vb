@@ -285,7 +285,7 @@ Partial Public Class frmMainForm
     Friend Function GetProgressBar01() As ProgressBar
         Return _mainProgressBar
     End Function
-    Friend Function GetOptionsPanelOne() As ProgressBarPlus
+    Friend Function GetCurrentProgressBar() As ProgressBarPlus
         Return _currentProgressBar
     End Function
     Friend Function GetInfoView01() As GradientProgressBar

@@ -153,7 +153,7 @@ Partial Public Class frmMainForm
     ''' </summary>
     Private Sub LookupWorkerProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs)
         If Me.GetLabelTwo().Text <> "Pause" Then
-            Me.GetLabelTwo().Text = "Pause " & " - " & Format(Me.GetOptionsPanelOne().GetValue() / Me.GetOptionsPanelOne().Maximum, "0%") & " complete"
+            Me.GetLabelTwo().Text = "Pause " & " - " & Format(Me.GetCurrentProgressBar().GetValue() / Me.GetCurrentProgressBar().Maximum, "0%") & " complete"
         End If
         Dim bwdArgs As AlbumLookupState = CType(e.UserState, AlbumLookupState)
         Dim RowIndex As Integer = bwdArgs.ItemIndex
@@ -313,7 +313,7 @@ Partial Public Class frmMainForm
 
         _currentLookup.MusicIpAlbumInfo.booIsReturnInfo = False
         _currentLookup.ZuneAlbumInfo.booIsReturnInfo = False
-        Me.GetOptionsPanelOne().SetValue(e.ProgressPercentage)
+        Me.GetCurrentProgressBar().SetValue(e.ProgressPercentage)
         Application.DoEvents()
     End Sub
 
@@ -327,7 +327,7 @@ Partial Public Class frmMainForm
             Me.GetLabelTwo().Text = StringResolver.ResolveString(-1449018040)
         End If
         _isCoverChanged = False
-        Me.GetOptionsPanelOne().Visible = False
+        Me.GetCurrentProgressBar().Visible = False
         ' Removing TabPageOne first and adding it last places it after the other two pages.
         Me.GetMainTabControl().TabPages.Remove(Me.GetTabPageOne())
         Me.GetMainTabControl().TabPages.Add(Me.GetMainTabPage())

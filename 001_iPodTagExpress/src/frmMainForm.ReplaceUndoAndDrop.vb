@@ -404,9 +404,9 @@ Partial Public Class frmMainForm
             GetLabelFour().Visible = True
             GetLabelThree().Visible = True
 
-            GetOptionsPanelOne().SetMaxValue(0)
-            GetOptionsPanelOne().SetThumbSize(intArtistsPresent)
-            GetOptionsPanelOne().Visible = True
+            GetCurrentProgressBar().SetValue(0)
+            GetCurrentProgressBar().SetMaximum(intArtistsPresent)
+            GetCurrentProgressBar().Visible = True
             GetLabelTwo().Visible = True
 
             GetStatusLabel().Visible = True
