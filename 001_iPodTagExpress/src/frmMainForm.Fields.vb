@@ -8,7 +8,7 @@ Partial Public Class frmMainForm
 
 #Region "Private"
 
-    Private _isFilterApplied As Boolean = False
+    Private _isLookupPaused As Boolean = False
     Private _isSortedAscending As Boolean = False
     Private _isDragging As Boolean = False
     Private _cancelRequested As Boolean = False
@@ -34,8 +34,8 @@ Partial Public Class frmMainForm
     ''' This is the Visual Basic Collection, whose indexes start at 1, not 0.
     ''' </summary>
     Private _clonedItems As Collection = New Collection()
-    Private _isAutoSaveEnabled As Boolean = True
-    Private _isCancelRequested As Boolean = False
+    Private _preferFingerprintValues As Boolean = True
+    Private _preferCatalogueValues As Boolean = False
 
     ''' <summary>
     ''' Field initializers run before the constructor body, so this is already True while

@@ -153,8 +153,8 @@ Partial Public Class frmMainForm
     ''' late-bound on Object.
     ''' </summary>
     Private Sub OnPlaylistButtonHoverEnter(ByVal sender As Object, ByVal e As EventArgs)
-        If Not _hoveredButton Is Nothing Then
-            If sender.Name = _hoveredButton.Name Then Exit Sub
+        If Not _selectedButton Is Nothing Then
+            If sender.Name = _selectedButton.Name Then Exit Sub
         End If
         Dim ctlButtonX As Control = DirectCast(sender, Control)
         ctlButtonX.ForeColor = Color.Black
@@ -163,8 +163,8 @@ Partial Public Class frmMainForm
     End Sub
 
     Private Sub OnPlaylistButtonHoverLeave(ByVal sender As Object, ByVal e As EventArgs)
-        If Not _hoveredButton Is Nothing Then
-            If sender.Name = _hoveredButton.Name Then Exit Sub
+        If Not _selectedButton Is Nothing Then
+            If sender.Name = _selectedButton.Name Then Exit Sub
         End If
         Dim ctlButtonX As Control = DirectCast(sender, Control)
         ' The back colour on leave depends on a property read by name from the sender. Two of its
@@ -200,7 +200,7 @@ Partial Public Class frmMainForm
 
     ''' <summary>
     ''' Restores the previously selected button to Popup and LightGray before highlighting the new
-    ''' one. Storing sender in _hoveredButton makes the hover handlers skip it, so its LightBlue
+    ''' one. Storing sender in _selectedButton makes the hover handlers skip it, so its LightBlue
     ''' stays on. The button whose Name matches the first resolved string reloads the whole device
     ''' list. Every other button filters by the value read from it through CallByName. Only that
     ''' other branch updates _previousButton.
@@ -211,7 +211,7 @@ Partial Public Class frmMainForm
             _previousButton.BackColor = Color.LightGray
         End If
 
-        _hoveredButton = DirectCast(sender, Button)
+        _selectedButton = DirectCast(sender, Button)
         If sender.Name = StringResolver.ResolveString(-1449034840) Then
             sender.FlatStyle = Windows.Forms.FlatStyle.Flat
             ' Each DoEvents repaints the UI between slow steps. It can also run other queued
@@ -221,7 +221,7 @@ Partial Public Class frmMainForm
             GetSecondaryView().Items.Clear()
             Application.DoEvents()
             PopulateTrackList(StringResolver.ResolveString(-1449040608), String.Empty, False)
-            _hoveredButton.BackColor = Color.LightBlue
+            _selectedButton.BackColor = Color.LightBlue
             Application.DoEvents()
         Else
             GetActionButton5().BackColor = Color.LightGray

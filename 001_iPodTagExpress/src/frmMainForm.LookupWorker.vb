@@ -36,9 +36,9 @@ Partial Public Class frmMainForm
             ' The worker waits until it returns before reading _currentLookup.
             Me.Invoke(New SelectIndexHandler(AddressOf CaptureTrackState), intCount)
 
-            ' Holds the current row until _isFilterApplied turns False. It is checked every 250
+            ' Holds the current row until _isLookupPaused turns False. It is checked every 250
             ' ms, so resuming can lag by up to a quarter second.
-            While _isFilterApplied
+            While _isLookupPaused
                 System.Threading.Thread.Sleep(250)
             End While
             ' Skips rows that are not selected, and rows whose Title equals the same resolved
@@ -231,12 +231,12 @@ Partial Public Class frmMainForm
                         _currentLookup.FilePath = StringResolver.ResolveString(-1449062998)
                     End If
                 Else
-                    ' Both sources returned. _isAutoSaveEnabled selects the fingerprint values,
-                    ' otherwise _isCancelRequested selects the catalogue values. When both flags
+                    ' Both sources returned. _preferFingerprintValues selects the fingerprint values,
+                    ' otherwise _preferCatalogueValues selects the catalogue values. When both flags
                     ' are False, no text column changes, but artwork and the counter below still
                     ' apply.
                     If bwdArgs.MusicIpAlbumInfo.booIsReturnInfo = True And bwdArgs.ZuneAlbumInfo.booIsReturnInfo = True Then
-                        If _isAutoSaveEnabled Then
+                        If _preferFingerprintValues Then
                             If Me.GetCheckBoxSeven().Checked Then
                                 Me.GetSecondaryView().Items(RowIndex).SubItems.Item(Me.GetColumn14().Index).Text = bwdArgs.MusicIpAlbumInfo.strPerformerName
                             End If
@@ -259,7 +259,7 @@ Partial Public Class frmMainForm
                             If Me.GetGenreCheckBox().Checked Then
                                 Me.GetSecondaryView().Items(RowIndex).SubItems.Item(Me.GetColumn20().Index).Text = bwdArgs.MusicIpAlbumInfo.strGenre
                             End If
-                        ElseIf _isCancelRequested Then
+                        ElseIf _preferCatalogueValues Then
                             If Me.GetCheckBoxSeven().Checked Then
                                 Me.GetSecondaryView().Items(RowIndex).SubItems.Item(Me.GetColumn14().Index).Text = bwdArgs.ZuneAlbumInfo.strPerformerName
                             End If

@@ -418,8 +418,8 @@ Partial Public Class frmMainForm
             _bgWorker.RunWorkerAsync()
 
         ElseIf GetButtonThree().Text = StringResolver.ResolveString(-1449065177) Then
-            ' _isFilterApplied is True only while the confirmation prompt is open.
-            _isFilterApplied = True
+            ' _isLookupPaused is True only while the confirmation prompt is open.
+            _isLookupPaused = True
             Dim dlgbtnResults As DialogResult = MsgBox(StringResolver.ResolveString(-1449018297), MsgBoxStyle.OkCancel, StringResolver.ResolveString(-1449018337))
             If dlgbtnResults = DialogResult.OK Then
                 _cancelRequested = True
@@ -432,7 +432,7 @@ Partial Public Class frmMainForm
                     End If
                 End If
             End If
-            _isFilterApplied = False
+            _isLookupPaused = False
 
 
         End If

@@ -164,7 +164,7 @@ Partial Public Class frmMainForm
     Private SecondaryFont As System.Drawing.Font
     Private _focusedControl As System.Windows.Forms.Control
     Private _previousButton As System.Windows.Forms.Button
-    Private _hoveredButton As System.Windows.Forms.Button
+    Private _selectedButton As System.Windows.Forms.Button
     Private PanelBackColor As System.Drawing.Color
     Private TabBackColor As System.Drawing.Color
     Friend IsAutoSync As Boolean
