@@ -106,11 +106,11 @@ Public NotInheritable Class GradientPanel
         MyBase.OnPaintBackground(e)
         e.Graphics.FillRectangle(_brush, Me.ClientRectangle)
         Using Sf As New StringFormat, textBrush As New SolidBrush(_textColor)
-        With Sf
-            .Alignment = StringAlignment.Center
-            .LineAlignment = StringAlignment.Center
-            e.Graphics.DrawString(_text, _textFont, textBrush, Convert.ToInt32(Me.ClientSize.Width / 2), Convert.ToInt32(Me.ClientSize.Height / 2) + _textOffsetY, Sf)
-        End With
+            With Sf
+                .Alignment = StringAlignment.Center
+                .LineAlignment = StringAlignment.Center
+                e.Graphics.DrawString(_text, _textFont, textBrush, Convert.ToInt32(Me.ClientSize.Width / 2), Convert.ToInt32(Me.ClientSize.Height / 2) + _textOffsetY, Sf)
+            End With
         End Using
     End Sub
 

@@ -40,107 +40,107 @@ Partial Public Class frmMainForm
         Dim intDuplicateTracks As Integer = 0
         lngProgress = 0
         Try
-        For Each strFile In e
-            lngTrackID = 0
-            lngDBID = 0
-            iForm.UpdateStatus("Adding " + SharedState.SharedInstance.GetTextAfterLastBackslash(strFile) + "...")
-            Try
-                ipf = TagLib.File.Create(strFile)
-            Catch ex As Exception
-                Print(fileCounter, "Error adding """ + ex.Message.ToString + """ with file " + strFile + StringTable.ResolveString(-1449063339))
+            For Each strFile In e
+                lngTrackID = 0
+                lngDBID = 0
+                iForm.UpdateStatus("Adding " + SharedState.SharedInstance.GetTextAfterLastBackslash(strFile) + "...")
+                Try
+                    ipf = TagLib.File.Create(strFile)
+                Catch ex As Exception
+                    Print(fileCounter, "Error adding """ + ex.Message.ToString + """ with file " + strFile + StringTable.ResolveString(-1449063339))
+                    lngProgress = lngProgress + 1
+                    iForm.UpdateProgress(lngProgress)
+                    Continue For
+                End Try
+
+                'setting up the peramaters for a new track object...
+                ip = New SharePodLib.NewTrack()
+                With ip
+                    .FilePath = strFile
+                    .Album = ipf.Tag.Album
+                    .AlbumArtist = ipf.Tag.FirstAlbumArtist
+                    .AlbumTrackCount = ipf.Tag.TrackCount
+                    .Artist = ipf.Tag.FirstPerformer
+                    .Bitrate = CType(ipf.Properties.AudioBitrate, UInt32)
+                    .Composer = ipf.Tag.FirstComposer
+                    .Genre = ipf.Tag.FirstGenre
+                    .IsVideo = (ipf.Properties.MediaTypes And TagLib.MediaTypes.Video) = TagLib.MediaTypes.Video
+                    ' CType rounds the milliseconds to UInt32, so a duration above 4,294,967,295 ms
+                    ' (about 49.7 days) throws an OverflowException.
+                    .Length = CType(ipf.Properties.Duration.TotalMilliseconds, UInt32)
+                    ' Trim turns Nothing into an empty string, so a missing title and a blank one both
+                    ' fall back to the file name.
+                    If Trim(ipf.Tag.Title) = String.Empty Then
+                        .Title = Trim(SharedState.SharedInstance.GetTextAfterLastBackslash(strFile))
+                    Else
+                        .Title = ipf.Tag.Title
+                    End If
+                    .TrackNumber = ipf.Tag.Track
+                    .Year = ipf.Tag.Year
+                    .ArtworkFile = Nothing
+                    .AlbumArtist = ipf.Tag.FirstAlbumArtist
+                    .Composer = ipf.Tag.FirstComposer
+                    .Comments = ipf.Tag.Comment
+                    .DiscNumber = ipf.Tag.Disc
+                    .TotalDiscCount = ipf.Tag.DiscCount
+                    .AlbumTrackCount = ipf.Tag.TrackCount
+                End With
+                Dim blnAddCover As Boolean = False
+                Dim strTempCoverFileName As String = String.Empty
+                If ipf.Tag.Pictures.Length > 0 Then
+                    ' Only the first embedded picture is used, and only when it holds more than 100
+                    ' bytes; otherwise the track is added with no artwork.
+                    If ipf.Tag.Pictures(0).Data.Count > 100 Then
+                        strTempCoverFileName = System.IO.Path.GetTempFileName()
+                        File.WriteAllBytes(strTempCoverFileName, ipf.Tag.Pictures(0).Data.Data)
+                        ip.ArtworkFile = strTempCoverFileName
+                        blnAddCover = True
+                    End If
+                End If
+
+                Dim t As Track
+                Try
+                    'add the new track to the iPod
+                    t = DeviceState.GetIPod().Tracks.Add(ip)
+                    lngDBID = t.DBId
+                    'count files
+                    intFileCount = intFileCount + 1
+                Catch ex As Exception
+                    ' These branches match the library's exception message text exactly. A duplicate
+                    ' file stops the whole import, while a duplicate track is logged and the loop goes
+                    ' on.
+                    If ex.Message = "Duplicate file detected" Then
+                        'File already exists
+                        blnDupes = True
+                        Exit For
+                    ElseIf ex.Message = "Duplicate track detected" Then
+                        'reporting duplicate tracks
+                        Print(fileCounter, "File is already on iPod (Duplicate track in database): " + strFile + StringTable.ResolveString(-1449063339))
+                    Else
+                        'Reporting any other error
+                        Print(fileCounter, "Error adding """ + ex.Message.ToString + """ with file " + strFile + StringTable.ResolveString(-1449063339))
+                    End If
+                Finally
+                    ' The temporary cover file is deleted only after Add has finished, so it exists
+                    ' for the whole call.
+                    If blnAddCover Then
+                        File.Delete(strTempCoverFileName)
+                    End If
+                End Try
+
                 lngProgress = lngProgress + 1
                 iForm.UpdateProgress(lngProgress)
-                Continue For
-            End Try
-
-            'setting up the peramaters for a new track object...
-            ip = New SharePodLib.NewTrack()
-            With ip
-                .FilePath = strFile
-                .Album = ipf.Tag.Album
-                .AlbumArtist = ipf.Tag.FirstAlbumArtist
-                .AlbumTrackCount = ipf.Tag.TrackCount
-                .Artist = ipf.Tag.FirstPerformer
-                .Bitrate = CType(ipf.Properties.AudioBitrate, UInt32)
-                .Composer = ipf.Tag.FirstComposer
-                .Genre = ipf.Tag.FirstGenre
-                .IsVideo = (ipf.Properties.MediaTypes And TagLib.MediaTypes.Video) = TagLib.MediaTypes.Video
-                ' CType rounds the milliseconds to UInt32, so a duration above 4,294,967,295 ms
-                ' (about 49.7 days) throws an OverflowException.
-                .Length = CType(ipf.Properties.Duration.TotalMilliseconds, UInt32)
-                ' Trim turns Nothing into an empty string, so a missing title and a blank one both
-                ' fall back to the file name.
-                If Trim(ipf.Tag.Title) = String.Empty Then
-                    .Title = Trim(SharedState.SharedInstance.GetTextAfterLastBackslash(strFile))
-                Else
-                    .Title = ipf.Tag.Title
+                Application.DoEvents()
+                If (iForm.IsCancelled = True) Then
+                    If iForm.ConfirmCancel("Are you sure you want to stop the import progress?") = True Then
+                        Exit For
+                    End If
                 End If
-                .TrackNumber = ipf.Tag.Track
-                .Year = ipf.Tag.Year
-                .ArtworkFile = Nothing
-                .AlbumArtist = ipf.Tag.FirstAlbumArtist
-                .Composer = ipf.Tag.FirstComposer
-                .Comments = ipf.Tag.Comment
-                .DiscNumber = ipf.Tag.Disc
-                .TotalDiscCount = ipf.Tag.DiscCount
-                .AlbumTrackCount = ipf.Tag.TrackCount
-            End With
-            Dim blnAddCover As Boolean = False
-            Dim strTempCoverFileName As String = String.Empty
-            If ipf.Tag.Pictures.Length > 0 Then
-                ' Only the first embedded picture is used, and only when it holds more than 100
-                ' bytes; otherwise the track is added with no artwork.
-                If ipf.Tag.Pictures(0).Data.Count > 100 Then
-                    strTempCoverFileName = System.IO.Path.GetTempFileName()
-                    File.WriteAllBytes(strTempCoverFileName, ipf.Tag.Pictures(0).Data.Data)
-                    ip.ArtworkFile = strTempCoverFileName
-                    blnAddCover = True
-                End If
-            End If
-
-            Dim t As Track
-            Try
-                'add the new track to the iPod
-                t = DeviceState.GetIPod().Tracks.Add(ip)
-                lngDBID = t.DBId
-                'count files
-                intFileCount = intFileCount + 1
-            Catch ex As Exception
-                ' These branches match the library's exception message text exactly. A duplicate
-                ' file stops the whole import, while a duplicate track is logged and the loop goes
-                ' on.
-                If ex.Message = "Duplicate file detected" Then
-                    'File already exists
-                    blnDupes = True
-                    Exit For
-                ElseIf ex.Message = "Duplicate track detected" Then
-                    'reporting duplicate tracks
-                    Print(fileCounter, "File is already on iPod (Duplicate track in database): " + strFile + StringTable.ResolveString(-1449063339))
-                Else
-                    'Reporting any other error
-                    Print(fileCounter, "Error adding """ + ex.Message.ToString + """ with file " + strFile + StringTable.ResolveString(-1449063339))
-                End If
-            Finally
-                ' The temporary cover file is deleted only after Add has finished, so it exists
-                ' for the whole call.
-                If blnAddCover Then
-                    File.Delete(strTempCoverFileName)
-                End If
-            End Try
-
-            lngProgress = lngProgress + 1
-            iForm.UpdateProgress(lngProgress)
-            Application.DoEvents()
-            If (iForm.IsCancelled = True) Then
-                If iForm.ConfirmCancel("Are you sure you want to stop the import progress?") = True Then
-                    Exit For
-                End If
-            End If
-        Next
+            Next
         Finally
-        ' The log is closed before FileLen reads its size below, so the check sees everything
-        ' written in this run.
-        FileClose(fileCounter)
+            ' The log is closed before FileLen reads its size below, so the check sees everything
+            ' written in this run.
+            FileClose(fileCounter)
         End Try
 
         ' The save runs even after a cancel or a duplicate stop, so tracks added before the stop
