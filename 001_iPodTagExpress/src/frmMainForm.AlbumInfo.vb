@@ -245,12 +245,10 @@ Partial Public Class frmMainForm
                             req.Timeout = 15000
 
                             Try
-                                Using imgResp As WebResponse = req.GetResponse, imgSource As Image = Image.FromStream(imgResp.GetResponseStream)
-                                    Dim imgArtwork As Image = New Bitmap(imgSource)
-                                    If Not imgArtwork Is Nothing Then
-                                        albumInfo.imgAlbumArtwork = imgArtwork
-                                    End If
-                                End Using
+                                Dim imgArtwork As Image = LoadImageFromResponse(req)
+                                If Not imgArtwork Is Nothing Then
+                                    albumInfo.imgAlbumArtwork = imgArtwork
+                                End If
                             Catch excep As Exception
                                 albumInfo.imgAlbumArtwork = Nothing
                             End Try
@@ -365,12 +363,10 @@ Partial Public Class frmMainForm
                             req.Timeout = 15000
 
                             Try
-                                Using imgResp As WebResponse = req.GetResponse, imgSource As Image = Image.FromStream(imgResp.GetResponseStream)
-                                    Dim imgArtwork As Image = New Bitmap(imgSource)
-                                    If Not imgArtwork Is Nothing Then
-                                        albumInfo.imgAlbumArtwork = imgArtwork
-                                    End If
-                                End Using
+                                Dim imgArtwork As Image = LoadImageFromResponse(req)
+                                If Not imgArtwork Is Nothing Then
+                                    albumInfo.imgAlbumArtwork = imgArtwork
+                                End If
                             Catch excep As Exception
                                 albumInfo.imgAlbumArtwork = Nothing
                             End Try

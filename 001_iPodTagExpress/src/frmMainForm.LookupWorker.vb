@@ -403,12 +403,7 @@ Partial Public Class frmMainForm
             Dim zuneImg As Image
             Try
                 ' Any failure to fetch or decode the image yields Nothing instead of an exception.
-                Using zuneImgResponse As WebResponse = zuneWebReg.GetResponse()
-                    Dim zuneImgBuffer As New MemoryStream()
-                    zuneImgResponse.GetResponseStream().CopyTo(zuneImgBuffer)
-                    zuneImgBuffer.Position = 0
-                    zuneImg = Image.FromStream(zuneImgBuffer)
-                End Using
+                zuneImg = LoadImageFromResponse(zuneWebReg)
             Catch ex As Exception
                 zuneImg = Nothing
             End Try
