@@ -102,11 +102,14 @@ Public Class AudioPlayer
         If (active = BASSActive.BASS_ACTIVE_PAUSED) Then
             Exit Sub
         End If
-        ' Once the channel has stopped, the meters and slider are reset to zero.
+        ' Once the channel has stopped, the meters and slider are reset to zero. A track that ended
+        ' before the end-of-track check below fired is freed here, and the caption set back to "4".
         If (active = BASSActive.BASS_ACTIVE_STOPPED) Then
             Me.XpProgressBar1.SetValue(0)
             Me.XpProgressBar2.SetValue(0)
             Me.tbPlayFileSlider.Value = 0
+            Bass.BASS_StreamFree(Me.BassAudioStream)
+            Me.btnPlayTrack.Text = "4"
             Exit Sub
         End If
         'Playing
@@ -254,6 +257,7 @@ Public Class AudioPlayer
         Dim iFlags As Integer = 0
         ' Create the stream for the file type
         If (LCase(SharedState.SharedInstance.GetTrailingSegment(strFileName)) = StringResolver.ResolveString(-1449051100)) Then
+            Me.BassAudioStream = Bass.BASS_StreamCreateFile(strFileName, 0, 0, BASSStream.BASS_DEFAULT)
         ElseIf (LCase(SharedState.SharedInstance.GetTrailingSegment(strFileName)) = StringResolver.ResolveString(-1449065360)) Then
             Me.BassAudioStream = BassAac.BASS_AAC_StreamCreateFile(strFileName, 0, 0, BASSStream.BASS_AAC_STEREO)
         Else
