@@ -11,7 +11,7 @@ Friend NotInheritable Class BarStyleEditor
 
     ''' <summary>
     ''' Returns the dialog shape's BarSize, or the incoming value unchanged when no editor service
-    ''' is available.
+    ''' is available or the dialog is not closed with OK.
     ''' </summary>
     Public Overrides Function EditValue(ByVal context As ITypeDescriptorContext, ByVal provider As System.IServiceProvider, ByVal value As Object) As Object
         Dim editorService As IWindowsFormsEditorService = CType(provider.GetService(GetType(IWindowsFormsEditorService)), IWindowsFormsEditorService)
@@ -73,9 +73,11 @@ Friend NotInheritable Class BarStyleEditor
                 .GetShape().BarSize = New BarSize(bar.BarSize.Width, bar.BarSize.Height)
             End With
 
-            ' However the dialog closes, the bar is redrawn and the shape's BarSize is returned.
-            editorService.ShowDialog(dlg)
+            ' However the dialog closes, the bar is redrawn; the shape's BarSize is returned only
+            ' when the dialog closes with OK.
+            Dim result As DialogResult = editorService.ShowDialog(dlg)
             bar.Refresh()
+            If result <> DialogResult.OK Then Return value
             Return dlg.GetShape().BarSize
         End Using
     End Function
