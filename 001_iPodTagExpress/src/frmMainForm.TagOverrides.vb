@@ -443,8 +443,8 @@ Partial Public Class frmMainForm
         Dim strColumnToCheck As String = String.Empty
         ' This is an index into Items, not into SelectedItems.
         Dim intStartPoint As Integer = 0
-        ' The album name starts empty. If the first matching track also has an empty album, no
-        ' group is computed and strColumnToCheck stays empty. String.Format then yields "", and
+        ' The album and artist names start empty. If the first matching track also has both empty,
+        ' no group is computed and strColumnToCheck stays empty. String.Format then yields "", and
         ' only the separator string is appended.
         Dim strAlbumName As String = String.Empty
         Dim strArtistName As String = String.Empty
@@ -456,7 +456,7 @@ Partial Public Class frmMainForm
             ' if the track's status is updated
             If itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043166))).Text = StringResolver.ResolveString(-1449045042) Then
                 ' if a new album starts, work out the number format from the number of its tracks
-                If strAlbumName <> itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043763))).Text AndAlso strAlbumName <> itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text Then
+                If strAlbumName <> itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043763))).Text OrElse strArtistName <> itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text Then
 
                     strAlbumName = itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043763))).Text
                     strArtistName = itmSelectedTrack.SubItems.Item(SharedState.SharedInstance.FindColumnIndexByTag(Me.GetSecondaryView(), StringResolver.ResolveString(-1449043784))).Text
