@@ -215,6 +215,9 @@ Partial Public Class frmMainForm
                 End If
             Next
 
+            ' When the playlist could not be made, nothing is added, so index 0 (the master
+            ' playlist) is left as it is.
+            If intPlaylistIndex = 0 Then Exit Sub
         End If
 
         For Each lstItem As ListViewItem In GetSecondaryView().SelectedItems
@@ -266,6 +269,9 @@ Partial Public Class frmMainForm
                 End If
             Next
 
+            ' When the playlist could not be made, nothing is added, so index 0 (the master
+            ' playlist) is left as it is.
+            If intPlaylistIndex = 0 Then Exit Sub
         End If
 
         For Each lstItem As ListViewItem In GetPrimaryView().SelectedItems

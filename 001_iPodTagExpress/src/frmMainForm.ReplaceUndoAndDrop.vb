@@ -332,7 +332,11 @@ Partial Public Class frmMainForm
         objItem.Tag = True
 
         ' The index of the last selected track is taken before deselecting. After the focus moves,
-        ' that row is reselected so the user keeps their place.
+        ' that row is reselected so the user keeps their place. With no row selected there is none.
+        If GetSecondaryView().SelectedItems.Count = 0 Then
+            GetButton03().Visible = True
+            Exit Sub
+        End If
         Dim intLastCheckedTrackCount As Integer = GetSecondaryView().SelectedItems(GetSecondaryView().SelectedItems.Count - 1).Index
         For Each objitemFound As ListViewItem In GetSecondaryView().SelectedItems
             objitemFound.Selected = False

@@ -133,8 +133,17 @@ Public Class FilesAndPlaylistsTests
         SelectTracks(form, "Open Window")
         DropOn(form.GetPlaylistView(), "Morning Mix")
         OpenPlaylist(form, "Morning Mix")
+        ' With no track selected, adding to the open playlist adds nothing.
+        form.GetSecondaryView().SelectedItems.Clear()
+        form._addToPlaylistMenuItem.PerformClick()
         form._playlistsSaveChangesButton.PerformClick()
         Assert.Equal("1001 1004", PlaylistOnDevice("Morning Mix"))
+        ' The same holds for a track dropped from the playlist editor.
+        form.GetMainTabControl().SelectedTab = form.GetTabPage02()
+        SelectRows(form.GetPrimaryView(), "Open Window")
+        DropOn(form.GetPlaylistView(), "Evening")
+        form._playlistsSaveChangesButton.PerformClick()
+        Assert.Equal("1002 1004 1003 1004", PlaylistOnDevice("Evening"))
 
         FocusPlaylist(form, "Morning Mix")
         Dialogs.Expect(Sub(dialog)
@@ -246,12 +255,20 @@ Public Class FilesAndPlaylistsTests
                            states.Add(Bass.BASS_ChannelIsActive(player.BassAudioStream).ToString())
                            player.btnPlayTrack.PerformClick()
                            states.Add(Bass.BASS_ChannelIsActive(player.BassAudioStream).ToString())
+                           ' A track that ends between two timer ticks can be played again.
+                           player.btnPlayTrack.PerformClick()
+                           player.tbPlayFileSlider.Value = player.tbPlayFileSlider.Maximum
+                           Raise(player.tbPlayFileSlider, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                           Threading.Thread.Sleep(1000)
+                           GetType(Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(player.TimerAudioTrack, {EventArgs.Empty})
+                           player.btnPlayTrack.PerformClick()
+                           states.Add(Bass.BASS_ChannelIsActive(player.BassAudioStream).ToString())
                            If File.Exists(copy) Then player.btnClose.PerformClick()
                        End Sub)
         form._playTrackMenuItem.PerformClick()
         MainWindow.WaitFor(Function() states.Count > 0 AndAlso Not File.Exists(copy))
 
-        Assert.Equal({"BASS_ACTIVE_PLAYING", "BASS_ACTIVE_PAUSED", "BASS_ACTIVE_PLAYING", "BASS_ACTIVE_STOPPED"}, states)
+        Assert.Equal({"BASS_ACTIVE_PLAYING", "BASS_ACTIVE_PAUSED", "BASS_ACTIVE_PLAYING", "BASS_ACTIVE_STOPPED", "BASS_ACTIVE_PLAYING"}, states)
         Assert.InRange(position, 5, 6)
         Assert.Equal(40, AppConfig.ViewOptions.Volume)
     End Sub
