@@ -68,9 +68,11 @@ Partial Public Class frmMainForm
     Else
       intCount = 0
       strValue = CStr(Clipboard.GetData(StringResolver.ResolveString(-1449051060)))
+      ' An empty clipboard, or one that holds no text, changes no row.
+      If strValue Is Nothing Then Return 0
       ' Several values separated by "|" are handed out to the qualifying rows in selection order,
       ' while a single value goes to every row. With "A|B|C" and three rows, the rows get A, B and
-      ' C. With "A", all three rows get A.
+      ' C. With "A", all three rows get A. With "A|B" and three rows, the third row also gets B.
       arrValues = strValue.Split("|"c)
       intValueIndex = 0
       GetMainStatusBar().Text = StringResolver.ResolveString(-1449022083)
@@ -87,7 +89,7 @@ Partial Public Class frmMainForm
           ControlHelpers.PushItemCopy(stackUndo, CType(objItem, ListViewItem))
           If arrValues.Length = 1 Then
             strValue = arrValues(0)
-          ElseIf arrValues.Length > 1 Then
+          ElseIf arrValues.Length > intValueIndex Then
             ' The index only advances for rows that pass the column check, so rows that are
             ' skipped use up no value.
             strValue = arrValues(intValueIndex)
@@ -188,6 +190,9 @@ Partial Public Class frmMainForm
             Case StringResolver.ResolveString(-1449062998)
               strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043831))), StringResolver.ResolveString(-1449051060), CallType.Get))
               CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043831))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
+            Case StringResolver.ResolveString(-1449063158)
+              strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043920))), StringResolver.ResolveString(-1449051060), CallType.Get))
+              CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043920))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
             ' The combined case rewrites the same three columns as the three single-field cases
             ' above. Each column is read and then written back in turn.
             Case StringResolver.ResolveString(-1449040608)
@@ -292,6 +297,8 @@ Partial Public Class frmMainForm
       Return
     End If
     AddSelectedTracksToPlaylist(m_strCurrentPlaylist)
+    ' With no rows selected there is nothing to add and no row to select again.
+    If GetSecondaryView().SelectedItems.Count = 0 Then Return
     ' The last selected index must be read before the loop below clears the selection, because
     ' SelectedItems is empty afterwards.
     Dim intLastIndex As Integer = GetSecondaryView().SelectedItems(GetSecondaryView().SelectedItems.Count - 1).Index

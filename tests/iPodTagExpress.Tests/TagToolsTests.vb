@@ -31,6 +31,16 @@ Public Class TagToolsTests
     End Sub
 
     <Fact>
+    Public Sub PastingAFieldFromAnEmptyClipboardChangesNoRow()
+        Dim form As frmMainForm = MainWindow.Form()
+        Clipboard.Clear()
+        SelectRows("Lantern Song", "Open Window")
+        form._pasteArtistMenuItem.PerformClick()
+        Assert.Equal("The Paper Lanterns", Row("Lantern Song").SubItems(form.GetColumn14().Index).Text)
+        Assert.Equal(Cursors.Arrow, form.Cursor)
+    End Sub
+
+    <Fact>
     Public Sub PastedAlbumInfoAndArtworkReachTheIPodOnSync()
         Dim form As frmMainForm = MainWindow.Form()
         SelectRows("Morning Tide")
