@@ -193,8 +193,8 @@ Partial Public Class frmMainForm
             Case StringResolver.ResolveString(-1449063158)
               strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043920))), StringResolver.ResolveString(-1449051060), CallType.Get))
               CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043920))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
-            ' The combined case rewrites the same three columns as the three single-field cases
-            ' above. Each column is read and then written back in turn.
+            ' The combined case rewrites the same three columns as the first three single-field
+            ' cases above. Each column is read and then written back in turn.
             Case StringResolver.ResolveString(-1449040608)
               strText = CStr(CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043763))), StringResolver.ResolveString(-1449051060), CallType.Get))
               CallByName(CallByName(objItem, StringResolver.ResolveString(-1449022122), CallType.Get, SharedState.SharedInstance.FindColumnIndexByTag(GetSecondaryView(), StringResolver.ResolveString(-1449043763))), StringResolver.ResolveString(-1449051060), CallType.Let, StrConv(strText, VbStrConv.ProperCase))
