@@ -306,7 +306,8 @@ Partial Public Class frmMainForm
       lvItem.Selected = False
     Next
     GetPlaylistView().Focus()
-    GetPlaylistView().SelectedItems(0).Focused = True
+    ' The current playlist need not be selected in the list.
+    If GetPlaylistView().SelectedItems.Count > 0 Then GetPlaylistView().SelectedItems(0).Focused = True
     Application.DoEvents()
     GetSecondaryView().Focus()
     ' The row that was last in the selection before it was cleared is selected and focused again.

@@ -129,6 +129,8 @@ Public Class FilesAndPlaylistsTests
         EndLabelEdit(form.GetPlaylistView(), "Morning Mix")
 
         SelectTracks(form, "Morning Tide")
+        ' The new playlist stays the current one when no playlist is selected in the list.
+        form.GetPlaylistView().SelectedItems.Clear()
         form._addToPlaylistMenuItem.PerformClick()
         SelectTracks(form, "Open Window")
         DropOn(form.GetPlaylistView(), "Morning Mix")
